@@ -1,0 +1,7 @@
+''' <summary>
+''' Declares no members; instances carry no state or behavior.
+''' </summary>
+Public Class CLAS_LIST_PRINT
+
+    
+End Class

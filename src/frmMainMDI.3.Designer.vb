@@ -1,0 +1,65 @@
+Partial Class frmMainMDI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnHomepage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuHelpError As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpErrorList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents btnCfgBasic As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAttendDaliyList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMemberPaydayList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAdmin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAdminChangeLogin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnTester As System.Windows.Forms.Panel
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Public WithEvents btnTestLogout As NControlLibrary3.VistaControls.VistaButton
+    Public WithEvents btnTestInternetphoneLogin As NControlLibrary3.VistaControls.VistaButton
+    Public WithEvents btnTestInternetphoneInit As NControlLibrary3.VistaControls.VistaButton
+    Friend WithEvents mnuMemberCallList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMessage As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents btnTestPopup As NControlLibrary3.VistaControls.VistaButton
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents txtPhone As NControlLibrary3.NControlPhoneValue
+    Friend WithEvents lblSmsCount As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnuMemberLmsList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnLock As System.Windows.Forms.Panel
+    Friend WithEvents pnUnlock As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtUserID As NControlLibrary3.VistaControls.VistaBox
+    Friend WithEvents txtUserPWD As NControlLibrary3.VistaControls.VistaBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents btnUnLock As NControlLibrary3.VistaControls.VistaButton
+    Friend WithEvents mnuFileLock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCfgSchoolGradeUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuMessageSend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOnlineSupport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayGoodsBuy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayTaxList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaySmsCharge As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPayEnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayBilling As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuMemberLeave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMemberCounsel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMemberStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMemberStatusUncollect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMemberStatusNewReg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblBillingDate As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnuPayInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnLogOut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuMemberStatusPayList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMemberStatusForClassDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileJobList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+
+End Class
