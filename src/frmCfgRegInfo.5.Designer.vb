@@ -1,5 +1,5 @@
 Partial Class frmCfgRegInfo
-    Inherits RaldeLin.BASE.frm1ShowDialogParent
+    Inherits RaldeLin.frm1ShowDialogParent
 
     '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
     '수정하려면 Windows Form 디자이너를 사용하십시오.  
