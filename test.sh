@@ -1,0 +1,27 @@
+#!/usr/bin/env bash
+# Builds the program, its stand-ins and the tests, brings up the database (start-db.sh) and runs the
+# tests under mono (and Xvfb when there is no display). Ends with the line "N passed, N failed".
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build tests/RaldeLin.Tests.vbproj -nologo -v q -clp:ErrorsOnly
+./start-db.sh
+trap './start-db.sh stop >/dev/null 2>&1 || true' EXIT
+runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
+out=tests/bin/Debug/net48
+export MONO_IOMAP=all
+wrap=(); [ -n "${DISPLAY:-}" ] || wrap=(xvfb-run -a -s "-screen 0 1280x1024x24")
+set +e
+"${wrap[@]}" mono "$runner" "$out/RaldeLin.Tests.dll" -xml "$out/results.xml" -parallel none -noshadow "$@"
+rc=$?
+set -e
+python3 - "$out/results.xml" <<'PY'
+import sys, xml.etree.ElementTree as ET
+try:
+    r = ET.parse(sys.argv[1]).getroot()
+    t = sum(int(a.get("total", 0)) for a in r.iter("assembly")); f = sum(int(a.get("failed", 0)) + int(a.get("errors", 0)) for a in r.iter("assembly"))
+    s = sum(int(a.get("skipped", 0)) for a in r.iter("assembly"))
+    print(f"{t - f - s} passed, {f} failed" + (f", {s} skipped" if s else ""))
+except Exception as e:
+    print("0 passed, 1 failed"); sys.exit(1)
+PY
+exit $rc
