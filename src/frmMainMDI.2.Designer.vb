@@ -47,6 +47,7 @@ Partial Class frmMainMDI
     Friend WithEvents mnuHelpManual As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuHelpUrlNgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpUrlTalnemex As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuHelpInfo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMemberSmsList As System.Windows.Forms.ToolStripMenuItem

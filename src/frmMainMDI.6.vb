@@ -426,6 +426,10 @@ Partial Public Class frmMainMDI
         DF.fnViewWebPage("http://www.vendor.example")
     End Sub
 
+    Private Sub mnuHelpUrlNgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpUrlNgram.Click
+        DF.fnViewWebPage("http://www.ngram.example")
+    End Sub
+
     Private Sub mnuHelpUrlRaldeLin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         DF.fnViewWebPage("http://www.product-site.example")
     End Sub

@@ -78,6 +78,7 @@ Partial Class frmMainMDI
         Me.mnuOnlineSupport = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator
         Me.mnuHelpUrlTalnemex = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuHelpUrlNgram = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator
         Me.mnuHelpInfo = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuHelpError = New System.Windows.Forms.ToolStripMenuItem
@@ -581,7 +582,7 @@ Partial Class frmMainMDI
         '
         'mnuHelp
         '
-        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpManual, Me.mnuOnlineSupport, Me.ToolStripSeparator9, Me.mnuHelpUrlTalnemex, Me.ToolStripSeparator8, Me.mnuHelpInfo, Me.mnuHelpError, Me.mnuHelpErrorList})
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpManual, Me.mnuOnlineSupport, Me.ToolStripSeparator9, Me.mnuHelpUrlTalnemex, Me.mnuHelpUrlNgram, Me.ToolStripSeparator8, Me.mnuHelpInfo, Me.mnuHelpError, Me.mnuHelpErrorList})
         Me.mnuHelp.Name = "mnuHelp"
         Me.mnuHelp.Size = New System.Drawing.Size(62, 20)
         Me.mnuHelp.Text = "9도움말"
@@ -611,6 +612,12 @@ Partial Class frmMainMDI
         Me.mnuHelpUrlTalnemex.Name = "mnuHelpUrlTalnemex"
         Me.mnuHelpUrlTalnemex.Size = New System.Drawing.Size(166, 26)
         Me.mnuHelpUrlTalnemex.Text = "개발사 홈페이지"
+        '
+        'mnuHelpUrlNgram
+        '
+        Me.mnuHelpUrlNgram.Name = "mnuHelpUrlNgram"
+        Me.mnuHelpUrlNgram.Size = New System.Drawing.Size(166, 26)
+        Me.mnuHelpUrlNgram.Text = "엔그램 홈페이지"
         '
         'ToolStripSeparator8
         '
