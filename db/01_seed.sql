@@ -87,4 +87,4 @@ VALUES ('DEMO000001', 'UA', 'A', '샘플학원(체험)', '홍길동', '000-00-00
         '00000', '서울특별시 예시구 예시로 1', '2층', '0200000000', '01000000000', 3, date_trunc('day', now()) + interval '30 days');
 DO $$ BEGIN PERFORM company_init_defaults('DEMO000001'); END $$;
 INSERT INTO "Users" ("CompanyKey", "UserID", "UserPWD", "UserName", "Mobile", "IsAdminTF")
-VALUES ('DEMO000001', 'guest', upper(md5('guest')), '체험사용자', '01000000000', true);
+VALUES ('DEMO000001', 'guest', md5('guest'), '체험사용자', '01000000000', true);

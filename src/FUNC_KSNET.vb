@@ -64,10 +64,10 @@ Module FUNC_KSNET
     Public Declare Function CATAsyncWrite Lib "ksnetcomm.dll" (ByRef writeData As Byte, ByVal writeLength As Integer) As Integer
     Public Declare Function CATWriteRead Lib "ksnetcomm.dll" (ByRef readData As Byte, ByRef writeData As Byte, ByVal writeLength As Integer) As Integer
     Public Declare Function CATAsyncPrintImage Lib "ksnetcomm.dll" (ByVal Path As String, ByVal xCnt As Integer, ByVal expandFlag As Integer) As Integer
-    Public Declare Function CATAsyncPrintLineFeed Lib "ksnetcomm.dll" (ByVal feedCnt As Integer) As Integer
+    Public Declare Function CATAsyncPrintLineFeed Lib "ksnetcomm.dll" (Optional ByVal feedCnt As Integer = 1) As Integer
     Public Declare Function CATAsyncPrintPaperCut Lib "ksnetcomm.dll" () As Integer
     Public Declare Function CATAsyncPrintBarCode Lib "ksnetcomm.dll" (ByVal printNumber As String) As Integer
-    Public Declare Function CATAsyncPrintString Lib "ksnetcomm.dll" (ByVal printData As String, ByVal nFlag As Integer) As Integer
+    Public Declare Function CATAsyncPrintString Lib "ksnetcomm.dll" (ByVal printData As String, Optional ByVal nFlag As Integer = 0) As Integer
 
     Public Declare Function CallWindow Lib "user32" Alias "CallWindowProcA" (ByVal lpPrevWndFunc As Integer, ByVal hwnd As Integer, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public Declare Function SetWindow Lib "user32" Alias "SetWindowLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
@@ -585,4 +585,20 @@ Module FUNC_KSNET
             Call FUNC_REPORT.fnErrorReport("FUNC_KSNET_2017::sbKsNetPrint", ex)
         End Try
     End Sub
+    ' Window messages and progress codes of the KSNET terminal's DLL (its native stand-in in
+    ' stubs/native uses the same values).
+    Public Const WM_KSNET_SYSTEM_ATTACH As Integer = &H400 + 100
+    Public Const WM_KSNET_CAT_ATTACH As Integer = &H400 + 101
+    Public Const FN_WORKING_CANCEL As Integer = 1, FN_IC_CONFIRM As Integer = 2, FN_IC_PICKUP As Integer = 3, FN_WAIT_CARD As Integer = 4
+    Public Const FN_CARD_READ As Integer = 5, FN_INPUT_HALBU As Integer = 6, FN_SELECT_HALBU As Integer = 7, FN_SELECT_COMPLETE As Integer = 8
+    Public Const FN_INPUT_PASSWORD As Integer = 9, FN_INPUT_BIRTH As Integer = 10, FN_WAIT_SIGN As Integer = 11, FN_GETSIGN_CONTINUE As Integer = 12
+    Public Const FN_WORKING_FALLBACK As Integer = 13, FN_UI_WAIT As Integer = 14, FN_WAIT_ANOTHERKEY As Integer = 15, FN_UI_COMPLETE As Integer = 16
+    Public Const RF_NO_KEY As Integer = 21, RF_ANOTHER_SERVER As Integer = 22, RF_TIMEOUT As Integer = 23, RF_OTHER_FAIL As Integer = 24, RF_REQUESTCODE_COMPLETE As Integer = 25
+    Public Const TX_COMM_ERR As Byte = 251, TX_TIME_IN As Byte = 252, TX_TIME_OUT As Byte = 253, TX_ESC As Byte = 254
+
+    ''' <summary>단말기 응답전문을 kdData에 옮기고 승인여부를 반환한다.</summary>
+    Public Function KsNet_Payment_Result(ByVal strData As String, ByRef kdData As KsData) As Boolean
+        Return False
+    End Function
+
 End Module

@@ -42,7 +42,7 @@ Partial Public Class frmCfgBasic
         End If
 
         ' Stops here unless the user confirms the deletion.
-        If Not fnMessageBox(, "") Then Exit Sub
+        If Not fnMessageBox(DF.MessageType.Delete, "") Then Exit Sub
 
         ' The list is reloaded only when the delete call reports success; otherwise it keeps
         ' showing the current rows.
@@ -89,7 +89,7 @@ Partial Public Class frmCfgBasic
             Exit Sub
         End If
 
-        If Not fnMessageBox(, "") Then Exit Sub
+        If Not fnMessageBox(DF.MessageType.Delete, "") Then Exit Sub
 
         If lfnDeleteCard(lvCard.SelectedItems(0).Tag) Then
             Call lfnUpdateList_Card(lvCard)

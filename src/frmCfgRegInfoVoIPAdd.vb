@@ -139,7 +139,7 @@ Public Class frmCfgRegInfoVoIPAdd
         End If
 
         If lfnSave() = True Then
-            DF.fnShowMsg(IIf(isInsert, MessageList.SAVE_COMPLETE, MessageList.UPDATE_COMPLETE))
+            DF.fnShowMsg(IIf(isInsert, DF.MessageList.SAVE_COMPLETE, DF.MessageList.UPDATE_COMPLETE))
             fnAddWorking(Me.Text, IIf(isInsert, FUNC_REPORT.WorkingLogDiv.Insert, FUNC_REPORT.WorkingLogDiv.Update), Me.txtVoIpPhoneNumber.Text)
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If

@@ -200,7 +200,7 @@ Public Class frmCfgSmsChargeReg
             txtUserID.Text = VAR_USER_ID
             txtName.Text = VAR_USER_NAME
             txtSmsMoney.Text = mdCommonFunction.fnGetReimaindSms
-            mdCommonFunction.fnSetComboNgramBackAccout(cboBank, False)
+            mdCommonFunction.fnSetComboTalnemexBackAccout(cboBank, False)
             ' This is set before lfnUpdateInfo fills the controls.
             isFormLoadComplete = True
             If isInsert = False Then

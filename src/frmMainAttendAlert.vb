@@ -96,6 +96,13 @@ Public Class frmMainAttendAlert
         Me.isInsert = False
     End Sub
 
+    ''' <summary>알림창을 화면 오른쪽 아래에 두고 사라지는 타이머를 시작한다.</summary>
+    Private Sub fnLoadProcess()
+        Dim rcArea As Rectangle = Screen.PrimaryScreen.WorkingArea
+        Me.Location = New Point(rcArea.Right - Me.Width, rcArea.Bottom - Me.Height)
+        Timer1.Start()
+    End Sub
+
     Private Sub frmLoad_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             fnLoadProcess()

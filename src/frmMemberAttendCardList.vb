@@ -199,7 +199,7 @@ Public Class frmMemberAttendCardList
         ' The success message, work log and reload happen only when at least one card was
         ' returned.
         If intCnt > 0 Then
-            Call mdCommonFunction.fnShowMsg("출입 체크 카드가 반납되었습니다..", mdConstant.GlobalMessageType.SuccessMessage)
+            Call mdCommonFunction.fnShowMsg("출입 체크 카드가 반납되었습니다..", mdCommonFunction.OUTPUT_TYPE.MSG_NOMAL)
 
             FUNC_REPORT.fnAddWorking(Me.Text, FUNC_REPORT.WorkingLogDiv.Update, "출입 카드 일괄반납", intCnt & "명")
 

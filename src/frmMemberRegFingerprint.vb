@@ -261,6 +261,16 @@ Public Class frmMemberRegFingerprint
 
     End Sub
 
+    ''' <summary>읽은 지문 영상을 첫번째 또는 두번째 그림에 그린다.</summary>
+    Private Sub DrawCapturedImage(ByVal Scanner As UFScanner, ByVal bFirst As Boolean)
+        Dim pic As PictureBox = IIf(bFirst, picFinger1, picFinger2)
+        Dim bmp As New Bitmap(Math.Max(pic.Width, 1), Math.Max(pic.Height, 1))
+        Using g As Graphics = Graphics.FromImage(bmp)
+            Scanner.DrawCaptureImageBuffer(g, New Rectangle(0, 0, bmp.Width, bmp.Height), Scanner.DetectCore)
+        End Using
+        pic.Image = bmp
+    End Sub
+
     Private Overloads Function ExtractTemplate(ByRef Template As Byte(), ByRef TemplateSize As Integer, ByVal bFirst As Boolean) As Boolean
 
         Try

@@ -335,7 +335,7 @@ Public Class frmMessageCallReg
         End If
 
         If lfnSave() = True Then
-            fnShowMsg(DF.MessageList.OK)
+            DF.fnShowMsg(DF.MessageList.OK)
             fnAddWorking(Me.Text, IIf(isInsert, FUNC_REPORT.WorkingLogDiv.Insert, FUNC_REPORT.WorkingLogDiv.Update), intIdx & "/" & txtTitle.Text)
             Me.DialogResult = Windows.Forms.DialogResult.OK
             ' frmMain may be Nothing, and then the other open forms are not refreshed.

@@ -14,7 +14,7 @@ Public Class frmPayBillingAdd
 
         txtName.Text = VAR_USER_NAME
 
-        fnSetComboNgramBackAccout(cboBank, False)
+        fnSetComboTalnemexBackAccout(cboBank, False)
         ' fnUpdate_BillingInfo returns "end date|remaining days". Field 0 is converted implicitly
         ' to Date here, so it must stay in a parsable date format.
         dtBillingDate = fnUpdate_BillingInfo.Split("|")(0)
@@ -108,7 +108,7 @@ Public Class frmPayBillingAdd
             ' A guest stops here after the order is recorded, so no payment page opens and no
             ' notice is sent.
             If VAR_IS_GUEST Then
-                fnMessageBox(MessageType.GuestBlock_Common, "", "에듀하이UP")
+                DF.fnMessageBox(MessageType.GuestBlock_Common, "", "에듀하이UP")
                 Exit Sub
             End If
 
@@ -145,7 +145,7 @@ Public Class frmPayBillingAdd
                     fnSmsSend_Ngram(strConn, VAR_COMPANY_KEY, VAR_USER_MOBILE, "070-1234-5678", "[에듀하이UP] 이용권 구매 입금안내 (금액:" & fnFormatComma(txtServicePrice.MoneyValue) & "/" & _
                                             cboBank.Text & "/" & lblNgramBank.Text & ")")
 
-                    fnMessageBox(MessageType.Information, "구매 신청이 완료되었습니다." & vbNewLine & "(7일이내 입금 미확인시 자동으로 신청 취소됩니다.)", "에듀하이UP")
+                    DF.fnMessageBox(MessageType.Information, "구매 신청이 완료되었습니다." & vbNewLine & "(7일이내 입금 미확인시 자동으로 신청 취소됩니다.)", "에듀하이UP")
 
             End Select
 

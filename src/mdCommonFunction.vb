@@ -1383,6 +1383,11 @@ Module mdCommonFunction
 
   ''' <summary>메시지박스 리스트</summary>
   ''' <remarks></remarks>
+  ''' <summary>fnShowMsg의 자동 닫힘(초)</summary>
+  Public Enum OUTPUT_TYPE
+    MSG_NOMAL = 2
+  End Enum
+
   Public Enum MessageList
     MsgNewAdd
     MsgSave

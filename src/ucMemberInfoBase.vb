@@ -342,7 +342,7 @@ Public Class ucMemberInfoBase
             Exit Sub
         End If
 
-        If fnMessageBox(DF.MessageType.Modify) = False Then
+        If DF.fnMessageBox(DF.MessageType.Modify) = False Then
 
             Exit Sub
         End If

@@ -67,6 +67,14 @@ Public Class ucMiniButton
 #End Region
 
 #Region "Properties and Event"
+    ' Style numbers for ButtonStyle (1 to 5), under the names the designers use.
+    Public Enum ButtonStyles As Short : Card = 1 : Modify = 2 : SendSms = 3 : btnEdit = 4 : btnGear = 5 : btnSend = 3 : End Enum
+    Public Enum ButtonStyleType As Short : BlackButton = 1 : BlueButton = 2 : ElegantBlue = 3 : PillGreen = 4 : Safari = 5 : ViolteButton = 1 : End Enum
+    Public Enum enButtonStyle As Short : Print = 1 : Refresh = 2 : End Enum
+    Public Enum ButtonType As Short : CircleBlue = 2 : End Enum
+    Public Enum ButtonThema As Short : NormalOrange = 5 : NormalRed = 4 : End Enum
+    Public Enum ButtonStype As Short : Attend = 1 : Delete = 4 : SMS = 3 : End Enum
+
     Public Event Click As EventHandler
 
     Public Property ButtonStyle() As Short

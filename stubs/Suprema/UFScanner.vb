@@ -92,6 +92,11 @@ Public Class UFScanner
         End Set
     End Property
 
+    ''' <summary>Draws the last captured image; the stand-in has no sensor image, so the area stays blank.</summary>
+    Public Sub DrawCaptureImageBuffer(ByVal g As System.Drawing.Graphics, ByVal rect As System.Drawing.Rectangle, ByVal core As Boolean)
+        g.FillRectangle(System.Drawing.Brushes.White, rect)
+    End Sub
+
     Public Sub ClearCaptureImageBuffer()
         m_Captured = False
     End Sub
