@@ -1,0 +1,80 @@
+Imports System.Reflection
+
+''' <summary>
+''' Answers the program's modal dialogs while a test runs: message boxes get <see cref="Answer"/> and
+''' their text is kept in <see cref="Messages"/>; other modal forms go to <see cref="OnDialog"/> (which
+''' returns True once it has handled the form) or are cancelled.
+''' </summary>
+Public Class DialogCloser
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Public Answer As DialogResult
+    Public OnDialog As Func(Of Form, Boolean)
+    Private WithEvents tmr As New Timer With {.Interval = 50}
+
+    Public Sub New(Optional ByVal answer As DialogResult = DialogResult.Yes)
+        Me.Answer = answer
+        tmr.Start()
+    End Sub
+
+    Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.IsDisposed OrElse Not f.Modal OrElse Not f.Visible Then Continue For
+            Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text IsNot Nothing Then
+                Messages.Add(CStr(text.GetValue(f)))
+                f.DialogResult = Answer
+            ElseIf OnDialog Is Nothing OrElse Not OnDialog(f) Then
+                Messages.Add("[" & f.GetType().Name & "]")
+                f.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+    Public ReadOnly Property AllText() As String
+        Get
+            Return String.Join(vbLf, Messages)
+        End Get
+    End Property
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmr.Stop()
+        tmr.Dispose()
+    End Sub
+End Class
+
+''' <summary>Shared steps of the tests: the login as the program runs it, and direct database reads.</summary>
+Public Module TestSteps
+    ''' <summary>Logs in through frmMainLogin's own button; returns the form's DialogResult.</summary>
+    Public Function Login(ByVal id As String, ByVal pwd As String) As DialogResult
+        Using closer As New DialogCloser(), frm As New RaldeLin.frmMainLogin()
+            frm.Show()
+            frm.txtUserID.Text = id
+            frm.txtUserPWD.Text = pwd
+            frm.btnLogin.PerformClick()
+            Application.DoEvents()
+            Return frm.DialogResult
+        End Using
+    End Function
+
+    ''' <summary>Logs in as the demo company's guest user.</summary>
+    Public Sub LoginGuest()
+        Assert.Equal(DialogResult.OK, Login("guest", "guest"))
+    End Sub
+
+    ''' <summary>Runs a stored procedure of the program's database and returns its rows.</summary>
+    Public Function Query(ByVal procedure As String, ParamArray ByVal args() As Object) As DataTable
+        Using conn As New SqlConnection(RaldeLin.VARS_DBCONNECT.ConnectionString()), cmd As New SqlCommand(procedure, conn)
+            cmd.CommandType = CommandType.StoredProcedure
+            For i As Integer = 0 To args.Length - 1 Step 2
+                cmd.Parameters.AddWithValue(CStr(args(i)), args(i + 1))
+            Next
+            Dim dt As New DataTable()
+            Using da As New SqlDataAdapter(cmd)
+                da.Fill(dt)
+            End Using
+            Return dt
+        End Using
+    End Function
+End Module
