@@ -12,6 +12,24 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub StartLogsInThroughTheLoginDialogAndOpensTheMainWindow()
+        Using closer As New DialogCloser(), mdi As New frmMainMDI()
+            closer.OnDialog = Function(f As Form)
+                                  Dim login As frmMainLogin = TryCast(f, frmMainLogin)
+                                  If login Is Nothing OrElse login.txtUserID.Text = "guest" Then Return False
+                                  login.txtUserID.Text = "guest"
+                                  login.txtUserPWD.Text = "guest"
+                                  login.btnLogin.PerformClick()
+                                  Return True
+                              End Function
+            mdi.Show()
+            Assert.True(mdi.Visible)
+            Assert.Equal("guest(체험사용자)", mdi.lblUser.Text)
+            Assert.Equal("DEMO000001", VAR_COMPANY_KEY)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordFailsAndFiveEndTheProgram()
         Using closer As New DialogCloser(), frm As New frmMainLogin()
             frm.Show()
