@@ -91,7 +91,7 @@ Public Module DF
         If strTitle = "" Then strTitle = "알림"
         Dim icon As MessageBoxIcon = MessageBoxIcon.Information
         Select Case MsgType
-            Case MessageType.Question, MessageType.Delete, MessageType.ImportantYesNo
+            Case MessageType.Question, MessageType.Delete, MessageType.ImportantYesNo, CType(12, MessageType)  ' 12: the callers' yes/no questions
                 icon = If(MsgType = MessageType.Question, MessageBoxIcon.Question, MessageBoxIcon.Warning)
                 Return MessageBox.Show(strText, strTitle, MessageBoxButtons.YesNo, icon, MessageBoxDefaultButton.Button2) = DialogResult.Yes
             Case MessageType.Error, MessageType.Error_Information : icon = MessageBoxIcon.Error

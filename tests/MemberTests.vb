@@ -1,0 +1,190 @@
+Imports RaldeLin
+
+Public Class MemberTests
+    Private Shared ReadOnly Tag As String = DateTime.Now.ToString("HHmmssfff")
+
+    ''' <summary>Registers a member as frmMemberReg does (SP_Member_INSERT with MemberIdx 0); returns its index.</summary>
+    Public Shared Function AddMember(ByVal name As String, Optional ByVal mobile As String = "") As Integer
+        Return CInt(Query("SP_Member_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", 0, "@MemberName", name,
+                          "@MobileC", mobile, "@SchoolID", "").Rows(0)(0))
+    End Function
+
+    Private Shared Function Member(ByVal idx As Integer) As DataRow
+        Dim dt As DataTable = Query("SP_Member_SELECT_For_Modify", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", idx)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0))
+    End Function
+
+    Private Shared Function Save(ByVal frm As frmMemberReg) As DialogResult
+        frm.Show()
+        Application.DoEvents()
+        frm.btnOK.PerformClick()
+        Return frm.DialogResult
+    End Function
+
+    <Fact>
+    Public Sub RegisterAndModifyAMember()
+        LoginGuest()
+        Dim idx As Integer
+        Using closer As New DialogCloser(), frm As New frmMemberReg(0)
+            frm.Show()
+            Dim suggested As String = frm.txtSchoolID.Text
+            Assert.NotEqual("", suggested)
+            frm.txtMemberName.Text = "등록" & Tag
+            frm.txtMotherName.Text = "어머니"
+            Assert.Equal(DialogResult.OK, Save(frm))
+            idx = frm.fnMemberIdx()
+            Assert.True(idx > 0)
+            Assert.Equal(suggested, Member(idx)("SchoolID"))
+            Assert.Equal("미등록", Member(idx)("MemberStatus"))
+        End Using
+        Using closer As New DialogCloser(), frm As New frmMemberReg(idx)
+            frm.Show()
+            Assert.Equal("등록" & Tag, frm.txtMemberName.Text)
+            Assert.Equal("어머니", frm.txtMotherName.Text)
+            frm.txtNickName.Text = "별명"
+            Assert.Equal(DialogResult.OK, Save(frm))
+            Assert.Equal(idx, frm.fnMemberIdx())
+        End Using
+        Assert.Equal("별명", Member(idx)("NickName"))
+    End Sub
+
+    <Fact>
+    Public Sub AMemberWithNoNameIsRefused()
+        LoginGuest()
+        Using closer As New DialogCloser(), frm As New frmMemberReg(0)
+            frm.Show()
+            frm.txtMemberName.Text = ""
+            Assert.NotEqual(DialogResult.OK, Save(frm))
+            Assert.Equal(0, frm.fnMemberIdx())
+            Assert.Contains("이름", closer.AllText)
+        End Using
+        Assert.Equal(-1, CInt(Query("SP_Member_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", 0, "@MemberName", " ").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub SchoolIdsAreNumberedAndADuplicateNeedsConfirming()
+        LoginGuest()
+        Dim first As String
+        Using closer As New DialogCloser(), frm As New frmMemberReg(0)
+            frm.Show()
+            first = frm.txtSchoolID.Text
+            frm.txtMemberName.Text = "학번1" & Tag
+            Assert.Equal(DialogResult.OK, Save(frm))
+        End Using
+        Using closer As New DialogCloser(DialogResult.No), frm As New frmMemberReg(0)
+            frm.Show()
+            Assert.Equal(CStr(CDec(first) + 1), frm.txtSchoolID.Text)
+            frm.txtSchoolID.Text = first
+            frm.txtMemberName.Text = "학번2" & Tag
+            Assert.NotEqual(DialogResult.OK, Save(frm))
+            Assert.Contains("학번1" & Tag & "학생이 이미 사용중인 학번", closer.AllText)
+            closer.Answer = DialogResult.Yes
+            Assert.Equal(DialogResult.OK, Save(frm))
+            Assert.Equal(first, Member(frm.fnMemberIdx())("SchoolID"))
+        End Using
+    End Sub
+
+    Private Shared Sub Enrol(ByVal idx As Integer)
+        Assert.True(CInt(Query("SP_Member_Subject_INSERT2", "@CompanyKey", VAR_COMPANY_KEY, "@Memberidx", idx, "@MemberSubjectidx", 0,
+                               "@Price", 100000, "@StartDate", Today, "@EndDate", Today.AddMonths(1), "@SubjectStatus", "A", "@Subjectidx", 0).Rows(0)(0)) > 0)
+    End Sub
+
+    ''' <summary>Clicks a ucMiniButton's label as the user does.</summary>
+    Private Shared Sub Press(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Names(ByVal lv As ListView) As String
+        Return String.Join("|", lv.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+    End Function
+
+    <Fact>
+    Public Sub MemberInfoFindsAndShowsAMember()
+        LoginGuest()
+        Dim a As Integer = AddMember("정보가" & Tag, "01011112222"), b As Integer = AddMember("정보나" & Tag)
+        Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
+            frm.Show()
+            frm.btnSearchPanelOpenClose.PerformClick()
+            frm.txtSearchKeyword.Text = Tag
+            frm.btnSearch.PerformClick()
+            Assert.Contains("정보가" & Tag, Names(frm.lvList))
+            Assert.Contains("정보나" & Tag, Names(frm.lvList))
+            frm.lvList.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text = "정보가" & Tag).Selected = True
+            Application.DoEvents()
+            Assert.Equal(a, frm.UcMemberInfoBase1.fnGetMemberIdx)
+            Assert.Equal("정보가" & Tag, frm.UcMemberInfoBase1.txtMemberName.Text)
+            Assert.Equal("", closer.AllText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEnrolledMemberMustBeEndedBeforeItIsDeleted()
+        LoginGuest()
+        Dim a As Integer = AddMember("졸업" & Tag)
+        Enrol(a)
+        Assert.Equal("정상", Member(a)("MemberStatus"))
+        Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
+            frm.Show()
+            frm.UcMemberInfoBase1.fnGetMemberIdx = a
+            Press(frm.btnMemberDel.btnMyButtons)
+            Assert.Contains("재원상태의 학생은 삭제할 수 없습니다", closer.AllText)
+            Assert.NotNull(Member(a))
+            Press(frm.btnMemberEnd.btnMyButtons)
+            Assert.Equal("미등록", Member(a)("MemberStatus"))
+            Assert.Equal(0, Query("SP_Member_Subject_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Select("SubjectStatus = 'A'").Length)
+            Press(frm.btnMemberEnd.btnMyButtons)
+            Assert.Contains("이미 졸업한 학생입니다", closer.AllText)
+            Press(frm.btnMemberDel.btnMyButtons)
+            Assert.Null(Member(a))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SearchFiltersByNameSchoolIdAndPhone()
+        LoginGuest()
+        Dim a As Integer = AddMember("검색" & Tag, "010" & Tag.Substring(1, 8))
+        AddMember("검색" & Tag & "둘")
+        Dim found = Function(keyword As String, div As String) As String
+                        Using closer As New DialogCloser(), frm As New frmMemberSearch(keyword, div, False)
+                            frm.Show()
+                            Return Names(frm.lvList)
+                        End Using
+                    End Function
+        Assert.Equal("검색" & Tag & "|검색" & Tag & "둘", found("검색" & Tag, "B"))
+        Assert.Equal("검색" & Tag, found("010-" & Tag.Substring(1, 4) & "-" & Tag.Substring(5, 4), "E"))
+        Assert.Equal("", found("검색" & Tag, "D"))
+        Assert.Equal("검색" & Tag, found(CStr(Member(a)("MobileC")), "A"))
+    End Sub
+
+    <Fact>
+    Public Sub CounsellingIsRecordedAndListed()
+        LoginGuest()
+        Dim a As Integer = AddMember("상담" & Tag)
+        Using closer As New DialogCloser(), frm As New frmMemberCounselReg(a, 0)
+            frm.Show()
+            frm.txtTitle.Text = "진로 상담" & Tag
+            frm.txtMemo.Text = "내용"
+            frm.btnOK.PerformClick()
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        End Using
+        Dim dt As DataTable = Query("SP_Member_Counsel_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a)
+        Assert.Equal("진로 상담" & Tag, dt.Rows(0)("CounselTitle"))
+    End Sub
+
+    <Fact>
+    Public Sub MemberListsShowTheirMembers()
+        LoginGuest()
+        Dim a As Integer = AddMember("목록" & Tag, "01099998888")
+        Enrol(a)
+        For Each frm As Form In New Form() {New frmMemberList(), New frmMemberAttendCardList(), New frmMemberSmsDenyList(), New frmMemberStatusNew()}
+            Using closer As New DialogCloser()
+                frm.Show()
+                Application.DoEvents()
+                Dim lv As ListView = CType(frm.GetType().GetField("lvList", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.FlattenHierarchy).GetValue(frm), ListView)
+                Assert.True(Names(lv).Contains("목록" & Tag), frm.GetType().Name & ": " & closer.AllText)
+                Assert.Equal("", closer.AllText)
+                frm.Close()
+            End Using
+        Next
+    End Sub
+End Class
