@@ -271,12 +271,12 @@ CREATE OR REPLACE FUNCTION "SP_Member_SELECT_FOR_MemberList_List"("CompanyKey" v
 RETURNS TABLE("MemberIdx" integer, "MemberName" varchar, "NickName" varchar, "SchoolID" varchar, "GradeName" varchar, "StatusText" varchar,
   "ColorNumber" integer, "MemberStatus" varchar, "MobileC" varchar, "MobileP" varchar, "MotherName" varchar, "FatherName" varchar,
   "BirthDay" varchar, "BrithSunTF" boolean, "SchoolName" varchar, "SchoolDivText" varchar, "SchoolGrade" integer, "SchoolClass" integer,
-  "SchoolNumber" varchar, "EtcMemo" text, "MemberSubjectIdx" integer, "SubjectIdx" integer, "Subject" varchar, "SubjectColor" integer,
+  "SchoolNumber" varchar, "EtcMemo" text, "Tel" varchar, "Zip" varchar, "Address1" varchar, "Address2" varchar, "MemberSubjectIdx" integer, "SubjectIdx" integer, "Subject" varchar, "SubjectColor" integer,
   "Teacher" varchar, "ClassRoom" varchar, "EndDate" timestamp, "PayDateTF" boolean, "MonthlyDay" integer, "SubjectStatus" varchar)
 LANGUAGE sql STABLE AS $$
   SELECT m."MemberIdx", m."MemberName", m."NickName", m."SchoolID", m."GradeName", m."StatusText", m."ColorNumber", m."MemberStatus",
          m."MobileC", m."MobileP", m."MotherName", m."FatherName", m."BirthDay", m."BrithSunTF", m."SchoolName", m."SchoolDivText",
-         m."SchoolGrade", m."SchoolClass", m."SchoolNumber", m."EtcMemo", COALESCE(s."MemberSubjectIdx", 0), COALESCE(s."SubjectIdx", 0),
+         m."SchoolGrade", m."SchoolClass", m."SchoolNumber", m."EtcMemo", m."Tel", m."Zip", m."Address1", m."Address2", COALESCE(s."MemberSubjectIdx", 0), COALESCE(s."SubjectIdx", 0),
          COALESCE(c."Subject", '')::varchar, COALESCE(c."SubjectColor", -16777216), COALESCE(t."Teacher", '')::varchar,
          COALESCE(r."ClassRoom", '')::varchar, s."EndDate", COALESCE(s."PayDateTF", false), COALESCE(s."MonthlyDay", 0),
          COALESCE(s."SubjectStatus", '')::varchar
@@ -601,8 +601,10 @@ $$;
 ---------------------------------------------------------------------------------------------
 -- Counselling
 ---------------------------------------------------------------------------------------------
--- CounselIdx: one record (frmMemberCounselReg); MemberIdx: the member's records (the info tab)
-CREATE OR REPLACE FUNCTION "SP_Member_Counsel_SELECT"("CompanyKey" varchar DEFAULT NULL, "CounselIdx" integer DEFAULT NULL, "MemberIdx" varchar DEFAULT NULL)
+-- CounselIdx: one record (frmMemberCounselReg); MemberIdx: the member's records (the info tab);
+-- neither: the company's records (frmCounselManager), Keyword in the member's name, title or text
+CREATE OR REPLACE FUNCTION "SP_Member_Counsel_SELECT"("CompanyKey" varchar DEFAULT NULL, "CounselIdx" integer DEFAULT NULL, "MemberIdx" varchar DEFAULT NULL,
+  "Keyword" varchar DEFAULT NULL)
 RETURNS TABLE("CounselIdx" integer, "MemberIdx" integer, "MemberName" varchar, "CounselDiv" varchar, "StatusText" varchar, "CounselTitle" varchar,
   "RegDate" timestamp, "EtcMemo" text)
 LANGUAGE sql STABLE AS $$
@@ -613,7 +615,7 @@ LANGUAGE sql STABLE AS $$
   LEFT JOIN "Member_Counsel_Div" d ON d."CounselDiv" = c."CounselDiv"
   WHERE c."CompanyKey" = $1 AND NOT c."DeleteTF"
     AND (COALESCE($2, 0) = 0 OR c."CounselIdx" = $2) AND (NULLIF(trim($3), '') IS NULL OR c."MemberIdx" = NULLIF(trim($3), '')::integer)
-    AND (COALESCE($2, 0) <> 0 OR NULLIF(trim($3), '') IS NOT NULL)
+    AND (COALESCE($4, '') = '' OR strpos(COALESCE(m."MemberName", '') || ' ' || c."CounselTitle" || ' ' || c."EtcMemo" || ' ' || c."CounselText", $4) > 0)
   ORDER BY c."RegDate" DESC, c."CounselIdx" DESC
 $$;
 

@@ -167,8 +167,16 @@ Public Class MemberTests
             frm.btnOK.PerformClick()
             Assert.Equal(DialogResult.OK, frm.DialogResult)
         End Using
-        Dim dt As DataTable = Query("SP_Member_Counsel_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a)
-        Assert.Equal("진로 상담" & Tag, dt.Rows(0)("CounselTitle"))
+        Assert.Equal("진로 상담" & Tag, Query("SP_Member_Counsel_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)("CounselTitle"))
+        Using closer As New DialogCloser(), frm As New frmCounselManager()
+            frm.Show()
+            frm.txtSearchKeyword.Text = Tag
+            frm.btnSearch.PerformClick()
+            Assert.Equal("상담" & Tag, Names(frm.lvList))
+            frm.lvList.Items(0).Selected = True
+            Press(frm.btnCounselDel.btnMyButtons)
+            Assert.Equal(0, frm.lvList.Items.Count)
+        End Using
     End Sub
 
     <Fact>
@@ -176,11 +184,11 @@ Public Class MemberTests
         LoginGuest()
         Dim a As Integer = AddMember("목록" & Tag, "01099998888")
         Enrol(a)
-        For Each frm As Form In New Form() {New frmMemberList(), New frmMemberAttendCardList(), New frmMemberSmsDenyList(), New frmMemberStatusNew()}
+        For Each frm As frm1MdiChildeParent In New frm1MdiChildeParent() {New frmMemberList(), New frmMemberAttendCardList(), New frmMemberSmsDenyList(), New frmMemberStatusNew()}
             Using closer As New DialogCloser()
                 frm.Show()
                 Application.DoEvents()
-                Dim lv As ListView = CType(frm.GetType().GetField("lvList", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.FlattenHierarchy).GetValue(frm), ListView)
+                Dim lv As ListView = CType(frm, frm1MdiChildeParent).lvList
                 Assert.True(Names(lv).Contains("목록" & Tag), frm.GetType().Name & ": " & closer.AllText)
                 Assert.Equal("", closer.AllText)
                 frm.Close()
