@@ -84,9 +84,10 @@ Public Class MemberTests
         End Using
     End Sub
 
-    Private Shared Sub Enrol(ByVal idx As Integer)
+    Private Shared Sub Enrol(ByVal idx As Integer, Optional ByVal uncollected As Integer = 0)
         Assert.True(CInt(Query("SP_Member_Subject_INSERT2", "@CompanyKey", VAR_COMPANY_KEY, "@Memberidx", idx, "@MemberSubjectidx", 0,
-                               "@Price", 100000, "@StartDate", Today, "@EndDate", Today.AddMonths(1), "@SubjectStatus", "A", "@Subjectidx", 0).Rows(0)(0)) > 0)
+                               "@Price", 100000, "@StartDate", Today, "@EndDate", Today.AddMonths(1), "@SubjectStatus", "A", "@Subjectidx", 0,
+                               "@UncollectMoney", uncollected).Rows(0)(0)) > 0)
     End Sub
 
     ''' <summary>Clicks a ucMiniButton's label as the user does.</summary>
@@ -194,5 +195,47 @@ Public Class MemberTests
                 frm.Close()
             End Using
         Next
+    End Sub
+    <Fact>
+    Public Sub CardBarcodeAndLeavingWithItsUncollectedMoneySettled()
+        LoginGuest()
+        Dim a As Integer = AddMember("퇴원" & Tag)
+        Enrol(a, 50000)
+        Using closer As New DialogCloser(), frm As New frmMemberRegRfCard(CStr(a))
+            frm.Show()
+            frm.txtCardNumber.Text = "RF" & Tag
+            frm.btnOK.PerformClick()
+            Assert.Equal("RF" & Tag, frm.fnGetCardNumber())
+        End Using
+        Using closer As New DialogCloser(), frm As New frmMemberRegBarcode(CStr(a))
+            frm.Show()
+            frm.txtBarcodeNumber.Text = "BC" & Tag
+            frm.btnOK.PerformClick()
+        End Using
+        Assert.Equal("RF" & Tag, Member(a)("RfCardNumber"))
+        Assert.Equal("BC" & Tag, Member(a)("BarcodeNumber"))
+        Using closer As New DialogCloser(), frm As New frmMemberSecede(CStr(a))
+            closer.OnDialog = Function(f As Form)
+                                  Dim m = TryCast(f, frmMemberSecedeUncollectModify)
+                                  If m Is Nothing Then Return False
+                                  m.txtAfterPrice.Text = "10000"
+                                  m.btnOK.PerformClick()
+                                  Return True
+                              End Function
+            frm.Show()
+            Assert.Equal("50,000", frm.lvUncollect.Items(0).SubItems(1).Text)
+            frm.lvUncollect.Items(0).Selected = True
+            frm.btnUncollectModify.PerformClick()
+            frm.btnOK.PerformClick()
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        End Using
+        Assert.Equal("미등록", Member(a)("MemberStatus"))
+        Dim subj As DataRow = Query("SP_Member_Subject_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)
+        Assert.Equal("B", subj("SubjectStatus"))
+        Assert.Equal(10000, CInt(subj("UncollectMoney")))
+        Using closer As New DialogCloser(), frm As New frmOverMemberInfo()
+            frm.Show()
+            Assert.Contains("퇴원" & Tag, Names(frm.lvList))
+        End Using
     End Sub
 End Class
