@@ -61,6 +61,7 @@ Partial Class frmCfgBasic
         Me.Label7 = New System.Windows.Forms.Label
         Me.lvTeacher = New NControlLibrary3.VistaControls.VistaList
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader28 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
         Me.imgTeacherIcon = New System.Windows.Forms.ImageList(Me.components)
         Me.btnTeacherModify = New NControlLibrary3.VistaControls.VistaButton
         Me.btnTeacherDel = New NControlLibrary3.VistaControls.VistaButton
@@ -693,7 +694,7 @@ Partial Class frmCfgBasic
         Me.lvTeacher.AutoSizeColumn = False
         Me.lvTeacher.AutoSort = False
         Me.lvTeacher.AutoSortEndUpdate = True
-        Me.lvTeacher.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader3})
+        Me.lvTeacher.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader3, Me.ColumnHeader28})
         Me.lvTeacher.fnSetColumnSizeSaveTF = True
         Me.lvTeacher.FullRowSelect = True
         Me.lvTeacher.GridLines = True
@@ -714,7 +715,9 @@ Partial Class frmCfgBasic
         'ColumnHeader3
         '
         Me.ColumnHeader3.Text = "선생님명"
-        Me.ColumnHeader3.Width = 400
+        Me.ColumnHeader3.Width = 340
+        Me.ColumnHeader28.Text = "계정"
+        Me.ColumnHeader28.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'imgTeacherIcon
         '

@@ -381,6 +381,8 @@ Partial Public Class frmCfgBasic
         Me.pnPoint.Location = New Point(160, 8)
         Me.pnlDiscount.Location = New Point(160, 8)
         Me.pnlCard.Location = New Point(160, 8)
+        ' 선생님 계정은 등록 가능한 아이디 수(VAR_ID_COUNT)가 있을 때만 부여한다
+        Me.btnLoginID.Visible = (VARS_CONFIG.VAR_ID_COUNT > 0)
         ' Selecting the first menu item raises lvMenu_SelectedIndexChanged, which shows that
         ' item's panel before the data is loaded.
         Me.lvMenu.Items(0).Selected = True
@@ -531,6 +533,17 @@ Partial Public Class frmCfgBasic
         If fnMessageBox(NControlLibrary3.DF.MessageType.Delete, "") = False Then Exit Sub
 
         If lfnDeleteTeacher(lvTeacher.SelectedItems(0).Tag) Then Call lfnUpdateList_Teacher(Me.lvTeacher)
+    End Sub
+
+    Private Sub btnLoginID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoginID.Click
+        If lvTeacher.vcValidListSelect(NControlLibrary3.DF.ValidListItem.Select, "선생님") = False Then Exit Sub
+        With lvTeacher.SelectedItems(0)
+            If .SubItems(1).Text <> "○" AndAlso lvTeacher.Items.Cast(Of ListViewItem).Count(Function(i) i.SubItems(1).Text = "○") >= VARS_CONFIG.VAR_ID_COUNT Then
+                MsgBox("등록 가능한 아이디 수(" & VARS_CONFIG.VAR_ID_COUNT & "개)를 모두 사용하였습니다.", MsgBoxStyle.Exclamation) : Exit Sub
+            End If
+            Dim newForm As New frmCfgBasicID(.Tag, .Text, .SubItems(1).Text)
+            If newForm.ShowDialog = Windows.Forms.DialogResult.OK Then Call lfnUpdateList_Teacher(Me.lvTeacher)
+        End With
     End Sub
 
     '< 강의실

@@ -148,6 +148,7 @@ Partial Public Class frmCfgBasic
                         .UseItemStyleForSubItems = False
                         .ImageIndex = 0
                         .Tag = objDataRow.Item("TeacherIdx")
+                        .SubItems.Add(IIf(objDataRow.Item("LoginTF"), "○", ""))
 
                         ' 기존에 선택된 표시 위치
                         If objDataRow.Item("TeacherIdx").ToString = lvListItem.vcCurrentListItemKey Then
