@@ -366,9 +366,7 @@ Partial Public Class frmCfgBasic
 #Region " < Control Event 처리 > "
 
     Private Sub frmLoad_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Item 3 is removed before anything else, so later menu items shift down one index. Only
-        ' Items(0) is used by index after this.
-        Me.lvMenu.Items(3).Remove()
+        ' Item 3 (출입시간설정) stays: subjects' timetables (frmSubjectTimeTable) are chosen from it.
 
         Me.Size = New Drawing.Size(708, 430)
         ' Every panel shares one position, so they overlap. lvMenu_SelectedIndexChanged keeps only

@@ -12,6 +12,11 @@ Public Class ConfigTests
                           End Function
     End Sub
 
+    ''' <summary>Shows a tab of frmCfgBasic the way its menu list does (a hidden tab's buttons do not click).</summary>
+    Private Shared Sub Tab(ByVal frm As frmCfgBasic, ByVal tag As String)
+        frm.lvMenu.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = tag).Selected = True
+    End Sub
+
     Private Shared Function Pick(ByVal lv As ListView, ByVal text As String) As ListViewItem
         Dim it As ListViewItem = lv.Items.Cast(Of ListViewItem).First(Function(i) i.Text = text)
         it.Selected = True
@@ -22,9 +27,9 @@ Public Class ConfigTests
         Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function
 
-    ''' <summary>Clicks a control that is not a button (the list forms' ucMiniButton).</summary>
-    Private Shared Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>Clicks a list form's ucMiniButton (its label raises the Click).</summary>
+    Private Shared Sub Click(ByVal b As ucMiniButton)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b.btnMyButtons, {EventArgs.Empty})
     End Sub
 
     Private Shared Function Unique(ByVal prefix As String) As String
@@ -60,6 +65,7 @@ Public Class ConfigTests
                               Dim d As frmCfgBasicClassRoom = DirectCast(f, frmCfgBasicClassRoom)
                               d.txtName.Text = q.Dequeue() : d.btnOK.PerformClick()
                           End Sub)
+            Tab(frm, "ClassRoom")
             frm.btnClassRoomAdd.PerformClick()
             frm.btnClassRoomAdd.PerformClick()
             Assert.True(Array.IndexOf(Names(frm.lvClassRoom), a) < Array.IndexOf(Names(frm.lvClassRoom), b))
@@ -97,14 +103,17 @@ Public Class ConfigTests
                                   d.btnOK.PerformClick()
                               End If
                           End Sub)
+            Tab(frm, "AttendTime")
             frm.btnAttendTimeAdd.PerformClick()
             Dim row As ListViewItem = Pick(frm.lvAttendTime, title)
             Assert.Equal("15:00", row.SubItems(2).Text)
+            Tab(frm, "Subject")
             Pick(frm.lvSubject, subject)
             frm.btnTimetable.PerformClick()
             Assert.Equal("15:00-18:00", shown)
             Dim dt As DataTable = Query("SP_Company_Subject_SELECT_For_Cfg", "@CompanyKey", VAR_COMPANY_KEY, "@SubjectIdx", CInt(frm.lvSubject.SelectedItems(0).Tag))
             Assert.Equal(CInt(row.Tag), CInt(dt.Rows(0)("AttendTimeIdx")))
+            Tab(frm, "AttendTime")
             Pick(frm.lvAttendTime, title)
             frm.btnAttendTimeDel.PerformClick()
             Assert.Contains(title, Names(frm.lvAttendTime))
@@ -117,6 +126,7 @@ Public Class ConfigTests
         Dim pwd As String = "Teacher!2345", ids As New List(Of String), teachers As New List(Of String)
         Using closer As New DialogCloser(), frm As New frmCfgBasic()
             frm.Show()
+            Tab(frm, "Teacher")
             Assert.True(frm.btnLoginID.Visible)
             Drive(closer, Sub(f)
                               If TypeOf f Is frmCfgBasicTeacher Then
@@ -169,18 +179,22 @@ Public Class ConfigTests
                               DirectCast(f, frm1ShowDialogParent).btnOK.PerformClick()
                               If f.DialogResult <> DialogResult.OK Then f.DialogResult = DialogResult.Cancel
                           End Sub)
+            Tab(frm, "Point")
             Pick(frm.lvPoint, "지각")
             frm.btnPointModify.PerformClick()
             Assert.Equal("7", Pick(frm.lvPoint, "지각").SubItems(1).Text)
+            Tab(frm, "Discount")
             frm.btnDiscountAdd.PerformClick()
             frm.btnDiscountAdd.PerformClick()
             Assert.Contains("이미 등록된 프로그램명입니다.", closer.AllText)
             Assert.Equal("10%", Pick(frm.lvDiscount, program).SubItems(1).Text)
+            Tab(frm, "Card")
             frm.btnCreditCardAdd.PerformClick()
             frm.btnCreditCardAdd.PerformClick()
             Assert.Contains("이미 등록된 신용카드 이름입니다.", closer.AllText)
             Assert.Equal("2.5%", Pick(frm.lvCard, card).SubItems(1).Text)
             frm.btnCreditCardRemove.PerformClick()
+            Tab(frm, "Discount")
             Pick(frm.lvDiscount, program)
             frm.btnDiscountRemove.PerformClick()
             Assert.DoesNotContain(card, Names(frm.lvCard))
