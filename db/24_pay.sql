@@ -1,0 +1,375 @@
+-- 24_pay.sql: payments and receivables: taking a payment (frmMemberPay), subject pay days
+-- (frmMemberSubjectPay, frmMemberList's batch), modifying/deleting a payment (frmMemberPayModify,
+-- FUNC_MEMBER), cash receipts (frmCashReceiptAdd, FUNC_CASHTAX), the KSNET terminal's records
+-- (FUNC_KSNET, frmKsNetManager/Cancel/PrintAll) and the lists (frmMemberPayList,
+-- frmMemberPaydayList, frmUncollectStatus).
+
+-- '' or '0' from a combo's "all" entry means no filter
+CREATE OR REPLACE FUNCTION pay_filter(p varchar) RETURNS integer LANGUAGE sql IMMUTABLE AS $$
+  SELECT NULLIF(NULLIF(trim(COALESCE(p, '')), ''), '0')::integer $$;
+
+-- a member's unpaid total sets the member's status: 미납 while anything is owed, 정상 once paid
+CREATE OR REPLACE FUNCTION pay_member_status(p_member integer) RETURNS void LANGUAGE sql AS $$
+  UPDATE "Member" m SET "MemberStatus" = CASE WHEN u.owed > 0 THEN '미납' ELSE '정상' END
+  FROM (SELECT COALESCE(sum("UncollectMoney"), 0) AS owed FROM "Member_Subject"
+        WHERE "MemberIdx" = p_member AND NOT "DeleteTF") u
+  WHERE m."MemberIdx" = p_member AND (m."MemberStatus" IN ('정상', '미납', '미등록')) $$;
+
+---------------------------------------------------------------------------------------------
+-- Taking a payment (frmMemberPay)
+---------------------------------------------------------------------------------------------
+CREATE OR REPLACE FUNCTION "SP_UP_MEMBER_SUBJECT_SELECT_FOR_PAY"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT NULL)
+RETURNS TABLE("MemberSubjectIdx" integer, "Subject" varchar, "Price" integer, "UncollectMoney" integer, "PayDateTF" boolean,
+              "StartDate" timestamp, "EndDate" timestamp, "MonthlyDay" integer, "SubjectStatus" varchar, "StatusText" varchar, "ColorNumber" integer)
+LANGUAGE sql STABLE AS $$
+  SELECT ms."MemberSubjectIdx", COALESCE(s."Subject", '')::varchar, ms."Price", ms."UncollectMoney", ms."PayDateTF",
+         ms."StartDate", ms."EndDate", ms."MonthlyDay", ms."SubjectStatus", st."StatusText", st."ColorNumber"
+  FROM "Member_Subject" ms
+  LEFT JOIN "Company_Subject" s ON s."SubjectIdx" = ms."SubjectIdx"
+  JOIN "Member_Subject_Status" st ON st."SubjectStatus" = ms."SubjectStatus"
+  WHERE ms."CompanyKey" = $1 AND ms."MemberIdx" = $2 AND NOT ms."DeleteTF"
+  ORDER BY st."SortNum", ms."MemberSubjectIdx" $$;
+
+-- One checked class item. Paying the unpaid entry (UncollectMoneyTF) lowers what is owed; paying
+-- the next month moves the class to the new period and leaves what was not paid of its price owed.
+CREATE OR REPLACE FUNCTION "SP_UP_MEMBER_PAY_INSERT_TEST"("CompanyKey" varchar DEFAULT NULL, "PayIdx" integer DEFAULT 0,
+  "MemberIdx" integer DEFAULT NULL, "MemberSubjectIdx" integer DEFAULT 0, "PayTitle" varchar DEFAULT '', "EtcMemo" varchar DEFAULT '',
+  "PayDate" timestamp DEFAULT NULL, "StartDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL, "PayMoney" integer DEFAULT 0,
+  "PayDateTF" boolean DEFAULT false, "PaymentDiv" varchar DEFAULT '', "MonthlyDay" integer DEFAULT 0,
+  "UncollectMoneyTF" boolean DEFAULT false, "CashReceipt" boolean DEFAULT false, "CardName" varchar DEFAULT '')
+RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+DECLARE v_idx integer; v_key varchar := "CompanyKey"; v_member integer := "MemberIdx"; v_ms integer := "MemberSubjectIdx";
+        v_money integer := COALESCE("PayMoney", 0);
+BEGIN
+  IF v_money <= 0 THEN RETURN -1; END IF;
+  IF NOT EXISTS (SELECT 1 FROM "Member_Subject" x WHERE x."MemberSubjectIdx" = v_ms AND x."CompanyKey" = v_key
+                 AND x."MemberIdx" = v_member AND NOT x."DeleteTF") THEN RETURN -2; END IF;
+  INSERT INTO "Member_Pay" ("CompanyKey", "MemberIdx", "MemberSubjectIdx", "PayTitle", "EtcMemo", "PayDate", "StartDate", "EndDate",
+                            "PayMoney", "PaymentDiv", "PayDateTF", "MonthlyDay", "UncollectMoneyTF", "CashReceipt", "CardName")
+  VALUES (v_key, v_member, v_ms, COALESCE("PayTitle", ''), COALESCE("EtcMemo", ''), COALESCE("PayDate", now()), "StartDate", "EndDate",
+          v_money, COALESCE("PaymentDiv", ''), COALESCE("PayDateTF", false), COALESCE("MonthlyDay", 0), COALESCE("UncollectMoneyTF", false),
+          CASE WHEN "CashReceipt" THEN '1' ELSE '' END, COALESCE("CardName", ''))
+  RETURNING "Member_Pay"."PayIdx" INTO v_idx;
+  IF "UncollectMoneyTF" THEN
+    UPDATE "Member_Subject" x SET "UncollectMoney" = greatest(0, x."UncollectMoney" - v_money) WHERE x."MemberSubjectIdx" = v_ms;
+  ELSE
+    UPDATE "Member_Subject" x SET "EndDate" = COALESCE("EndDate", x."EndDate"), "PayDateTF" = COALESCE("PayDateTF", x."PayDateTF"),
+           "MonthlyDay" = COALESCE(NULLIF("MonthlyDay", 0), x."MonthlyDay"),
+           "UncollectMoney" = x."UncollectMoney" + greatest(0, x."Price" - v_money)
+    WHERE x."MemberSubjectIdx" = v_ms;
+  END IF;
+  PERFORM pay_member_status(v_member);
+  RETURN v_idx;
+END $$;
+
+-- other items (group C) and discounts (group D, negative amounts)
+CREATE OR REPLACE FUNCTION "SP_UP_MEMBER_PAY_ETC_INSERT"("CompanyKey" varchar DEFAULT NULL, "PayIdx" integer DEFAULT 0,
+  "PayDate" timestamp DEFAULT NULL, "PayMoney" integer DEFAULT 0, "MemberIdx" integer DEFAULT NULL, "PayTitle" varchar DEFAULT '',
+  "EtcMemo" varchar DEFAULT '', "ItemDiv" varchar DEFAULT 'C', "PaymentDiv" varchar DEFAULT '', "CashReceipt" boolean DEFAULT false,
+  "CardName" varchar DEFAULT '')
+RETURNS integer LANGUAGE sql AS $$
+  INSERT INTO "Member_Pay_Etc" ("CompanyKey", "MemberIdx", "PayTitle", "EtcMemo", "PayDate", "PayMoney", "ItemDiv", "PaymentDiv", "CashReceipt", "CardName")
+  VALUES ($1, $5, COALESCE($6, ''), COALESCE($7, ''), COALESCE($3, now()), COALESCE($4, 0), COALESCE($8, 'C'), COALESCE($9, ''),
+          CASE WHEN $10 THEN '1' ELSE '' END, COALESCE($11, ''))
+  RETURNING "PayIdx" $$;
+
+-- (the config helper's file holds these too; kept here for the payment tests until merged)
+CREATE OR REPLACE FUNCTION "SP_DISCOUNTPROGRAM_SELECT"("CompanyKey" varchar DEFAULT NULL, "UseOnlyTF" boolean DEFAULT false)
+RETURNS TABLE("Idx" integer, "ProgramName" varchar, "RateType" boolean, "DiscountRate" real, "ThousandCutTF" boolean, "UseTF" boolean)
+LANGUAGE sql STABLE AS $$
+  SELECT d."Idx", d."ProgramName", d."RateType" IN ('1', 't', 'true', 'True'), d."DiscountRate", d."ThousandCutTF", d."UseTF"
+  FROM "Company_DiscountProgram" d WHERE d."CompanyKey" = $1 AND NOT d."DeleteTF" AND (d."UseTF" OR NOT COALESCE($2, false))
+  ORDER BY d."Idx" $$;
+CREATE OR REPLACE FUNCTION "SP_DISCOUNTPROGRAM_INSERT_UPDATE"("Idx" integer DEFAULT 0, "CompanyKey" varchar DEFAULT NULL,
+  "ProgramName" varchar DEFAULT '', "RateType" boolean DEFAULT false, "DiscountRate" integer DEFAULT 0,
+  "ThousandCutTF" boolean DEFAULT false, "UseTF" boolean DEFAULT true)
+RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+DECLARE v_idx integer;
+BEGIN
+  IF EXISTS (SELECT 1 FROM "Company_DiscountProgram" d WHERE d."CompanyKey" = "CompanyKey" AND d."ProgramName" = "ProgramName"
+             AND d."Idx" <> COALESCE("Idx", 0) AND NOT d."DeleteTF") THEN RETURN 0; END IF;
+  IF COALESCE("Idx", 0) = 0 THEN
+    INSERT INTO "Company_DiscountProgram" ("CompanyKey", "ProgramName", "RateType", "DiscountRate", "ThousandCutTF", "UseTF")
+    VALUES ("CompanyKey", "ProgramName", CASE WHEN "RateType" THEN '1' ELSE '0' END, "DiscountRate", "ThousandCutTF", "UseTF")
+    RETURNING "Company_DiscountProgram"."Idx" INTO v_idx;
+  ELSE
+    UPDATE "Company_DiscountProgram" d SET "ProgramName" = "ProgramName", "RateType" = CASE WHEN "RateType" THEN '1' ELSE '0' END,
+           "DiscountRate" = "DiscountRate", "ThousandCutTF" = "ThousandCutTF", "UseTF" = "UseTF"
+    WHERE d."Idx" = "Idx" AND d."CompanyKey" = "CompanyKey" RETURNING d."Idx" INTO v_idx;
+  END IF;
+  RETURN COALESCE(v_idx, 0);
+END $$;
+
+---------------------------------------------------------------------------------------------
+-- A class's pay day (frmMemberSubjectPay; frmMemberList's batch sends @Memberidx/@MemberSubjectidx,
+-- @MonthModeTF and @AddMonth): returns the rows changed
+---------------------------------------------------------------------------------------------
+-- (the member helper's file holds this too; kept here for the payment tests until merged)
+CREATE OR REPLACE FUNCTION "SP_Member_Subject_SELECT"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT NULL,
+  "MemberSubjectIdx" integer DEFAULT 0)
+RETURNS TABLE("MemberSubjectIdx" integer, "MemberIdx" integer, "SubjectIdx" integer, "Subject" varchar, "Price" integer,
+              "StartDate" timestamp, "EndDate" timestamp, "PayDateTF" boolean, "MonthlyDay" integer, "SubjectStatus" varchar,
+              "UncollectMoney" integer, "EtcMemo" varchar, "ClassRoomIdx" integer, "TeacherIdx" integer)
+LANGUAGE sql STABLE AS $$
+  SELECT ms."MemberSubjectIdx", ms."MemberIdx", ms."SubjectIdx", COALESCE(s."Subject", '')::varchar, ms."Price", ms."StartDate", ms."EndDate",
+         ms."PayDateTF", ms."MonthlyDay", ms."SubjectStatus", ms."UncollectMoney", ms."EtcMemo", ms."ClassRoomIdx", ms."TeacherIdx"
+  FROM "Member_Subject" ms LEFT JOIN "Company_Subject" s ON s."SubjectIdx" = ms."SubjectIdx"
+  WHERE ms."CompanyKey" = $1 AND ms."MemberIdx" = $2 AND (COALESCE($3, 0) = 0 OR ms."MemberSubjectIdx" = $3) AND NOT ms."DeleteTF" $$;
+
+CREATE OR REPLACE FUNCTION "SP_Member_Subject_UPDATE_FOR_Pay"("CompanyKey" varchar DEFAULT NULL,
+  "MemberIdx" integer DEFAULT NULL, "MemberSubjectIdx" integer DEFAULT NULL, "Memberidx" integer DEFAULT NULL, "MemberSubjectidx" integer DEFAULT NULL,
+  "EndDate" timestamp DEFAULT NULL, "PayDateTF" boolean DEFAULT false, "MonthlyDay" integer DEFAULT 0,
+  "MonthModeTF" boolean DEFAULT false, "AddMonth" integer DEFAULT 0)
+RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+DECLARE n integer;
+BEGIN
+  UPDATE "Member_Subject" x
+  SET "EndDate" = CASE WHEN "MonthModeTF" THEN x."EndDate" + make_interval(months => COALESCE("AddMonth", 0)) ELSE COALESCE("EndDate", x."EndDate") END,
+      "PayDateTF" = COALESCE("PayDateTF", x."PayDateTF"), "MonthlyDay" = COALESCE(NULLIF("MonthlyDay", 0), x."MonthlyDay")
+  WHERE x."CompanyKey" = "CompanyKey" AND x."MemberIdx" = COALESCE("MemberIdx", "Memberidx")
+    AND x."MemberSubjectIdx" = COALESCE("MemberSubjectIdx", "MemberSubjectidx") AND NOT x."DeleteTF";
+  GET DIAGNOSTICS n = ROW_COUNT;
+  RETURN n;
+END $$;
+
+---------------------------------------------------------------------------------------------
+-- Modify / delete a payment (frmMemberPayModify; FUNC_MEMBER). ItemDiv "A" is a class payment
+-- (Member_Pay), "C"/"D" another item or a discount (Member_Pay_Etc).
+---------------------------------------------------------------------------------------------
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_SELECT"("CompanyKey" varchar DEFAULT NULL, "PayIdx" integer DEFAULT NULL, "ItemDiv" varchar DEFAULT 'A')
+RETURNS TABLE("PayIdx" integer, "MemberIdx" integer, "ItemDiv" varchar, "PayTitle" varchar, "PayDate" timestamp, "PayMoney" integer,
+              "PaymentDiv" varchar, "EtcMemo" varchar)
+LANGUAGE sql STABLE AS $$
+  SELECT p."PayIdx", p."MemberIdx", 'A'::varchar, p."PayTitle", p."PayDate", p."PayMoney", p."PaymentDiv", p."EtcMemo"
+  FROM "Member_Pay" p WHERE $3 = 'A' AND p."CompanyKey" = $1 AND p."PayIdx" = $2 AND NOT p."DeleteTF"
+  UNION ALL
+  SELECT e."PayIdx", e."MemberIdx", e."ItemDiv", e."PayTitle", e."PayDate", e."PayMoney", e."PaymentDiv", e."EtcMemo"
+  FROM "Member_Pay_Etc" e WHERE $3 <> 'A' AND e."CompanyKey" = $1 AND e."PayIdx" = $2 AND NOT e."DeleteTF" $$;
+
+-- a class payment's new amount changes what is owed on its class by the difference
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_UPDATE"("CompanyKey" varchar DEFAULT NULL, "PayIdx" integer DEFAULT NULL, "ItemDiv" varchar DEFAULT 'A',
+  "PayTitle" varchar DEFAULT '', "PayDate" timestamp DEFAULT NULL, "PayMoney" integer DEFAULT 0, "PaymentDiv" varchar DEFAULT '',
+  "EtcMemo" varchar DEFAULT '')
+RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+DECLARE o record; n integer := 0;
+BEGIN
+  IF "ItemDiv" = 'A' THEN
+    SELECT p.* INTO o FROM "Member_Pay" p WHERE p."CompanyKey" = "CompanyKey" AND p."PayIdx" = "PayIdx" AND NOT p."DeleteTF";
+    IF NOT FOUND THEN RETURN 0; END IF;
+    UPDATE "Member_Pay" p SET "PayTitle" = "PayTitle", "PayDate" = COALESCE("PayDate", p."PayDate"), "PayMoney" = "PayMoney",
+           "PaymentDiv" = "PaymentDiv", "EtcMemo" = COALESCE("EtcMemo", '') WHERE p."PayIdx" = "PayIdx";
+    GET DIAGNOSTICS n = ROW_COUNT;
+    UPDATE "Member_Subject" x SET "UncollectMoney" = greatest(0, x."UncollectMoney" + o."PayMoney" - "PayMoney")
+    WHERE x."MemberSubjectIdx" = o."MemberSubjectIdx";
+    PERFORM pay_member_status(o."MemberIdx");
+  ELSE
+    UPDATE "Member_Pay_Etc" e SET "PayTitle" = "PayTitle", "PayDate" = COALESCE("PayDate", e."PayDate"), "PayMoney" = "PayMoney",
+           "PaymentDiv" = "PaymentDiv", "EtcMemo" = COALESCE("EtcMemo", '')
+    WHERE e."CompanyKey" = "CompanyKey" AND e."PayIdx" = "PayIdx" AND NOT e."DeleteTF";
+    GET DIAGNOSTICS n = ROW_COUNT;
+  END IF;
+  RETURN n;
+END $$;
+
+-- deleting a class payment owes its amount again
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_DELETE"("CompanyKey" varchar DEFAULT NULL, "PayIdx" integer DEFAULT NULL)
+RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+DECLARE o record;
+BEGIN
+  UPDATE "Member_Pay" p SET "DeleteTF" = true WHERE p."CompanyKey" = "CompanyKey" AND p."PayIdx" = "PayIdx" AND NOT p."DeleteTF"
+  RETURNING p.* INTO o;
+  IF NOT FOUND THEN RETURN 0; END IF;
+  UPDATE "Member_Subject" x SET "UncollectMoney" = x."UncollectMoney" + o."PayMoney" WHERE x."MemberSubjectIdx" = o."MemberSubjectIdx";
+  PERFORM pay_member_status(o."MemberIdx");
+  RETURN 1;
+END $$;
+
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_Etc_DELETE"("CompanyKey" varchar DEFAULT NULL, "PayIdx" integer DEFAULT NULL)
+RETURNS integer LANGUAGE sql AS $$
+  WITH d AS (UPDATE "Member_Pay_Etc" e SET "DeleteTF" = true WHERE e."CompanyKey" = $1 AND e."PayIdx" = $2 AND NOT e."DeleteTF" RETURNING 1)
+  SELECT count(*)::integer FROM d $$;
+
+---------------------------------------------------------------------------------------------
+-- Cash receipts (frmCashReceiptAdd, FUNC_CASHTAX)
+---------------------------------------------------------------------------------------------
+-- the numbers a receipt can be issued to: Div I = resident number, P = phone; Tag names whose
+CREATE OR REPLACE FUNCTION "SP_MEMBER_CASHRECEIPT_INFO_SELECT"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT NULL)
+RETURNS TABLE("Div" varchar, "Tag" varchar, "IDNumber" varchar)
+LANGUAGE sql STABLE AS $$
+  SELECT v.d::varchar, v.t::varchar, v.n::varchar FROM "Member" m,
+    LATERAL (VALUES ('I', '학생', replace(m."Jumin", '-', ''), 1), ('P', '학생', m."MobileC", 2),
+                    ('P', '학부모', m."MobileP", 3), ('P', '집', m."Tel", 4)) v(d, t, n, o)
+  WHERE m."CompanyKey" = $1 AND m."MemberIdx" = $2 AND v.n <> '' ORDER BY v.o $$;
+
+CREATE OR REPLACE FUNCTION "SP_MEMBER_CASHTAX_INSERT"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT NULL,
+  "WorkID" varchar DEFAULT '', "Identity" varchar DEFAULT '', "Price" integer DEFAULT 0, "AccountDate" varchar DEFAULT '',
+  "AccountTime" varchar DEFAULT '', "OriginalNum" varchar DEFAULT '', "OriginalDate" varchar DEFAULT '')
+RETURNS integer LANGUAGE sql AS $$
+  INSERT INTO "Member_CashTax" ("CompanyKey", "MemberIdx", "WorkID", "Identity", "Price", "AccountDate", "AccountTime", "OriginalNum", "OriginalDate")
+  VALUES ($1, $2, COALESCE($3, ''), $4, COALESCE($5, 0), COALESCE($6, ''), COALESCE($7, ''), COALESCE($8, ''), COALESCE($9, ''))
+  RETURNING "CashTaxIdx" $$;
+
+---------------------------------------------------------------------------------------------
+-- KSNET terminal transactions (FUNC_KSNET): a row is made before each request (its Idx goes to
+-- the terminal as the serial), completed with the approval, or removed when refused.
+---------------------------------------------------------------------------------------------
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_KSNET_INSERT"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT 0,
+  "TranIdx" varchar DEFAULT '', "CreditCardNum" varchar DEFAULT '', "TranDiv" varchar DEFAULT '', "MonthInstall" integer DEFAULT 0,
+  "Price" integer DEFAULT 0, "ResultCode" varchar DEFAULT '', "ErrorCode" varchar DEFAULT '', "CardCompanyCode" varchar DEFAULT '',
+  "CardCompanyName" varchar DEFAULT '', "BuyCompanyCode" varchar DEFAULT '', "BuyCompanyName" varchar DEFAULT '')
+RETURNS integer LANGUAGE sql AS $$
+  INSERT INTO "Member_Pay_KSNET" ("CompanyKey", "MemberIdx", "TranIdx", "CreditCardNum", "TranDiv", "MonthInstall", "Price", "ResultCode",
+                                  "ErrorCode", "CardCompanyCode", "CardCompanyName", "BuyCompanyCode", "BuyCompanyName")
+  VALUES ($1, COALESCE($2, 0), COALESCE($3, ''), COALESCE($4, ''), COALESCE($5, ''), COALESCE($6, 0)::varchar, COALESCE($7, 0),
+          COALESCE($8, ''), COALESCE($9, ''), COALESCE($10, ''), COALESCE($11, ''), COALESCE($12, ''), COALESCE($13, ''))
+  RETURNING "Idx" $$;
+
+CREATE OR REPLACE FUNCTION "SP_Member_PAY_KSNET_UPDATE"("Idx" varchar DEFAULT NULL, "CompanyKey" varchar DEFAULT NULL,
+  "TranIdx" varchar DEFAULT '', "CreditCardNum" varchar DEFAULT '', "ResultCode" varchar DEFAULT '', "ErrorCode" varchar DEFAULT '',
+  "CardCompanyCode" varchar DEFAULT '', "CardCompanyName" varchar DEFAULT '', "BuyCompanyCode" varchar DEFAULT '', "BuyCompanyName" varchar DEFAULT '')
+RETURNS integer LANGUAGE sql AS $$
+  WITH u AS (UPDATE "Member_Pay_KSNET" k SET "TranIdx" = COALESCE($3, ''), "CreditCardNum" = COALESCE($4, ''), "ResultCode" = COALESCE($5, ''),
+             "ErrorCode" = COALESCE($6, ''), "CardCompanyCode" = COALESCE($7, ''), "CardCompanyName" = COALESCE($8, ''),
+             "BuyCompanyCode" = COALESCE($9, ''), "BuyCompanyName" = COALESCE($10, '')
+             WHERE k."Idx" = pay_filter($1) AND k."CompanyKey" = $2 AND NOT k."DeleteTF" RETURNING 1)
+  SELECT count(*)::integer FROM u $$;
+
+CREATE OR REPLACE FUNCTION "SP_Member_PAY_KSNET_DELETE"("Idx" varchar DEFAULT NULL, "CompanyKey" varchar DEFAULT NULL)
+RETURNS integer LANGUAGE sql AS $$
+  WITH d AS (UPDATE "Member_Pay_KSNET" k SET "DeleteTF" = true WHERE k."Idx" = pay_filter($1) AND k."CompanyKey" = $2 AND NOT k."DeleteTF" RETURNING 1)
+  SELECT count(*)::integer FROM d $$;
+
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_KSNET_ERROR_INSERT"("CompanyKey" varchar DEFAULT NULL, "ReqText" text DEFAULT '', "ResText" text DEFAULT '')
+RETURNS integer LANGUAGE sql AS $$
+  INSERT INTO "Member_Pay_KSNET_Error" ("CompanyKey", "ReqText", "ResText") VALUES (COALESCE($1, ''), COALESCE($2, ''), COALESCE($3, '')) RETURNING "Idx" $$;
+
+-- approved transactions: one by @Idx (cancel, receipts) or a period by kind (the manager's
+-- NA/NC/bq/bs are the terminal's a1/b1/c1/d1)
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_KSNET_SELECT"("Idx" integer DEFAULT NULL, "CompanyKey" varchar DEFAULT NULL,
+  "TranDiv" varchar DEFAULT '', "StartDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL)
+RETURNS TABLE("Idx" integer, "MemberIdx" integer, "SchoolId" varchar, "MemberName" varchar, "MemberStatus" varchar, "TranIdx" varchar,
+              "TranDiv" varchar, "CreditCardNum" varchar, "MonthInstall" integer, "Price" integer, "ResultCode" varchar,
+              "CardCompanyCode" varchar, "CardCompanyName" varchar, "BuyCompanyCode" varchar, "BuyCompanyName" varchar, "RegDate" timestamp)
+LANGUAGE sql STABLE AS $$
+  SELECT k."Idx", k."MemberIdx", COALESCE(m."SchoolID", ''), COALESCE(m."MemberName", ''), COALESCE(m."MemberStatus", ''), k."TranIdx",
+         k."TranDiv", k."CreditCardNum", COALESCE(NULLIF(k."MonthInstall", ''), '0')::integer, k."Price", k."ResultCode",
+         k."CardCompanyCode", k."CardCompanyName", k."BuyCompanyCode", k."BuyCompanyName", k."RegDate"
+  FROM "Member_Pay_KSNET" k LEFT JOIN "Member" m ON m."MemberIdx" = k."MemberIdx"
+  WHERE k."CompanyKey" = $2 AND NOT k."DeleteTF" AND k."ResultCode" <> ''
+    AND (CASE WHEN COALESCE($1, 0) <> 0 THEN k."Idx" = $1
+         ELSE (COALESCE($3, '') = '' OR lower(k."TranDiv") = CASE $3 WHEN 'NA' THEN 'a1' WHEN 'NC' THEN 'b1' WHEN 'bq' THEN 'c1' WHEN 'bs' THEN 'd1' ELSE lower($3) END)
+              AND ($4 IS NULL OR k."RegDate" >= $4) AND ($5 IS NULL OR k."RegDate" <= $5) END)
+  ORDER BY k."RegDate" DESC, k."Idx" DESC $$;
+
+---------------------------------------------------------------------------------------------
+-- Lists
+---------------------------------------------------------------------------------------------
+-- payments of a period: class payments (ItemDiv A) and other items/discounts (C/D)
+CREATE OR REPLACE FUNCTION "SP_Member_Pay_SELECT_FOR_PayList_Total"("CompanyKey" varchar DEFAULT NULL, "StartDate" timestamp DEFAULT NULL,
+  "EndDate" timestamp DEFAULT NULL, "SubjectIdx" varchar DEFAULT '', "Keyword" varchar DEFAULT '')
+RETURNS TABLE("PayIdx" integer, "ItemDiv" varchar, "PayDate" timestamp, "MemberIdx" integer, "SchoolID" varchar, "MemberName" varchar,
+              "NickName" varchar, "MobileC" varchar, "MobileP" varchar, "PayTitle" varchar, "StartDate" timestamp, "EndDate" timestamp,
+              "PayMoney" integer, "PaymentDivText" varchar, "EtcMemo" varchar)
+LANGUAGE sql STABLE AS $$
+  SELECT x.pi, x.idv::varchar, x.pd, m."MemberIdx", m."SchoolID", m."MemberName", m."NickName", m."MobileC", m."MobileP", x.pt,
+         x.sd, x.ed, x.pm, COALESCE(d."PaymentDivText", '')::varchar, x.em
+  FROM (SELECT p."PayIdx", 'A', p."PayDate", p."MemberIdx", p."PayTitle", COALESCE(p."StartDate", '1900-01-01'), COALESCE(p."EndDate", '1900-01-01'),
+               p."PayMoney", p."PaymentDiv", p."EtcMemo", ms."SubjectIdx"
+        FROM "Member_Pay" p LEFT JOIN "Member_Subject" ms ON ms."MemberSubjectIdx" = p."MemberSubjectIdx"
+        WHERE p."CompanyKey" = $1 AND NOT p."DeleteTF"
+        UNION ALL
+        SELECT e."PayIdx", e."ItemDiv", e."PayDate", e."MemberIdx", e."PayTitle", '1900-01-01', '1900-01-01', e."PayMoney", e."PaymentDiv", e."EtcMemo", NULL
+        FROM "Member_Pay_Etc" e WHERE e."CompanyKey" = $1 AND NOT e."DeleteTF") x(pi, idv, pd, mi, pt, sd, ed, pm, pdv, em, si)
+  JOIN "Member" m ON m."MemberIdx" = x.mi
+  LEFT JOIN "Member_Pay_Div" d ON d."PaymentDiv" = x.pdv
+  WHERE ($2 IS NULL OR x.pd >= $2) AND ($3 IS NULL OR x.pd <= $3)
+    AND (pay_filter($4) IS NULL OR x.si = pay_filter($4))
+    AND (COALESCE($5, '') = '' OR m."MemberName" LIKE '%' || $5 || '%' OR m."SchoolID" LIKE '%' || $5 || '%' OR x.pt LIKE '%' || $5 || '%')
+  ORDER BY x.pd DESC, x.pi DESC $$;
+
+-- classes by pay day: the fixed day of the month (PayDateTF false) or the end date's day
+CREATE OR REPLACE FUNCTION "SP_Member_SELECT_FOR_MemberPaydayList_List"("CompanyKey" varchar DEFAULT NULL, "MemberStatus" varchar DEFAULT '',
+  "SubjectStatus" varchar DEFAULT '', "SubjectIdx" varchar DEFAULT '', "TeacherIdx" varchar DEFAULT '', "ClassRoomIdx" varchar DEFAULT '',
+  "MemberGradeIdx" varchar DEFAULT '', "PayDay" varchar DEFAULT '', "Keyword" varchar DEFAULT '')
+RETURNS TABLE("MemberIdx" integer, "MemberSubjectIdx" integer, "SchoolID" varchar, "MemberName" varchar, "NickName" varchar,
+              "MobileC" varchar, "MobileP" varchar, "MemberStatus" varchar, "ColorNumber" integer, "Subject" varchar,
+              "SubjectStatusText" varchar, "SubjectColor" integer, "PayDateTF" boolean, "EndDate" timestamp, "MonthlyDay" integer,
+              "Price" integer, "UncollectMoney" integer, "MotherName" varchar, "FatherName" varchar, "Teacher" varchar, "ClassRoom" varchar)
+LANGUAGE sql STABLE AS $$
+  SELECT m."MemberIdx", ms."MemberSubjectIdx", m."SchoolID", m."MemberName", m."NickName", m."MobileC", m."MobileP", m."MemberStatus",
+         COALESCE(st."ColorNumber", -16777216), COALESCE(s."Subject", '')::varchar, ss."StatusText", ss."ColorNumber",
+         ms."PayDateTF", ms."EndDate", ms."MonthlyDay", ms."Price", ms."UncollectMoney", m."MotherName", m."FatherName",
+         COALESCE(t."Teacher", '')::varchar, COALESCE(c."ClassRoom", '')::varchar
+  FROM "Member_Subject" ms JOIN "Member" m ON m."MemberIdx" = ms."MemberIdx"
+  JOIN "Member_Subject_Status" ss ON ss."SubjectStatus" = ms."SubjectStatus"
+  LEFT JOIN "Member_Status" st ON st."MemberStatus" = m."MemberStatus"
+  LEFT JOIN "Company_Subject" s ON s."SubjectIdx" = ms."SubjectIdx"
+  LEFT JOIN "Company_Teacher" t ON t."TeacherIdx" = ms."TeacherIdx"
+  LEFT JOIN "Company_ClassRoom" c ON c."ClassRoomIdx" = ms."ClassRoomIdx"
+  WHERE ms."CompanyKey" = $1 AND NOT ms."DeleteTF" AND NOT m."DeleteTF"
+    AND (COALESCE($2, '') = '' OR m."MemberStatus" = $2) AND (COALESCE($3, '') IN ('', '0') OR ms."SubjectStatus" = $3)
+    AND (pay_filter($4) IS NULL OR ms."SubjectIdx" = pay_filter($4)) AND (pay_filter($5) IS NULL OR ms."TeacherIdx" = pay_filter($5))
+    AND (pay_filter($6) IS NULL OR ms."ClassRoomIdx" = pay_filter($6)) AND (pay_filter($7) IS NULL OR m."GradeIdx" = pay_filter($7))
+    AND (pay_filter($8) IS NULL OR CASE WHEN ms."PayDateTF" THEN extract(day FROM ms."EndDate")::integer ELSE ms."MonthlyDay" END = pay_filter($8))
+    AND (COALESCE($9, '') = '' OR m."MemberName" LIKE '%' || $9 || '%' OR m."SchoolID" LIKE '%' || $9 || '%')
+  ORDER BY m."MemberName", ms."MemberSubjectIdx" $$;
+
+-- what members owe, one row per class with an unpaid amount (the date range is the screen's
+-- 미납 검색 tab, which this screen does not use: it is taken and not applied)
+CREATE OR REPLACE FUNCTION "SP_UP_MEMBER_UNCOLLECT_SELECT_LIST"("CompanyKey" varchar DEFAULT NULL, "MemberStatus" varchar DEFAULT '',
+  "Teacheridx" varchar DEFAULT '', "ClassRoomIdx" varchar DEFAULT '', "GradeIdx" varchar DEFAULT '', "Keyword" varchar DEFAULT '',
+  "StartDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL)
+RETURNS TABLE("MemberIdx" integer, "MemberSubjectIdx" integer, "SchoolID" varchar, "MemberName" varchar, "NickName" varchar,
+              "MobileC" varchar, "MobileP" varchar, "GradeName" varchar, "MemberStatus" varchar, "Subject" varchar, "UnCollectMoney" integer,
+              "Teacher" varchar, "ClassRoom" varchar, "PayDateTF" boolean, "EndDate" timestamp, "MonthlyDay" integer)
+LANGUAGE sql STABLE AS $$
+  SELECT m."MemberIdx", ms."MemberSubjectIdx", m."SchoolID", m."MemberName", m."NickName", m."MobileC", m."MobileP",
+         COALESCE(g."GradeName", '')::varchar, m."MemberStatus", COALESCE(s."Subject", '')::varchar, ms."UncollectMoney",
+         COALESCE(t."Teacher", '')::varchar, COALESCE(c."ClassRoom", '')::varchar, ms."PayDateTF", ms."EndDate", ms."MonthlyDay"
+  FROM "Member_Subject" ms JOIN "Member" m ON m."MemberIdx" = ms."MemberIdx"
+  LEFT JOIN "Company_MemberGrade" g ON g."GradeIdx" = m."GradeIdx"
+  LEFT JOIN "Company_Subject" s ON s."SubjectIdx" = ms."SubjectIdx"
+  LEFT JOIN "Company_Teacher" t ON t."TeacherIdx" = ms."TeacherIdx"
+  LEFT JOIN "Company_ClassRoom" c ON c."ClassRoomIdx" = ms."ClassRoomIdx"
+  WHERE ms."CompanyKey" = $1 AND ms."UncollectMoney" > 0 AND NOT ms."DeleteTF" AND NOT m."DeleteTF"
+    AND (COALESCE($2, '') IN ('', '0') OR m."MemberStatus" = $2)
+    AND (pay_filter($3) IS NULL OR ms."TeacherIdx" = pay_filter($3)) AND (pay_filter($4) IS NULL OR ms."ClassRoomIdx" = pay_filter($4))
+    AND (pay_filter($5) IS NULL OR m."GradeIdx" = pay_filter($5))
+    AND (COALESCE($6, '') = '' OR m."MemberName" LIKE '%' || $6 || '%' OR m."SchoolID" LIKE '%' || $6 || '%')
+  ORDER BY m."MemberName", ms."MemberSubjectIdx" $$;
+
+---------------------------------------------------------------------------------------------
+-- Members and classes for the payment tests (the member helper's file holds the real ones;
+-- these follow frmMemberReg's and FUNC_MEMBER.fnMember_SubjectReg's calls until merged)
+---------------------------------------------------------------------------------------------
+CREATE OR REPLACE FUNCTION "SP_Member_INSERT"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT 0, "MemberName" varchar DEFAULT '',
+  "SmsDenyTF" boolean DEFAULT false, "Tel" varchar DEFAULT '', "MobileC" varchar DEFAULT '', "MobileP" varchar DEFAULT '',
+  "MobileMemoP" varchar DEFAULT '', "SchoolID" varchar DEFAULT '', "GradeIdx" varchar DEFAULT '', "NickName" varchar DEFAULT '',
+  "MotherName" varchar DEFAULT '', "FatherName" varchar DEFAULT '', "Jumin" varchar DEFAULT '', "ManTF" boolean DEFAULT true,
+  "SchoolName" varchar DEFAULT '', "BrithYear" integer DEFAULT 0, "BirthDay" varchar DEFAULT '', "BrithSunTF" boolean DEFAULT true,
+  "SchoolDiv" varchar DEFAULT 'A', "SchoolGrade" integer DEFAULT 0, "SchoolClass" integer DEFAULT 0, "SchoolNumber" varchar DEFAULT '',
+  "RfCardNumber" varchar DEFAULT '', "RfCardNumberReal" varchar DEFAULT '', "Email" varchar DEFAULT '', "Zip" varchar DEFAULT '',
+  "Address1" varchar DEFAULT '', "Address2" varchar DEFAULT '', "EtcMemo" varchar DEFAULT '')
+RETURNS integer LANGUAGE sql AS $$
+  INSERT INTO "Member" ("CompanyKey", "MemberName", "SmsDenyTF", "Tel", "MobileC", "MobileP", "MobileMemoP", "SchoolID", "GradeIdx",
+                        "NickName", "MotherName", "FatherName", "Jumin", "ManTF", "SchoolName", "EtcMemo")
+  VALUES ($1, $3, COALESCE($4, false), COALESCE($5, ''), COALESCE($6, ''), COALESCE($7, ''), COALESCE($8, ''), COALESCE($9, ''),
+          COALESCE(pay_filter($10), 0), COALESCE($11, ''), COALESCE($12, ''), COALESCE($13, ''), COALESCE($14, ''), COALESCE($15, true),
+          COALESCE($16, ''), COALESCE($30, ''))
+  RETURNING "MemberIdx" $$;
+
+CREATE OR REPLACE FUNCTION "SP_Member_Subject_INSERT2"("CompanyKey" varchar DEFAULT NULL, "Memberidx" integer DEFAULT NULL,
+  "MemberSubjectidx" integer DEFAULT 0, "Price" integer DEFAULT 0, "StartDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL,
+  "EtcMemo" varchar DEFAULT '', "SubjectStatus" varchar DEFAULT 'A', "ClassRoomidx" integer DEFAULT NULL, "Teacheridx" integer DEFAULT NULL,
+  "Subjectidx" integer DEFAULT 0)
+RETURNS integer LANGUAGE sql AS $$
+  INSERT INTO "Member_Subject" ("CompanyKey", "MemberIdx", "SubjectIdx", "ClassRoomIdx", "TeacherIdx", "Price", "StartDate", "EndDate",
+                                "EtcMemo", "SubjectStatus", "MonthlyDay")
+  VALUES ($1, $2, COALESCE($11, 0), COALESCE($9, 0), COALESCE($10, 0), COALESCE($4, 0), COALESCE($5, now()), COALESCE($6, now()),
+          COALESCE($7, ''), COALESCE($8, 'A'), extract(day FROM COALESCE($6, now()))::integer)
+  RETURNING "MemberSubjectIdx" $$;
