@@ -587,18 +587,62 @@ Module FUNC_KSNET
     End Sub
     ' Window messages and progress codes of the KSNET terminal's DLL (its native stand-in in
     ' stubs/native uses the same values).
-    Public Const WM_KSNET_SYSTEM_ATTACH As Integer = &H400 + 100
-    Public Const WM_KSNET_CAT_ATTACH As Integer = &H400 + 101
-    Public Const FN_WORKING_CANCEL As Integer = 1, FN_IC_CONFIRM As Integer = 2, FN_IC_PICKUP As Integer = 3, FN_WAIT_CARD As Integer = 4
-    Public Const FN_CARD_READ As Integer = 5, FN_INPUT_HALBU As Integer = 6, FN_SELECT_HALBU As Integer = 7, FN_SELECT_COMPLETE As Integer = 8
-    Public Const FN_INPUT_PASSWORD As Integer = 9, FN_INPUT_BIRTH As Integer = 10, FN_WAIT_SIGN As Integer = 11, FN_GETSIGN_CONTINUE As Integer = 12
-    Public Const FN_WORKING_FALLBACK As Integer = 13, FN_UI_WAIT As Integer = 14, FN_WAIT_ANOTHERKEY As Integer = 15, FN_UI_COMPLETE As Integer = 16
-    Public Const RF_NO_KEY As Integer = 21, RF_ANOTHER_SERVER As Integer = 22, RF_TIMEOUT As Integer = 23, RF_OTHER_FAIL As Integer = 24, RF_REQUESTCODE_COMPLETE As Integer = 25
+    Public Const WM_KSNET_SYSTEM_ATTACH As Integer = &H400 + 200
+    Public Const WM_KSNET_CAT_ATTACH As Integer = &H400 + 201
+    Public Const FN_WORKING_CANCEL As Integer = &H10, FN_IC_CONFIRM As Integer = &H6, FN_IC_PICKUP As Integer = &H15, FN_WAIT_CARD As Integer = &H31
+    Public Const FN_CARD_READ As Integer = &H33, FN_INPUT_HALBU As Integer = &H40, FN_SELECT_HALBU As Integer = &H41, FN_SELECT_COMPLETE As Integer = &H42
+    Public Const FN_INPUT_PASSWORD As Integer = &H43, FN_INPUT_BIRTH As Integer = &H44, FN_WAIT_SIGN As Integer = 57, FN_GETSIGN_CONTINUE As Integer = 58
+    Public Const FN_WORKING_FALLBACK As Integer = 88, FN_UI_WAIT As Integer = &H3B, FN_WAIT_ANOTHERKEY As Integer = &H3C, FN_UI_COMPLETE As Integer = &H3D
+    Public Const RF_NO_KEY As Integer = 89, RF_ANOTHER_SERVER As Integer = 121, RF_TIMEOUT As Integer = 73, RF_OTHER_FAIL As Integer = 105, RF_REQUESTCODE_COMPLETE As Integer = &H32
     Public Const TX_COMM_ERR As Byte = 251, TX_TIME_IN As Byte = 252, TX_TIME_OUT As Byte = 253, TX_ESC As Byte = 254
 
-    ''' <summary>단말기 응답전문을 kdData에 옮기고 승인여부를 반환한다.</summary>
+    ''' <summary>
+    ''' 단말기 응답전문을 kdData에 옮기고 승인여부를 반환한다. 전문(STX부터): 길이(4) 거래구분(2)
+    ''' 승인여부(1, O/X) 일련번호(4) 응답코드(4) 승인번호(12) 승인일시(12, yyMMddHHmmss) 발급사(2)
+    ''' 매입사(2) 카드번호(16) 할부(2) 금액(9) ETX. 승인이면 거래내역을 갱신하고, 거절이면 응답코드의
+    ''' 설명을 보여주고 기록한 뒤 임시 거래내역을 지운다.
+    ''' </summary>
     Public Function KsNet_Payment_Result(ByVal strData As String, ByRef kdData As KsData) As Boolean
-        Return False
+        Dim rData As KsrData
+        Try
+            If strData.Length < 71 Then
+                kdData.ErrorCode = "9999"
+                kdData.ErrorMessage = fnGetKsNetErrorResponse(kdData.ErrorCode)
+                MsgBox("단말기 응답을 읽을 수 없습니다." & vbCrLf & kdData.ErrorMessage, MsgBoxStyle.Exclamation)
+                Return False
+            End If
+            With kdData
+                .TranData = strData
+                .Length = strData.Length
+                .TranIdx = strData.Substring(8, 4)
+                .Status = (strData.Substring(7, 1) = "O")
+                .ErrorCode = strData.Substring(12, 4)
+                If .Status Then
+                    .ResultCode = strData.Substring(16, 12).Trim
+                    .RegDate = Date.ParseExact(strData.Substring(28, 12), "yyMMddHHmmss", Nothing)
+                    .CardCompanyCode = strData.Substring(40, 2).Trim
+                    .BuyCompanyCode = strData.Substring(42, 2).Trim
+                    .CreditCardNumber = strData.Substring(44, 16).Trim
+                    .MonthInstall = CInt(strData.Substring(60, 2)).ToString
+                    If .CardCompanyCode.Length > 0 Then .CardCompanyName = fnGetKsNetCardCompany(.CardCompanyCode)
+                    If .BuyCompanyCode.Length > 0 Then .BuyCompanyName = fnGetKsNetCardCompany(.BuyCompanyCode)
+                    .CardDbName = .CardCompanyName
+                    .BuyDbName = .BuyCompanyName
+                    sbKsNetUpdate(kdData)
+                Else
+                    .ErrorMessage = fnGetKsNetErrorResponse(.ErrorCode)
+                    rData.ReqText = .TranIdx
+                    rData.ResText = strData
+                    fnSetKsNetErrorText(rData)
+                    sbKsNetDelete(kdData)
+                    MsgBox("승인이 거절되었습니다." & vbCrLf & "[" & .ErrorCode & "] " & .ErrorMessage, MsgBoxStyle.Exclamation)
+                End If
+            End With
+            Return kdData.Status
+        Catch ex As Exception
+            Call FUNC_REPORT.fnErrorReport("FUNC_KSNET:KsNet_Payment_Result", ex)
+            Return False
+        End Try
     End Function
 
 End Module

@@ -204,7 +204,7 @@ Public Class frmMemberPay
                     ' A cash receipt is issued only when an identity number was captured. If
                     ' issuing fails, a message is shown but the payment stays saved and the method
                     ' still returns True.
-                    If crData.IdentityNumber.Length > 0 Then
+                    If Len(crData.IdentityNumber) > 0 Then
                         crData.MemberIdx = intMemberIdx
                         crData.Price = txtTotal.MoneyValue
                         If Not FUNC_CASHTAX.fnPublishCashTax(crData) Then

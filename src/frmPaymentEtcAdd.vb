@@ -32,6 +32,11 @@ Public Class frmPaymentEtcAdd
             txtEtcName.Focus()
             Return
         End If
+        If txtPrice.MoneyValue.Length = 0 Then
+            MsgBox("금액을 입력하여 주세요.", MsgBoxStyle.Exclamation)
+            txtPrice.Focus()
+            Return
+        End If
 
         ' When shown modally, setting DialogResult closes the form so the caller can read back
         ' values.

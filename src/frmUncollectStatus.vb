@@ -208,6 +208,9 @@ Public Class frmUncollectStatus
         End If
 
         Try
+            Dim frmMemo As New frmUncollectMemoModify
+            frmMemo.MemberNamePanel.SetMemberCode = strMemberCode
+            If frmMemo.ShowDialog() = Windows.Forms.DialogResult.OK Then UpdateList_Member()
         Catch ex As Exception
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
         End Try
