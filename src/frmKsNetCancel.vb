@@ -58,7 +58,7 @@ Public Class frmKsNetCancel
     Private Sub frmKsNetCancel_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' These run on every close, including when Load never opened or hooked anything.
         Call CATAsyncClose()
-        Call Unhook()
+        If IsHooked Then Call Unhook()
     End Sub
 
 #End Region
