@@ -248,17 +248,19 @@ CREATE OR REPLACE FUNCTION "SP_Member_Pay_KSNET_ERROR_INSERT"("CompanyKey" varch
 RETURNS integer LANGUAGE sql AS $$
   INSERT INTO "Member_Pay_KSNET_Error" ("CompanyKey", "ReqText", "ResText") VALUES (COALESCE($1, ''), COALESCE($2, ''), COALESCE($3, '')) RETURNING "Idx" $$;
 
--- approved transactions: one by @Idx (cancel, receipts) or a period by kind (the manager's
+-- approved transactions (as receipt lines for frmKsNetPrintAll): one by @Idx (cancel, receipts) or a period by kind (the manager's
 -- NA/NC/bq/bs are the terminal's a1/b1/c1/d1)
 CREATE OR REPLACE FUNCTION "SP_Member_Pay_KSNET_SELECT"("Idx" integer DEFAULT NULL, "CompanyKey" varchar DEFAULT NULL,
   "TranDiv" varchar DEFAULT '', "StartDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL)
 RETURNS TABLE("Idx" integer, "MemberIdx" integer, "SchoolId" varchar, "MemberName" varchar, "MemberStatus" varchar, "TranIdx" varchar,
               "TranDiv" varchar, "CreditCardNum" varchar, "MonthInstall" integer, "Price" integer, "ResultCode" varchar,
-              "CardCompanyCode" varchar, "CardCompanyName" varchar, "BuyCompanyCode" varchar, "BuyCompanyName" varchar, "RegDate" timestamp)
+              "CardCompanyCode" varchar, "CardCompanyName" varchar, "BuyCompanyCode" varchar, "BuyCompanyName" varchar, "RegDate" timestamp,
+              "PriceTitle" varchar, "PricePayment" integer, "PriceDiscount" integer)
 LANGUAGE sql STABLE AS $$
   SELECT k."Idx", k."MemberIdx", COALESCE(m."SchoolID", ''), COALESCE(m."MemberName", ''), COALESCE(m."MemberStatus", ''), k."TranIdx",
          k."TranDiv", k."CreditCardNum", COALESCE(NULLIF(k."MonthInstall", ''), '0')::integer, k."Price", k."ResultCode",
-         k."CardCompanyCode", k."CardCompanyName", k."BuyCompanyCode", k."BuyCompanyName", k."RegDate"
+         k."CardCompanyCode", k."CardCompanyName", k."BuyCompanyCode", k."BuyCompanyName", k."RegDate",
+         (CASE WHEN lower(k."TranDiv") IN ('a1', 'b1') THEN '신용카드 결제' ELSE '현금영수증' END)::varchar, k."Price", 0
   FROM "Member_Pay_KSNET" k LEFT JOIN "Member" m ON m."MemberIdx" = k."MemberIdx"
   WHERE k."CompanyKey" = $2 AND NOT k."DeleteTF" AND k."ResultCode" <> ''
     AND (CASE WHEN COALESCE($1, 0) <> 0 THEN k."Idx" = $1

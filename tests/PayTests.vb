@@ -246,6 +246,14 @@ Public Class PayTests
                     Dim row = mgr.lvList.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "수납카드")
                     Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "신용승인")
                     Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "비씨카드")
+                    Dim receipt As String = IO.Path.GetTempFileName()
+                    Environment.SetEnvironmentVariable("KSNET_PRINTER", receipt)
+                    row.Checked = True
+                    Using prn As New frmKsNetPrintAll(mgr.lvList)
+                        prn.Show() : prn.btnOK.PerformClick()
+                    End Using
+                    Assert.Contains("영수증]", IO.File.ReadAllText(receipt))
+                    Environment.SetEnvironmentVariable("KSNET_PRINTER", Nothing)
                     Dim cancel As New frmKsNetCancel(m, CInt(fnGetCsData(row.Tag).prIdx1))
                     cancel.Show()
                     cancel.btnOK.PerformClick()
