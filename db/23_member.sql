@@ -441,17 +441,6 @@ BEGIN
   RETURN $3;
 END $$;
 
--- batch change of the next pay date (frmMemberList); ExecuteScalar > 0: changed
-CREATE OR REPLACE FUNCTION "SP_Member_Subject_UPDATE_FOR_Pay"("CompanyKey" varchar DEFAULT NULL, "Memberidx" integer DEFAULT NULL,
-  "MemberSubjectidx" integer DEFAULT NULL, "EndDate" timestamp DEFAULT NULL, "MonthModeTF" boolean DEFAULT false, "AddMonth" integer DEFAULT 0,
-  "PayDateTF" boolean DEFAULT true, "MonthlyDay" integer DEFAULT NULL, "MemberIdx" integer DEFAULT NULL)
-RETURNS integer LANGUAGE sql AS $$
-  WITH u AS (UPDATE "Member_Subject" s SET
-               "EndDate" = CASE WHEN COALESCE($5, false) THEN s."EndDate" + make_interval(months => COALESCE($6, 0)) ELSE COALESCE($4, s."EndDate") END,
-               "PayDateTF" = COALESCE($7, s."PayDateTF"), "MonthlyDay" = COALESCE($8, s."MonthlyDay")
-             WHERE s."CompanyKey" = $1 AND s."MemberIdx" = COALESCE($9, $2) AND s."MemberSubjectIdx" = $3 AND NOT s."DeleteTF" RETURNING 1)
-  SELECT count(*)::int FROM u
-$$;
 
 -- subjects that ended (frmMemberInfo's ended-subjects list)
 CREATE OR REPLACE FUNCTION "SP_UP_MEMBER_SELECT_FOR_SECEDE"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" varchar DEFAULT NULL)
