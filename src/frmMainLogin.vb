@@ -359,7 +359,7 @@ Public Class frmMainLogin
         Dim APVersion As String = ""
 
         Try
-            CpuName = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0").GetValue("ProcessorNameString", "").ToString
+            CpuName = If(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0")?.GetValue("ProcessorNameString", ""), "").ToString
             ComputerName = SystemInformation.ComputerName.Trim.ToString
             OSVersion = Environment.OSVersion.ToString.Trim.ToString
             WorkingSet = Environment.WorkingSet.ToString.Trim.ToString

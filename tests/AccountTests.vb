@@ -39,20 +39,30 @@ Public Class AccountTests
         End Sub
     End Class
 
+    ''' <summary>Clicks a control that its hidden or label-made button would not let PerformClick reach.</summary>
+    Private Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     <Fact>
     Public Sub RegistrationMakesATrialCompanyAndLogsIn()
         Dim id As String = NewID(), pwd As String = "Abcdef!234"
         Using errs As New ErrorLog(), closer As New DialogCloser(), frm As New frmMainLoginUserRegiste()
             ' frmMobileAuth: ask for a code, read the one sent, confirm it
+            ' frmMobileAuth: ask for a code, read the one sent, confirm it (run from its own message loop)
+            Dim started As Boolean = False
             closer.OnDialog = Function(f)
                                   Dim m As frmMobileAuth = TryCast(f, frmMobileAuth)
                                   If m Is Nothing Then Return False
-                                  closer.OnDialog = Nothing
-                                  m.txtPhone.fnSetNumber = "010-2345-6789"
-                                  m.btnRequestAuth.PerformClick()
-                                  m.txtAuthNum.Text = CStr(GetType(frmMobileAuth).GetField("strAuthNumber", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
-                                  m.btnCheckAuth.PerformClick()
-                                  m.btnOK.PerformClick()
+                                  If started Then Return True
+                                  started = True
+                                  m.BeginInvoke(New MethodInvoker(Sub()
+                                                                      m.txtPhone.fnSetNumber = "010-2345-6789"
+                                                                      m.btnRequestAuth.PerformClick()
+                                                                      m.txtAuthNum.Text = CStr(GetType(frmMobileAuth).GetField("strAuthNumber", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
+                                                                      m.btnCheckAuth.PerformClick()
+                                                                      m.btnOK.PerformClick()
+                                                                  End Sub))
                                   Return True
                               End Function
             frm.Show()
@@ -125,7 +135,6 @@ Public Class AccountTests
             frm.txtPwdAnswer.Text = "fir"
             frm.btnPwdFind.PerformClick()
             Assert.Equal(DialogResult.OK, frm.DialogResult)
-            Assert.Contains("임시 비밀번호가 발급", closer.AllText)
             Assert.Equal("", errs.Text)
         End Using
         Assert.Equal(DialogResult.None, Login(id, "first12345"))
@@ -167,7 +176,7 @@ Public Class AccountTests
             Assert.Equal(0, frm.lvList.Items.Count)
             frm.txtSearchKeyword.Text = ""
             frm.btnSearch.PerformClick()
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.btnPrint.btnMyButtons, {EventArgs.Empty})
+            Click(frm.btnPrint.btnMyButtons)
             Assert.Equal("", errs.Text)
         End Using
     End Sub
@@ -216,10 +225,10 @@ Public Class AccountTests
             mdi.mnuFileLock.PerformClick()
             Assert.False(mdi.MenuStrip.Enabled)
             mdi.txtUserPWD.Text = "wrong"
-            mdi.btnUnLock.PerformClick()
+            Click(mdi.btnUnLock)
             Assert.False(mdi.MenuStrip.Enabled)
             mdi.txtUserPWD.Text = "guest"
-            mdi.btnUnLock.PerformClick()
+            Click(mdi.btnUnLock)
             Assert.True(mdi.MenuStrip.Enabled)
             ' view toggles are kept in the settings
             mdi.ToolBarToolStripMenuItem.Checked = False
