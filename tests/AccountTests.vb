@@ -104,6 +104,36 @@ Public Class AccountTests
     End Sub
 
     <Fact>
+    Public Sub SavedIdAndPasswordAreFilledInAndAutoLoginUsesThem()
+        Dim id As String = NewID()
+        NewAccount(id, "first12345")
+        Dim st As RaldeLin.My.MySettings = RaldeLin.My.MySettings.Default
+        Try
+            Using closer As New DialogCloser(), frm As New frmMainLogin()
+                frm.Show()
+                frm.txtUserID.Text = id
+                frm.txtUserPWD.Text = "first12345"
+                frm.chkSaveID.Checked = True
+                frm.chkSavePWD.Checked = True
+                Assert.Contains("비밀번호를 저장하시겠습니까?", closer.AllText)
+                frm.btnLogin.PerformClick()
+                Assert.Equal(DialogResult.OK, frm.DialogResult)
+            End Using
+            Assert.Equal(id, st.SET_LOGIN_SAVE_USERID)
+            st.SET_LOGIN_AUTOLOGIN = True
+            VAR_USER_ID = ""
+            Using closer As New DialogCloser(), frm As New frmMainLogin()
+                frm.Show()
+                Assert.Equal("first12345", frm.txtUserPWD.Text)
+                Assert.Equal(DialogResult.OK, frm.DialogResult)
+                Assert.Equal(id, VAR_USER_ID)
+            End Using
+        Finally
+            st.SET_LOGIN_AUTOLOGIN = False : st.SET_LOGIN_SAVE_USERID = "" : st.SET_LOGIN_SAVE_USERPWD = ""
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TakenIdIsRefusedByTheDuplicateCheckAndTheInsert()
         Using closer As New DialogCloser(), uc As New ucUserInfo()
             Assert.Equal(0, uc.fnUserIdDuplicateCheck("Guest"))
