@@ -34,6 +34,7 @@ CREATE OR REPLACE FUNCTION "SP_Company_INSERT"("NewRegTF" boolean DEFAULT false,
   "Tel" varchar DEFAULT '', "Mobile" varchar DEFAULT '', "Fax" varchar DEFAULT '', "HomepageURL" varchar DEFAULT '',
   "Email" varchar DEFAULT '', "CompanyDiv" varchar DEFAULT '')
 RETURNS varchar LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 DECLARE v_key varchar := trim(COALESCE($2, ''));
 BEGIN
   IF COALESCE($1, false) THEN
@@ -66,6 +67,7 @@ CREATE OR REPLACE FUNCTION "SP_User_INSERT"("CompanyKey" varchar DEFAULT NULL, "
   "UserID" varchar DEFAULT '', "UserPWD" varchar DEFAULT '', "Mobile" varchar DEFAULT '', "Email" varchar DEFAULT '',
   "Jumin" varchar DEFAULT '', "PassAnswer" varchar DEFAULT NULL)
 RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 DECLARE v_idx integer := COALESCE($2, 0);
 BEGIN
   IF v_idx = 0 THEN
@@ -107,6 +109,7 @@ CREATE OR REPLACE FUNCTION "SP_Company_Cfg_UPDATE"("CompanyKey" varchar DEFAULT 
   "AttendNotifyHome" varchar DEFAULT '', "AttendNotifyEarly" varchar DEFAULT '', "AttendNotifyBirth" varchar DEFAULT '',
   "AttendNotifyPayday" varchar DEFAULT '', "AttendCheckClassTF" boolean DEFAULT false)
 RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 BEGIN
   IF NOT EXISTS (SELECT 1 FROM "Company" c WHERE c."CompanyKey" = $1) THEN RETURN -1; END IF;
   INSERT INTO "Company_Cfg" AS g ("CompanyKey", "AbsentAlramMinite", "LateAlramMinite", "EarlyAlramMinite", "HomeLimite", "CompanyMoto",
@@ -121,6 +124,14 @@ BEGIN
          "AttendCheckClassTF" = EXCLUDED."AttendCheckClassTF";
   RETURN 1;
 END $$;
+
+-- attendance-screen skins for the combo (IsNew 2: the current skins)
+CREATE OR REPLACE FUNCTION "SP_UP_Program_Attend_Skin_SELECT_FOR_Combo"("IsNew" integer DEFAULT 2)
+RETURNS TABLE("AttendSkinIdx" integer, "SkinTitle" varchar, "SizeWidth" integer, "SizeHeight" integer, "FileName" varchar)
+LANGUAGE sql STABLE AS $$
+  SELECT k."AttendSkinIdx", k."SkinTitle", k."SizeWidth", k."SizeHeight", k."FileName" FROM "Program_Attend_Skin" k
+  WHERE k."IsNew" = COALESCE($1, 2) ORDER BY 1;
+$$;
 
 -- ExecuteNonQuery; CreditCheck is left out when no radio is chosen (kept as stored)
 CREATE OR REPLACE FUNCTION "SP_Company_KSNET_INSERT_UPDATE"("CompanyKey" varchar DEFAULT NULL, "KsNetName" varchar DEFAULT '',
@@ -153,6 +164,7 @@ $$;
 CREATE OR REPLACE FUNCTION "SP_Company_Cfg_Voip_INSERT"("CompanyKey" varchar DEFAULT NULL, "VoipIdx" integer DEFAULT 0,
   "ServiceProvider" varchar DEFAULT '', "PhoneNumber" varchar DEFAULT '', "OriginalNumber" varchar DEFAULT NULL, "PhonePwd" varchar DEFAULT '')
 RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 DECLARE v_idx integer := COALESCE($2, 0);
 BEGIN
   IF v_idx = 0 THEN
@@ -188,6 +200,7 @@ $$;
 CREATE OR REPLACE FUNCTION "SP_COMPANY_CASHRECEIPT_INSERT_UPDATE"("CompanyKey" varchar DEFAULT NULL, "DacomID" varchar DEFAULT '',
   "DacomPwd" varchar DEFAULT '', "CompanyTitle" varchar DEFAULT '', "CompanyTel" varchar DEFAULT '', "BusinessNum" varchar DEFAULT '')
 RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 BEGIN
   INSERT INTO "Company_CashReceipt" ("CompanyKey", "DacomID", "DacomPwd", "CompanyTitle", "CompanyTel", "BusinessNum", "ValidTF", "RegDate")
   VALUES ($1, COALESCE($2, ''), COALESCE($3, ''), COALESCE($4, ''), COALESCE($5, ''), COALESCE($6, ''), false, now())
@@ -311,6 +324,7 @@ CREATE OR REPLACE FUNCTION "SP_Company_SmsCharge_INSERT"("CompanyKey" varchar DE
   "SmsGoodsIdx" integer DEFAULT 0, "PayMethodDiv" varchar DEFAULT '', "CreditNum" varchar DEFAULT '', "Jumin" varchar DEFAULT '',
   "PriceTotal" integer DEFAULT 0, "ChargePoint" integer DEFAULT 0, "BankAccountIdx" integer DEFAULT 0, "PayName" varchar DEFAULT '')
 RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 DECLARE v_idx integer := COALESCE($2, 0);
 BEGIN
   IF v_idx = 0 THEN
@@ -343,6 +357,7 @@ $$;
 CREATE OR REPLACE FUNCTION "PJ_RaldeLinDB"."SP_UP_ADMIN_SERVICE_FEE_ORDER_INSERT"("CompanyKey" varchar DEFAULT NULL, "ServiceIdx" integer DEFAULT NULL,
   "PayMethod" varchar DEFAULT '', "Price" integer DEFAULT 0, "BankAccount" varchar DEFAULT '', "PayName" varchar DEFAULT '')
 RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 DECLARE v_idx integer;
 BEGIN
   IF NOT EXISTS (SELECT 1 FROM public."Company" c WHERE c."CompanyKey" = $1)

@@ -59,6 +59,7 @@ Partial Public Class frmCfgRegInfo
             End If
             fnSetComboIdx(cboAttendSkin, My.Settings.SET_CFG_AttendManager_Skin_Idx)
             fnSetComboIdx(cboAttendKeypad, My.Settings.SET_CFG_ReaderKeyPad)
+            If cboAttendKeypad.SelectedIndex = -1 Then cboAttendKeypad.SelectedIndex = 0
             chkAlwaysTOP.Checked = My.Settings.SET_CFG_AttendManager_Skin_TopMost
             chkCidUsePCTF.Checked = My.Settings.SET_CFG_CidPC
             chkStartMemberInfo.Checked = My.Settings.SET_CFG_START_MemberInfo

@@ -1,0 +1,202 @@
+Imports RaldeLin
+
+''' <summary>Registration info, automatic-SMS settings, SMS charge and service fee jobs.</summary>
+Public Class RegInfoTests
+    Private Shared strUserID As String
+
+    ''' <summary>Logs in as the administrator of an academy of this class's own, registered once.</summary>
+    Private Shared Sub LoginOwnAcademy()
+        If strUserID Is Nothing Then
+            Dim key As String = CStr(Query("SP_Company_INSERT", "@NewRegTF", True, "@CompanyKey", "", "@CompanyTitle", "설정학원").Rows(0)(0))
+            Dim id As String = "cfg" & Guid.NewGuid().ToString("N").Substring(0, 8)
+            Query("SP_User_INSERT", "@CompanyKey", key, "@UserIdx", 0, "@UserName", "설정관리자", "@UserID", id,
+                  "@UserPWD", NControlLibrary3.DF.fnReturnMD5("pw1234"), "@Mobile", "01012345678")
+            strUserID = id
+        End If
+        Assert.Equal(DialogResult.OK, Login(strUserID, "pw1234"))
+        Assert.False(VAR_IS_GUEST)
+    End Sub
+
+    ''' <summary>Answers a modal form of the given type once with the given steps.</summary>
+    Private Shared Function Drive(Of T As Form)(ByVal steps As Action(Of T)) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If TypeOf f IsNot T OrElse f.Tag Is "done" Then Return False
+                   f.Tag = "done"
+                   steps(DirectCast(f, T))
+                   If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Clicks one of the program's mini buttons (its label raises the button's Click).</summary>
+    Private Shared Sub Press(ByVal btn As ucMiniButton)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn.btnMyButtons, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub RegInfoSavesDetailsAndSettingsAndShowsThemAgain()
+        LoginOwnAcademy()
+        ' the start-up entry lives in Mono's registry; on Windows the key always exists
+        Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
+        Dim moto As String = "원훈" & Now.Ticks
+        Using closer As New DialogCloser(), frm As New frmCfgRegInfo()
+            frm.Show()
+            frm.txtAttendMoto.Text = moto
+            frm.nudLateLimit.Value = 15
+            frm.UcCompanyInfo1.txtItem.Text = "교습"
+            frm.UcUserInfo1.txtUserName.Text = "새이름"
+            frm.chkJumin.Checked = True
+            frm.chkAutoLogin.Checked = True
+            frm.cboBarcodePort.SelectedIndex = 3
+            frm.rdoBackgroundNothing.Checked = True
+            frm.txtKeNetMessage.Text = "감사합니다"
+            frm.rodCreditCheckB.Checked = True
+            frm.btnOK.PerformClick()
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.DoesNotContain("권한", closer.AllText)
+        End Using
+        Global.RaldeLin.My.MySettings.Default.Reload()
+        Using closer As New DialogCloser(), frm As New frmCfgRegInfo()
+            frm.Show()
+            Assert.Equal(moto, frm.txtAttendMoto.Text)
+            Assert.Equal(15D, frm.nudLateLimit.Value)
+            Assert.Equal("교습", frm.UcCompanyInfo1.txtItem.Text)
+            Assert.Equal("새이름", frm.UcUserInfo1.txtUserName.Text)
+            Assert.True(frm.chkJumin.Checked AndAlso frm.chkAutoLogin.Checked AndAlso frm.rdoBackgroundNothing.Checked)
+            Assert.Equal(3, frm.cboBarcodePort.SelectedIndex)
+            Assert.Equal("감사합니다", frm.txtKeNetMessage.Text)
+            Assert.True(frm.rodCreditCheckB.Checked)
+        End Using
+        Assert.Equal("", Global.RaldeLin.My.MySettings.Default.SET_CFG_Background)
+    End Sub
+
+    <Fact>
+    Public Sub VoipLinePasswordIsStoredEncryptedAndReadBack()
+        LoginOwnAcademy()
+        Using closer As New DialogCloser(), frm As New frmCfgRegInfo()
+            closer.OnDialog = Drive(Of frmCfgRegInfoVoIPAdd)(Sub(d)
+                                                                d.txtVoIpPhoneNumber.SetNumber = "07012345678"
+                                                                d.txVoIpPwd.Text = "비번pw12"
+                                                                d.btnOK.PerformClick()
+                                                            End Sub)
+            frm.Show()
+            frm.btnCidVoIpSSAdd.PerformClick()
+            Assert.Equal(1, frm.lvCidVoIp_SS.Items.Count)
+            Dim idx As Integer = CInt(CType(frm.lvCidVoIp_SS.Items(0).Tag, NControlLibrary3.CodeItems).TextData)
+            Dim stored As String = CStr(Query("SP_Company_Cfg_Voip_SELECT_FOR_Modify", "@CompanyKey", VAR_COMPANY_KEY, "@VoipIdx", idx).Rows(0)("PhonePwd"))
+            Assert.DoesNotContain("pw12", stored)
+            Using edit As New frmCfgRegInfoVoIPAdd(idx)
+                edit.Show()
+                Assert.Equal("비번pw12", edit.txVoIpPwd.Text)
+            End Using
+            ' removing the line
+            frm.lvCidVoIp_SS.Items(0).Selected = True
+            frm.btnCidVoipSSRemove.PerformClick()
+            Assert.Equal(0, frm.lvCidVoIp_SS.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CashReceiptLinkIsAppliedForAndWaitsForApproval()
+        LoginOwnAcademy()
+        Using closer As New DialogCloser(), frm As New frmCfgRegInfo()
+            closer.OnDialog = Drive(Of frmConfigCashReceiptAdd)(Sub(d)
+                                                                   d.txtBusiness1.Text = "123" : d.txtBusiness2.Text = "45" : d.txtBusiness3.Text = "67890"
+                                                                   d.txtAcaTel.SetNumber = "0212345678"
+                                                                   d.txtDacomID.Text = "NTW1234" : d.txtDacomPwd.Text = "secret"
+                                                                   d.btnOK.PerformClick()
+                                                               End Sub)
+            frm.Show()
+            Assert.Equal("미연동", frm.txtDacomStatus.Text)
+            frm.btnCashReceiptAdd.PerformClick()
+            Assert.Equal("NTW1234", frm.txtDacomID.Text)
+            Assert.Equal("123-45-67890", frm.txtDacomBNum.Text)
+            Assert.Equal("연동 해지 또는 연동 신청중", frm.txtDacomStatus.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AutoSmsSettingIsEditedSwitchedOnAndHolidaysKept()
+        LoginOwnAcademy()
+        Using closer As New DialogCloser(), frm As New frmCfgSms()
+            closer.OnDialog = Drive(Of frmCfgSmsReg)(Sub(d)
+                                                        d.txtMessage.Text = "[학생이름] 생일 축하해요"
+                                                        d.rdoTimeSend.Checked = True
+                                                        d.dtpSendTime.Value = Today.AddHours(8.5)
+                                                        d.btnOK.PerformClick()
+                                                    End Sub)
+            frm.Show()
+            Dim row As ListViewItem = frm.lvList.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "F")
+            row.Selected = True
+            Press(frm.btnModify)
+            row = frm.lvList.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "F")
+            Assert.Equal("08:30", row.SubItems(2).Text)
+            Assert.Equal("[학생이름] 생일 축하해요", row.SubItems(3).Text)
+            Assert.Equal("미사용", row.SubItems(1).Text)
+            row.Checked = True
+            Press(frm.btnUseT)
+            Assert.Equal("사용", frm.lvList.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "F").SubItems(1).Text)
+
+            closer.OnDialog = Drive(Of frmAutoSmsHolidaySendConfig)(Sub(d)
+                                                                       d.chkSendSatTF.Checked = False
+                                                                       d.btnOK.PerformClick()
+                                                                   End Sub)
+            Press(frm.btnfrmAutoSmsHolidaySendConfig)
+        End Using
+        Using closer As New DialogCloser(), dlg As New frmAutoSmsHolidaySendConfig()
+            dlg.Show()
+            Assert.False(dlg.chkSendSatTF.Checked)
+            Assert.True(dlg.chkSendSunTF.Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SmsChargeRequestIsRecordedUnpaidAndOfferedAgain()
+        LoginOwnAcademy()
+        Using closer As New DialogCloser(), frm As New frmCfgSmsChargeList()
+            closer.OnDialog = Drive(Of frmCfgSmsChargeReg)(Sub(d)
+                                                              d.rdoPayDivOnline.Checked = True
+                                                              d.btn1Man.PerformClick()
+                                                              d.btnOK.PerformClick()
+                                                          End Sub)
+            frm.Show()
+            Press(frm.btnReg)
+            Assert.Equal(1, frm.lvList.Items.Count)
+            Assert.Equal("10,000", frm.lvList.Items(0).SubItems(3).Text)
+            Dim idx As Integer = CInt(frm.lvList.Items(0).Tag)
+            Dim row As DataRow = Query("SP_Company_SmsCharge_SELECT_FOR_Modify", "@CompanyKey", VAR_COMPANY_KEY, "@SmsChargeIdx", idx).Rows(0)
+            Assert.False(CBool(row("PayedTF")) OrElse CBool(row("ChargeTF")))
+            Assert.Equal(11000, CInt(row("PriceTotal")))
+            Assert.Equal(0D, CDec(Query("SP_Company_SELECT_FOR_RemindSMS2", "@CompanyKey", VAR_COMPANY_KEY).Rows(0)("RemindPrice")))
+
+            ' a second request first offers the unpaid one, which opens with its amounts
+            Dim shown As String = Nothing
+            closer.OnDialog = Drive(Of frmCfgSmsChargeReg)(Sub(d) shown = d.txtChargePrice.Text)
+            Press(frm.btnReg)
+            Assert.Contains("입금되지 않은 신청내역", closer.AllText)
+            Assert.Equal("10,000", shown)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ServiceFeeOrderIsRecordedAndStaysUnpaid()
+        LoginOwnAcademy()
+        Using closer As New DialogCloser(DialogResult.No), frm As New frmPayBillingList()
+            closer.OnDialog = Drive(Of frmPayBillingAdd)(Sub(d)
+                                                            d.lvService.Items(0).Selected = True
+                                                            d.btnOK.PerformClick()
+                                                        End Sub)
+            frm.Show()
+            Dim before As Integer = frm.lvList.Items.Count
+            Press(frm.btnBillingAdd)
+            Press(frm.btnRefresh)
+            Assert.Equal(before + 1, frm.lvList.Items.Count)
+            Assert.Equal("입금대기", frm.lvList.Items(0).SubItems(1).Text)
+            Assert.Equal("30,000", frm.lvList.Items(0).SubItems(3).Text)
+        End Using
+        Using closer As New DialogCloser(), info As New frmPayInfo()
+            info.Show()
+            Assert.Equal("20원", info.txtPriceSms.Text)
+        End Using
+    End Sub
+End Class
