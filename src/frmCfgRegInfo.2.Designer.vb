@@ -15,6 +15,7 @@ Partial Class frmCfgRegInfo
         Dim ListViewItem6 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("카드 단말기", 2)
         Dim ListViewItem7 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("편리기능", 2)
         Dim ListViewItem11 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("배경설정", 3)
+        Dim ListViewItem12 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem("현금영수증", 2)
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCfgRegInfo))
         Me.lvMenu = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
@@ -327,7 +328,8 @@ Partial Class frmCfgRegInfo
         ListViewItem6.Tag = "KSNET"
         ListViewItem7.Tag = "Cfg"
         ListViewItem11.Tag = "Bankground"
-        Me.lvMenu.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem8, ListViewItem9, ListViewItem10, ListViewItem1, ListViewItem2, ListViewItem3, ListViewItem4, ListViewItem5, ListViewItem6, ListViewItem7, ListViewItem11})
+        ListViewItem12.Tag = "CashReceipt"
+        Me.lvMenu.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem8, ListViewItem9, ListViewItem10, ListViewItem1, ListViewItem2, ListViewItem3, ListViewItem4, ListViewItem5, ListViewItem6, ListViewItem12, ListViewItem7, ListViewItem11})
         Me.lvMenu.Location = New System.Drawing.Point(8, 8)
         Me.lvMenu.MultiSelect = False
         Me.lvMenu.Name = "lvMenu"

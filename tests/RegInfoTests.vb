@@ -17,16 +17,26 @@ Public Class RegInfoTests
         Assert.False(VAR_IS_GUEST)
     End Sub
 
-    ''' <summary>Answers a modal form of the given type once with the given steps.</summary>
+    ''' <summary>Drives a modal form of the given type with the given steps (run from the message loop, so
+    ''' that the message boxes they raise are answered), then cancels it if the steps left it open.</summary>
     Private Shared Function Drive(Of T As Form)(ByVal steps As Action(Of T)) As Func(Of Form, Boolean)
         Return Function(f)
-                   If TypeOf f IsNot T OrElse f.Tag Is "done" Then Return False
-                   f.Tag = "done"
-                   steps(DirectCast(f, T))
-                   If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
+                   If TypeOf f IsNot T Then Return False
+                   If f.Tag Is Nothing Then
+                       f.Tag = "driven"
+                       f.BeginInvoke(New MethodInvoker(Sub()
+                                                           steps(DirectCast(f, T))
+                                                           If f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
+                                                       End Sub))
+                   End If
                    Return True
                End Function
     End Function
+
+    ''' <summary>Picks a page of frmCfgRegInfo's menu, as a click on it does.</summary>
+    Private Shared Sub ShowPage(ByVal frm As frmCfgRegInfo, ByVal tag As String)
+        frm.lvMenu.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = tag).Selected = True
+    End Sub
 
     ''' <summary>Clicks one of the program's mini buttons (its label raises the button's Click).</summary>
     Private Shared Sub Press(ByVal btn As ucMiniButton)
@@ -80,6 +90,7 @@ Public Class RegInfoTests
                                                                 d.btnOK.PerformClick()
                                                             End Sub)
             frm.Show()
+            ShowPage(frm, "CID")
             frm.btnCidVoIpSSAdd.PerformClick()
             Assert.Equal(1, frm.lvCidVoIp_SS.Items.Count)
             Dim idx As Integer = CInt(CType(frm.lvCidVoIp_SS.Items(0).Tag, NControlLibrary3.CodeItems).TextData)
@@ -108,6 +119,7 @@ Public Class RegInfoTests
                                                                End Sub)
             frm.Show()
             Assert.Equal("미연동", frm.txtDacomStatus.Text)
+            ShowPage(frm, "CashReceipt")
             frm.btnCashReceiptAdd.PerformClick()
             Assert.Equal("NTW1234", frm.txtDacomID.Text)
             Assert.Equal("123-45-67890", frm.txtDacomBNum.Text)
