@@ -148,6 +148,8 @@ Public Class RegInfoTests
             row.Checked = True
             Press(frm.btnUseT)
             Assert.Equal("사용", frm.lvList.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "F").SubItems(1).Text)
+            Press(frm.btnPrint)
+            Assert.Contains("[PrintPreviewDialog]", closer.AllText)
 
             closer.OnDialog = Drive(Of frmAutoSmsHolidaySendConfig)(Sub(d)
                                                                        d.chkSendSatTF.Checked = False
