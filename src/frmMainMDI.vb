@@ -110,7 +110,7 @@ Partial Public Class frmMainMDI
     '----------------------------
     '소켓 관련 선언
     Dim VAR_LGSC_CID_SOCKET_OPEN As Boolean = False
-    Dim VAR_LGSC_CID_SOCKET_IP As String = "61.43.36.24"
+    Dim VAR_LGSC_CID_SOCKET_IP As String = My.Settings.SET_CFG_LGSC_CID_IP
     ''' <summary>
     ''' Held as text, unlike ServerPort, so it must be parsed to a number before it can serve as a
     ''' port. A non-numeric value fails at that step.

@@ -153,7 +153,7 @@ Public Class frmWmResultList
             ' A nonzero prIdx2 opens the web result page, and zero opens the retest dialog.
             If CLAS_MEMBER.fnTypeCast(Me.lvList).prIdx2 <> 0 Then
                 '홈페이지에서 검사결과 보기 - View Wisementor Result Page
-                Call fnViewWebPage("http://wisementor.net/cp/gate_for_report.asp?wm_pay_id=" & _
+                Call fnViewWebPage(My.Settings.SET_CFG_WiseMentorURL & "/cp/gate_for_report.asp?wm_pay_id=" & _
                                                     strWmPayId & "&hash=" & strHash)
             Else
                 '재검사 - Re-Test

@@ -57,7 +57,7 @@ Public Class frmWmTestRestart
                 If strTestKey = "fitness" Then
                     strHTML = "<html>" & _
                              "<head>" & _
-                             "<SCRIPT LANGUAGE=""JavaScript"" SRC=""http://wisementor.net/cp/js/gate_tmg.js""></SCRIPT>" & _
+                             "<SCRIPT LANGUAGE=""JavaScript"" SRC=""" & My.Settings.SET_CFG_WiseMentorURL & "/cp/js/gate_tmg.js""></SCRIPT>" & _
                              "</head>" & _
                              "<body>" & _
                              "<FORM METHOD=POST NAME=""wm_call_wisementor"">" & _

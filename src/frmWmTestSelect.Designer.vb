@@ -50,7 +50,7 @@ Partial Class frmWmTestSelect
         'btnOK
         '
         Me.btnOK.Location = New System.Drawing.Point(496, 424)
-        Me.btnOK.Visible = False
+        Me.btnOK.Text = "검사비 안내"
         '
         'btnErrorReports
         '

@@ -14,6 +14,10 @@ Public Class frmWmTestSelect
         Return strTestKey
     End Function
 
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Call New frmWmPriceHelp().ShowDialog()
+    End Sub
+
     Private Sub btnTest1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest1.Click
         strTestKey = "fitness"
         Call sbTestStart(1)
@@ -71,7 +75,7 @@ Public Class frmWmTestSelect
 
                         strForm = "<html>" +
                         "<head>" +
-                        "<SCRIPT LANGUAGE=""JavaScript"" SRC=""http://wisementor.net/cp/js/gate_tmg.js""></SCRIPT>" +
+                        "<SCRIPT LANGUAGE=""JavaScript"" SRC=""" & My.Settings.SET_CFG_WiseMentorURL & "/cp/js/gate_tmg.js""></SCRIPT>" +
                         "</head>" +
                         "<body>" +
                         "<FORM METHOD=POST NAME=""wm_call_wisementor"">" +

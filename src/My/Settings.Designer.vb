@@ -151,6 +151,17 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")> _
+        Public Property SET_CFG_LGSC_CID_IP() As String
+            Get
+                Return CType(Me("SET_CFG_LGSC_CID_IP"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("SET_CFG_LGSC_CID_IP") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public Property SET_CFG_ReaderKeyPad() As String
             Get
@@ -191,6 +202,17 @@ Namespace My
             End Get
             Set(ByVal value As Boolean)
                 Me("SET_CFG_START_MemberInfo") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1")> _
+        Public Property SET_CFG_WiseMentorURL() As String
+            Get
+                Return CType(Me("SET_CFG_WiseMentorURL"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("SET_CFG_WiseMentorURL") = value
             End Set
         End Property
 
