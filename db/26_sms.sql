@@ -73,6 +73,7 @@ $$;
 
 CREATE OR REPLACE FUNCTION "SP_Company_SmsMessage_INSERT"("CompanyKey" varchar DEFAULT NULL, "SmsMessageIdx" integer DEFAULT 0,
   "MessageText" varchar DEFAULT '') RETURNS integer LANGUAGE plpgsql AS $$
+#variable_conflict use_column
 DECLARE v integer;
 BEGIN
   IF COALESCE($2, 0) > 0 THEN
@@ -164,15 +165,17 @@ CREATE OR REPLACE FUNCTION "SP_SMS_SELECT_FOR_ALL"("SmsIdx" integer DEFAULT 0, "
   "MemberCode" varchar DEFAULT '0', "TargetDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL,
   "OneDayTF" boolean DEFAULT false, "SelectDiv" varchar DEFAULT '', "CompanyKey" varchar DEFAULT NULL)
 RETURNS SETOF sms_row LANGUAGE plpgsql STABLE AS $$
-DECLARE p_company varchar := COALESCE("AdminCode", "CompanyKey", (SELECT t."CompanyKey" FROM "Sms_Tran" t WHERE t."TR_NUM" = "SmsIdx"));
+DECLARE p_idx integer := COALESCE($1, 0); p_member varchar := trim(COALESCE($3, '')); p_from timestamp := $4; p_to timestamp := $5;
+        p_oneday boolean := COALESCE($6, false); p_div varchar := COALESCE($7, '');
+        p_company varchar := COALESCE($2, $8, (SELECT t."CompanyKey" FROM "Sms_Tran" t WHERE t."TR_NUM" = $1));
 BEGIN
   RETURN QUERY SELECT * FROM sms_rows(p_company) s
-  WHERE position(s."SelectDiv" IN COALESCE("SelectDiv", '')) > 0
-    AND CASE WHEN COALESCE("SmsIdx", 0) > 0 THEN s."TR_NUM" = "SmsIdx"
-             ELSE s."MemberIdx"::varchar = trim(COALESCE("MemberCode", ''))
-                  AND s."TR_SENDDATE" >= date_trunc('day', COALESCE("TargetDate", '-infinity'))
-                  AND (NOT COALESCE("OneDayTF", false)
-                       OR s."TR_SENDDATE" < COALESCE("EndDate", date_trunc('day', "TargetDate") + interval '1 day' - interval '1 second') + interval '1 second') END
+  WHERE position(s."SelectDiv" IN p_div) > 0
+    AND CASE WHEN p_idx > 0 THEN s."TR_NUM" = p_idx
+             ELSE s."MemberIdx"::varchar = p_member
+                  AND s."TR_SENDDATE" >= date_trunc('day', COALESCE(p_from, '-infinity'))
+                  AND (NOT p_oneday
+                       OR s."TR_SENDDATE" < COALESCE(p_to, date_trunc('day', p_from) + interval '1 day' - interval '1 second') + interval '1 second') END
   ORDER BY s."TR_SENDDATE" DESC;
 END $$;
 
