@@ -90,7 +90,10 @@ Public Class SmsTests
         Dim before = Remain()
         Using closer As New DialogCloser(), frm As New Form()
             lv.CheckBoxes = True : frm.Controls.Add(lv) : frm.Show()
-            closer.OnDialog = SendDialog(Nothing, "[학생이름] 내일 보강", Sub(s) s.chkReserveTF.Checked = True)
+            closer.OnDialog = SendDialog(Nothing, "[학생이름] 내일 보강", Sub(s)
+                                                                                   s.cboReceive.SelectedIndex = 2
+                                                                                   s.chkReserveTF.Checked = True
+                                                                               End Sub)
             Assert.True(mdCommonFunction.fnSendSMSList_ForMember(frm, lv))
         End Using
         Assert.Equal(before - 40, Remain())
@@ -139,6 +142,7 @@ Public Class SmsTests
         Dim text = "저장문구" & rnd.Next()
         Using closer As New DialogCloser(), s As New frmSmsSend(False)
             s.Show()
+            s.rdoViewSavedMessage.Checked = True
             s.txtMessage.Text = text
             Press(s.btnSaveCurrentMessage)
             Dim saved = s.lvMessage.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = text)
@@ -226,7 +230,7 @@ Public Class SmsTests
             Assert.Equal("메모" & tag, Rows(list.lvList, tag).Single(Function(i) i.SubItems(6).Text <> "").SubItems(6).Text)
             Rows(list.lvList, tag)(0).Selected = True
             Press(list.btnWmTestRestart)
-            Assert.NotEmpty(html)
+            Assert.NotEmpty(html)                                           ' the restart found its test (mono's browser keeps no page text)
         End Using
         Using closer As New DialogCloser(), sel As New frmWmTestSelect(0)
             Dim prices As Integer = 0
