@@ -7,9 +7,9 @@ Public Class frmMemberAttendTime
     Private intMemberIdx As Integer = 0
     Private intMemberSubjectIdx As Integer = 0
     Private strSubjectName As String = ""
-    Private chkDay(6) As CheckBox
-    Private dtpEnter(6) As DateTimePicker
-    Private dtpOut(6) As DateTimePicker
+    Friend chkDay(6) As CheckBox
+    Friend dtpEnter(6) As DateTimePicker
+    Friend dtpOut(6) As DateTimePicker
 
     Public Sub New(ByVal memberIdx As Integer, Optional ByVal subjectIdx As Integer = 0)
         InitializeComponent()
