@@ -54,8 +54,7 @@ Public Class frmMemberAttendCheck
                     cboSubject.Items.Add(New NControlLibrary3.CodeItems(IIf(dRow("Subject").ToString = "", "수업 " & dRow("MemberSubjectIdx").ToString, dRow("Subject").ToString), dRow("MemberSubjectIdx").ToString))
                 End If
             Next
-            cboSubject.SelectedIndex = 0
-            NControlLibrary3.DF.fnSetComboIdx(cboSubject, CStr(intMemberSubjectIdx))
+            If Not NControlLibrary3.DF.fnSetComboIdx(cboSubject, CStr(intMemberSubjectIdx)) Then cboSubject.SelectedIndex = 0
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         End Try

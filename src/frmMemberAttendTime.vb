@@ -55,15 +55,14 @@ Public Class frmMemberAttendTime
                 btnOK.Enabled = False
                 Exit Sub
             End If
-            cboSubject.SelectedIndex = 0
-            NControlLibrary3.DF.fnSetComboIdx(cboSubject, CStr(intMemberSubjectIdx))
+            If Not NControlLibrary3.DF.fnSetComboIdx(cboSubject, CStr(intMemberSubjectIdx)) Then cboSubject.SelectedIndex = 0
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         End Try
     End Sub
 
     Private Sub cboSubject_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSubject.SelectedIndexChanged
-        If Not isFormLoadComplete Then Exit Sub
+        If Not isFormLoadComplete OrElse cboSubject.SelectedIndex < 0 Then Exit Sub
         Dim intSubject As Integer = CInt(Val(NControlLibrary3.DF.fnComboData(cboSubject)))
         For Each dRow As DataRow In dtDataTable.Select("MemberSubjectIdx = " & intSubject)
             Dim i As Integer = CInt(dRow("WeekNumber"))
