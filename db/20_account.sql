@@ -70,8 +70,9 @@ BEGIN
   IF COALESCE("UserIdx", 0) > 0 THEN
     UPDATE "Users" u SET "UserName" = COALESCE(NULLIF("UserName", ''), u."UserName"), "Mobile" = COALESCE("Mobile", u."Mobile"),
            "Email" = COALESCE("Email", u."Email"), "Jumin" = COALESCE(NULLIF("Jumin", ''), u."Jumin"),
-           "PassAnswer" = COALESCE("PassAnswer", u."PassAnswer")
-    WHERE u."UserIdx" = "UserIdx" AND u."CompanyKey" = p_key;
+           "PassAnswer" = COALESCE("PassAnswer", u."PassAnswer"),
+           "UserPWD" = CASE WHEN "PassAnswer" IS NULL THEN u."UserPWD" ELSE COALESCE("UserPWD", u."UserPWD") END
+    WHERE u."UserIdx" = "UserIdx" AND (p_key = '' OR u."CompanyKey" = p_key);
     RETURN CASE WHEN FOUND THEN "UserIdx" ELSE 0 END;
   END IF;
   IF NOT EXISTS (SELECT 1 FROM "Company" c WHERE c."CompanyKey" = p_key) THEN RETURN -2; END IF;
@@ -210,12 +211,3 @@ LANGUAGE sql STABLE AS $$
   ORDER BY c."RegDate" DESC, u."UserIdx";
 $$;
 
--- ExecuteScalar: queues the customer centre's SMS (password finding, mobile confirmation codes):
--- the maker's message, so it costs the academy nothing; the new TR_NUM (> 0)
-CREATE OR REPLACE FUNCTION "SP_SEND_SMS_For_Admin"("CompanyKey" varchar DEFAULT NULL, "SendDiv" varchar DEFAULT NULL,
-  "TR_PHONE" varchar DEFAULT NULL, "TR_MSG" varchar DEFAULT NULL)
-RETURNS integer LANGUAGE sql AS $$
-  INSERT INTO "Sms_Tran" ("CompanyKey", "SendDiv", "TR_PHONE", "TR_MSG", "Price")
-  VALUES (left(COALESCE($1, ''), 20), left(COALESCE($2, ''), 20), regexp_replace(COALESCE($3, ''), '\D', '', 'g'), COALESCE($4, ''), 0)
-  RETURNING "TR_NUM";
-$$;

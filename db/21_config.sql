@@ -235,11 +235,6 @@ RETURNS integer LANGUAGE sql AS $$
     AND upper(u."UserPWD") = upper($4) RETURNING u."UserIdx";
 $$;
 
--- 1: the ID is free, 0: taken (also written by the account job; one definition stays at merge)
-CREATE OR REPLACE FUNCTION "SP_User_SELECT_FOR_IdDuplicateCheck"("UserId" varchar DEFAULT NULL)
-RETURNS integer LANGUAGE sql STABLE AS $$
-  SELECT CASE WHEN EXISTS (SELECT 1 FROM "Users" u WHERE lower(u."UserID") = lower(trim($1))) THEN 0 ELSE 1 END;
-$$;
 
 ---------------------------------------------------------------------------------------------
 -- Points, attendance times

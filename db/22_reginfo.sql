@@ -3,87 +3,9 @@
 -- SMS charge requests and the program's service fee orders (billing stand-in: orders are recorded
 -- and stay unpaid; nothing here marks one paid).
 
----------------------------------------------------------------------------------------------
--- Company / user details (ucCompanyInfo, ucUserInfo)
----------------------------------------------------------------------------------------------
-CREATE OR REPLACE FUNCTION "SP_Company_SELECT_FOR_Modify"("CompanyKey" varchar DEFAULT NULL)
-RETURNS TABLE("CompanyKey" varchar, "CompanyDiv" varchar, "CompanyNumber" varchar, "CompanyTitle" varchar, "CompanyName" varchar,
-              "Zip" varchar, "Address1" varchar, "Address2" varchar, "Condition" varchar, "Item" varchar, "Tel" varchar,
-              "Mobile" varchar, "Fax" varchar, "HomepageURL" varchar, "Email" varchar, "CoporationTF" boolean, "CompanyStatus" varchar)
-LANGUAGE sql STABLE AS $$
-  SELECT c."CompanyKey", c."CompanyDiv", c."CompanyNumber", c."CompanyTitle", c."CompanyName", c."Zip", c."Address1", c."Address2",
-         c."Condition", c."Item", c."Tel", c."Mobile", c."Fax", c."HomepageURL", c."Email", c."CoporationTF", c."CompanyStatus"
-  FROM "Company" c WHERE c."CompanyKey" = $1;
-$$;
 
-CREATE OR REPLACE FUNCTION "SP_User_SELECT_FOR_Modify"("UserIdx" integer DEFAULT NULL)
-RETURNS TABLE("UserIdx" integer, "CompanyKey" varchar, "UserID" varchar, "UserPWD" varchar, "UserName" varchar, "Mobile" varchar,
-              "Email" varchar, "Jumin" varchar, "PasswordQuestionIdx" integer, "PassAnswer" varchar)
-LANGUAGE sql STABLE AS $$
-  SELECT u."UserIdx", u."CompanyKey", u."UserID", u."UserPWD", u."UserName", u."Mobile", u."Email", u."Jumin",
-         u."PasswordQuestionIdx", u."PassAnswer"
-  FROM "Users" u WHERE u."UserIdx" = $1 AND NOT u."EndTF";
-$$;
 
--- NewRegTF: registers a company (trial status UA, default settings) and returns its new key;
--- otherwise changes the company's details and returns its key, or -1 when there is none.
-CREATE OR REPLACE FUNCTION "SP_Company_INSERT"("NewRegTF" boolean DEFAULT false, "CompanyKey" varchar DEFAULT NULL,
-  "UserID" varchar DEFAULT NULL, "UserName" varchar DEFAULT NULL, "Jumin" varchar DEFAULT NULL, "CoporationTF" boolean DEFAULT false,
-  "CompanyTitle" varchar DEFAULT '', "CompanyName" varchar DEFAULT '', "CompanyNumber" varchar DEFAULT '', "Zip" varchar DEFAULT '',
-  "Address1" varchar DEFAULT '', "Address2" varchar DEFAULT '', "Condition" varchar DEFAULT '', "Item" varchar DEFAULT '',
-  "Tel" varchar DEFAULT '', "Mobile" varchar DEFAULT '', "Fax" varchar DEFAULT '', "HomepageURL" varchar DEFAULT '',
-  "Email" varchar DEFAULT '', "CompanyDiv" varchar DEFAULT '')
-RETURNS varchar LANGUAGE plpgsql AS $$
-#variable_conflict use_column
-DECLARE v_key varchar := trim(COALESCE($2, ''));
-BEGIN
-  IF COALESCE($1, false) THEN
-    v_key := 'C' || to_char(clock_timestamp(), 'YYMMDD') || lpad((floor(random() * 1000))::int::text, 3, '0');
-    WHILE EXISTS (SELECT 1 FROM "Company" c WHERE c."CompanyKey" = v_key) LOOP
-      v_key := 'C' || to_char(clock_timestamp(), 'YYMMDD') || lpad((floor(random() * 1000))::int::text, 3, '0');
-    END LOOP;
-    INSERT INTO "Company" ("CompanyKey", "CompanyStatus", "CompanyDiv", "CoporationTF", "CompanyTitle", "CompanyName", "CompanyNumber",
-                           "Zip", "Address1", "Address2", "Condition", "Item", "Tel", "Mobile", "Fax", "HomepageURL", "Email")
-    VALUES (v_key, 'UA', COALESCE($20, ''), COALESCE($6, false), COALESCE($7, ''), COALESCE($8, ''), COALESCE($9, ''), COALESCE($10, ''),
-            COALESCE($11, ''), COALESCE($12, ''), COALESCE($13, ''), COALESCE($14, ''), COALESCE($15, ''), COALESCE($16, ''),
-            COALESCE($17, ''), COALESCE($18, ''), COALESCE($19, ''));
-    PERFORM company_init_defaults(v_key);
-    RETURN v_key;
-  END IF;
-  UPDATE "Company" c SET "CompanyDiv" = COALESCE($20, ''), "CoporationTF" = COALESCE($6, false), "CompanyTitle" = COALESCE($7, ''),
-         "CompanyName" = COALESCE($8, ''), "CompanyNumber" = COALESCE($9, ''), "Zip" = COALESCE($10, ''), "Address1" = COALESCE($11, ''),
-         "Address2" = COALESCE($12, ''), "Condition" = COALESCE($13, ''), "Item" = COALESCE($14, ''), "Tel" = COALESCE($15, ''),
-         "Fax" = COALESCE($17, ''), "HomepageURL" = COALESCE($18, ''),
-         "Mobile" = COALESCE(NULLIF($16, ''), c."Mobile"), "Email" = COALESCE(NULLIF($19, ''), c."Email")
-  WHERE c."CompanyKey" = v_key;
-  IF NOT FOUND THEN RETURN '-1'; END IF;
-  RETURN v_key;
-END $$;
 
--- UserIdx 0: a new user of the company (-1 when the ID is taken or the company is unknown);
--- otherwise changes the user's name, mobile and e-mail (the password only when PassAnswer comes
--- with a new one). Returns the UserIdx.
-CREATE OR REPLACE FUNCTION "SP_User_INSERT"("CompanyKey" varchar DEFAULT NULL, "UserIdx" integer DEFAULT 0, "UserName" varchar DEFAULT '',
-  "UserID" varchar DEFAULT '', "UserPWD" varchar DEFAULT '', "Mobile" varchar DEFAULT '', "Email" varchar DEFAULT '',
-  "Jumin" varchar DEFAULT '', "PassAnswer" varchar DEFAULT NULL)
-RETURNS integer LANGUAGE plpgsql AS $$
-#variable_conflict use_column
-DECLARE v_idx integer := COALESCE($2, 0);
-BEGIN
-  IF v_idx = 0 THEN
-    IF NOT EXISTS (SELECT 1 FROM "Company" c WHERE c."CompanyKey" = trim($1))
-       OR EXISTS (SELECT 1 FROM "Users" u WHERE lower(u."UserID") = lower(trim($4))) THEN RETURN -1; END IF;
-    INSERT INTO "Users" ("CompanyKey", "UserID", "UserPWD", "UserName", "Mobile", "Email", "Jumin", "PassAnswer")
-    VALUES (trim($1), trim($4), $5, COALESCE($3, ''), COALESCE($6, ''), COALESCE($7, ''), COALESCE($8, ''), COALESCE($9, ''))
-    RETURNING "Users"."UserIdx" INTO v_idx;
-    RETURN v_idx;
-  END IF;
-  UPDATE "Users" u SET "UserName" = COALESCE(NULLIF($3, ''), u."UserName"), "Mobile" = COALESCE($6, ''), "Email" = COALESCE($7, ''),
-         "UserPWD" = CASE WHEN $9 IS NULL THEN u."UserPWD" ELSE $5 END, "PassAnswer" = COALESCE($9, u."PassAnswer")
-  WHERE u."UserIdx" = v_idx AND NOT u."EndTF";
-  IF NOT FOUND THEN RETURN -1; END IF;
-  RETURN v_idx;
-END $$;
 
 ---------------------------------------------------------------------------------------------
 -- Attendance configuration (frmCfgRegInfo)
@@ -125,13 +47,6 @@ BEGIN
   RETURN 1;
 END $$;
 
--- attendance-screen skins for the combo (IsNew 2: the current skins)
-CREATE OR REPLACE FUNCTION "SP_UP_Program_Attend_Skin_SELECT_FOR_Combo"("IsNew" integer DEFAULT 2)
-RETURNS TABLE("AttendSkinIdx" integer, "SkinTitle" varchar, "SizeWidth" integer, "SizeHeight" integer, "FileName" varchar)
-LANGUAGE sql STABLE AS $$
-  SELECT k."AttendSkinIdx", k."SkinTitle", k."SizeWidth", k."SizeHeight", k."FileName" FROM "Program_Attend_Skin" k
-  WHERE k."IsNew" = COALESCE($1, 2) ORDER BY 1;
-$$;
 
 -- ExecuteNonQuery; CreditCheck is left out when no radio is chosen (kept as stored)
 CREATE OR REPLACE FUNCTION "SP_Company_KSNET_INSERT_UPDATE"("CompanyKey" varchar DEFAULT NULL, "KsNetName" varchar DEFAULT '',
@@ -390,14 +305,3 @@ LANGUAGE sql STABLE AS $$
   SELECT c."CompanyKey", c."BillingDate", c."SmsPrice", c."LmsPrice", c."MmsPrice" FROM public."Company" c WHERE c."CompanyKey" = $1;
 $$;
 
----------------------------------------------------------------------------------------------
--- The maker's notices to a company (DF.fnSmsSend_Ngram, fnSendSMSList_ForAdmin): queued free of
--- charge. Returns the queue number. (Also the SMS job's; kept identical there.)
----------------------------------------------------------------------------------------------
-CREATE OR REPLACE FUNCTION "SP_SEND_SMS_For_Admin"("CompanyKey" varchar DEFAULT NULL, "SendDiv" varchar DEFAULT '',
-  "TR_PHONE" varchar DEFAULT '', "TR_MSG" varchar DEFAULT '')
-RETURNS integer LANGUAGE sql AS $$
-  INSERT INTO "Sms_Tran" ("CompanyKey", "SendDiv", "TR_PHONE", "TR_MSG", "Price")
-  VALUES (COALESCE($1, ''), COALESCE($2, ''), regexp_replace(COALESCE($3, ''), '\D', '', 'g'), COALESCE($4, ''), 0)
-  RETURNING "TR_NUM";
-$$;

@@ -491,27 +491,6 @@ LANGUAGE sql STABLE AS $$
   ORDER BY a."RegDate" DESC, a."AttendIdx" DESC
 $$;
 
--- the member's messages from the send queue; SelectDiv A sent SMS (SC_LOG), B waiting SMS (SC_TRAN),
--- C sent LMS/MMS (MMS_LOG), D waiting LMS/MMS (MMS_MSG); other divisions hold nothing here.
--- SmsIdx: one message (frmSmsMMSDetail). OneDayTF: only TargetDate's day, else from TargetDate on.
-CREATE OR REPLACE FUNCTION "SP_SMS_SELECT_FOR_ALL"("AdminCode" varchar DEFAULT NULL, "MemberCode" varchar DEFAULT NULL, "TargetDate" timestamp DEFAULT NULL,
-  "OneDayTF" boolean DEFAULT false, "SelectDiv" varchar DEFAULT 'A', "SmsIdx" integer DEFAULT NULL, "CompanyKey" varchar DEFAULT NULL)
-RETURNS TABLE("TR_NUM" integer, "SmsTable" varchar, "MsgDiv" varchar, "TR_SENDDATE" timestamp, "TR_RSLTSTAT" varchar, "FILE_PATH1" varchar,
-  "result_name" varchar, "ColorNumber" integer, "TR_PHONE" varchar, "TR_MSG" text, "TR_CALLBACK" varchar, "MemberIdx" integer)
-LANGUAGE sql STABLE AS $$
-  SELECT t."TR_NUM", (CASE WHEN t."MsgDiv" = 'SMS' THEN CASE WHEN t."TR_SENDSTAT" = '2' THEN 'SC_LOG' ELSE 'SC_TRAN' END
-                          ELSE CASE WHEN t."TR_SENDSTAT" = '2' THEN 'MMS_LOG' ELSE 'MMS_MSG' END END)::varchar,
-         t."MsgDiv", t."TR_SENDDATE", t."TR_RSLTSTAT", t."FILE_PATH1", COALESCE(r."result_name", '')::varchar,
-         COALESCE(r."ColorNumber", -16777216), t."TR_PHONE", t."TR_MSG", t."TR_CALLBACK", t."MemberIdx"
-  FROM "Sms_Tran" t LEFT JOIN "Sms_ResultCode" r ON r."TR_RSLTSTAT" = t."TR_RSLTSTAT"
-  WHERE NOT t."DeleteTF" AND (t."CompanyKey" = COALESCE($1, $7) OR $1 IS NULL AND $7 IS NULL)
-    AND CASE WHEN $6 IS NOT NULL THEN t."TR_NUM" = $6
-        ELSE t."MemberIdx" = NULLIF(trim($2), '')::integer
-             AND CASE COALESCE($5, 'A') WHEN 'A' THEN t."MsgDiv" = 'SMS' AND t."TR_SENDSTAT" = '2' WHEN 'B' THEN t."MsgDiv" = 'SMS' AND t."TR_SENDSTAT" <> '2'
-                  WHEN 'C' THEN t."MsgDiv" <> 'SMS' AND t."TR_SENDSTAT" = '2' WHEN 'D' THEN t."MsgDiv" <> 'SMS' AND t."TR_SENDSTAT" <> '2' ELSE false END
-             AND ($3 IS NULL OR CASE WHEN COALESCE($4, false) THEN t."TR_SENDDATE"::date = $3::date ELSE t."TR_SENDDATE" >= $3::date END) END
-  ORDER BY t."TR_SENDDATE" DESC, t."TR_NUM" DESC
-$$;
 
 CREATE OR REPLACE FUNCTION "SP_Company_Call_SELECT_FOR_MemberList"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" varchar DEFAULT NULL,
   "StartDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL, "Keyword" varchar DEFAULT '')

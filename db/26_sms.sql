@@ -330,32 +330,3 @@ BEGIN
   RETURN v;
 END $$;
 
----------------------------------------------------------------------------------------------
--- Members (minimal, as frmMemberReg calls it; the member domain's file holds the full one)
----------------------------------------------------------------------------------------------
-CREATE OR REPLACE FUNCTION "SP_Member_INSERT"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT 0,
-  "MemberName" varchar DEFAULT '', "SmsDenyTF" boolean DEFAULT false, "Tel" varchar DEFAULT '', "MobileC" varchar DEFAULT '',
-  "MobileP" varchar DEFAULT '', "MobileMemoP" varchar DEFAULT '', "SchoolID" varchar DEFAULT '', "GradeIdx" varchar DEFAULT '0',
-  "NickName" varchar DEFAULT '', "MotherName" varchar DEFAULT '', "FatherName" varchar DEFAULT '', "Jumin" varchar DEFAULT '',
-  "ManTF" boolean DEFAULT true, "SchoolName" varchar DEFAULT '', "BrithYear" integer DEFAULT 0, "BirthDay" varchar DEFAULT '',
-  "BrithSunTF" boolean DEFAULT true, "SchoolDiv" varchar DEFAULT 'A', "SchoolGrade" integer DEFAULT 0, "SchoolClass" integer DEFAULT 0,
-  "SchoolNumber" varchar DEFAULT '', "RfCardNumber" varchar DEFAULT '', "RfCardNumberReal" varchar DEFAULT '', "Email" varchar DEFAULT '',
-  "Zip" varchar DEFAULT '', "Address1" varchar DEFAULT '', "Address2" varchar DEFAULT '', "EtcMemo" varchar DEFAULT '')
-RETURNS integer LANGUAGE plpgsql AS $$
-#variable_conflict use_column
-DECLARE p_company varchar := "CompanyKey"; p_idx integer := COALESCE("MemberIdx", 0); v integer;
-BEGIN
-  IF p_idx = 0 THEN
-    INSERT INTO "Member" ("CompanyKey") VALUES (p_company) RETURNING "MemberIdx" INTO p_idx;
-  END IF;
-  UPDATE "Member" m SET "MemberName" = COALESCE($3, ''), "SmsDenyTF" = COALESCE($4, false), "Tel" = COALESCE($5, ''),
-    "MobileC" = COALESCE($6, ''), "MobileP" = COALESCE($7, ''), "MobileMemoP" = COALESCE($8, ''), "SchoolID" = COALESCE($9, ''),
-    "GradeIdx" = COALESCE(NULLIF($10, '')::integer, 0), "NickName" = COALESCE($11, ''), "MotherName" = COALESCE($12, ''),
-    "FatherName" = COALESCE($13, ''), "Jumin" = COALESCE($14, ''), "ManTF" = COALESCE($15, true), "SchoolName" = COALESCE($16, ''),
-    "BrithYear" = COALESCE($17, 0), "BirthDay" = COALESCE($18, ''), "BrithSunTF" = COALESCE($19, true), "SchoolDiv" = COALESCE($20, 'A'),
-    "SchoolGrade" = COALESCE($21, 0), "SchoolClass" = COALESCE($22, 0), "SchoolNumber" = COALESCE($23, ''),
-    "RfCardNumber" = COALESCE($24, ''), "RfCardNumberReal" = COALESCE($25, ''), "Email" = COALESCE($26, ''), "Zip" = COALESCE($27, ''),
-    "Address1" = COALESCE($28, ''), "Address2" = COALESCE($29, ''), "EtcMemo" = COALESCE($30, '')
-  WHERE m."CompanyKey" = p_company AND m."MemberIdx" = p_idx RETURNING m."MemberIdx" INTO v;
-  RETURN COALESCE(v, 0);
-END $$;
