@@ -30,6 +30,22 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub SuspendedCompanyIsRefusedWithItsMessage()
+        Dim key As String = CStr(Query("SP_Company_INSERT", "@NewRegTF", True, "@UserID", "stopuser", "@UserName", "정지학원").Rows(0)(0))
+        Query("SP_User_INSERT", "@CompanyKey", key, "@UserIdx", 0, "@UserName", "정지", "@UserID", "stopuser", "@UserPWD", NControlLibrary3.DF.fnReturnMD5("pw"))
+        Sql("UPDATE ""Company"" SET ""CompanyStatus"" = 'UB' WHERE ""CompanyKey"" = '" & key & "'")
+        Using closer As New DialogCloser(), frm As New frmMainLogin()
+            frm.Show()
+            frm.txtUserID.Text = "stopuser"
+            frm.txtUserPWD.Text = "pw"
+            frm.btnLogin.PerformClick()
+            Assert.NotEqual(DialogResult.OK, frm.DialogResult)
+            Assert.Contains("일시 정지 아이디", closer.AllText)
+            Assert.Contains("[frmPayBillingAdd]", closer.AllText)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordFailsAndFiveEndTheProgram()
         Using closer As New DialogCloser(), frm As New frmMainLogin()
             frm.Show()

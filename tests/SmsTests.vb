@@ -10,10 +10,7 @@ Public Class SmsTests
         LoginGuest()
         Static charged As Boolean
         If charged Then Return
-        Dim p = Process.Start(New ProcessStartInfo("psql", "-h " & IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../.run")) & " -p 54329 -U postgres -q raldelin -c " &
-            """INSERT INTO \""Company_SmsCharge\"" (\""CompanyKey\"", \""ChargePoint\"", \""PayedTF\"", \""ChargeTF\"") VALUES ('DEMO000001', 100000, true, true)""") With {.UseShellExecute = False})
-        p.WaitForExit()
-        Assert.Equal(0, p.ExitCode)
+        Sql("INSERT INTO ""Company_SmsCharge"" (""CompanyKey"", ""ChargePoint"", ""PayedTF"", ""ChargeTF"") VALUES ('DEMO000001', 100000, true, true)")
         charged = True
     End Sub
 

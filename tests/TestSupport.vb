@@ -77,4 +77,16 @@ Public Module TestSteps
             Return dt
         End Using
     End Function
+
+    ''' <summary>A test's own SQL statement on the database that start-db.sh runs (psql).</summary>
+    Public Sub Sql(ByVal statement As String)
+        Dim run As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../.run"))
+        Dim info As New ProcessStartInfo("psql", "-h " & run & " -p 54329 -U postgres -q -v ON_ERROR_STOP=1 raldelin") With {.UseShellExecute = False, .RedirectStandardInput = True}
+        Using p As Process = Process.Start(info)
+            p.StandardInput.WriteLine(statement)
+            p.StandardInput.Close()
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
 End Module
