@@ -196,7 +196,7 @@ Partial Public Class frmMainMDI
                         With lvListItem.Items.Add(row("PhoneNumber"), 0)
                             .UseItemStyleForSubItems = False
                             .ImageIndex = 0
-                            .Tag = New NControlLibrary3.CodeItems(row("VoipIdx"), row("PhoneNumber"), DF.fnReturnDecrypt(row("PhonePwd"), "YOUR_DECRYPT_KEY"))
+                            .Tag = New NControlLibrary3.CodeItems(row("VoipIdx"), row("PhoneNumber"), DF.fnReturnDecrypt(row("PhonePwd"), "TALNEMEX"))
                             .SubItems.Add("X")
 
                         End With

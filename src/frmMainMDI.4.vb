@@ -54,7 +54,7 @@ Partial Public Class frmMainMDI
                 If DR.Item("ServiceProvider") = "LG" Then
 
                     LI = Me.lvInterNetCidNumberLGPre.Items.Add(NControlLibrary3.DF.fnFormatPhoneNumber(DR.Item("PhoneNumber")), 0)
-                    LI.Tag = New CodeItems("", DR.Item("PhoneNumber"), DF.fnReturnDecrypt(DR.Item("PhonePwd"), "YOUR_PHONE_PWD_KEY"))
+                    LI.Tag = New CodeItems("", DR.Item("PhoneNumber"), DF.fnReturnDecrypt(DR.Item("PhonePwd"), "YOUR_ENCRYPTION_KEY"))
                     LI.UseItemStyleForSubItems = False
                     ' In this layout the status is in column 1.
                     LI.SubItems.Add("X").ForeColor = System.Drawing.Color.Red
@@ -62,7 +62,7 @@ Partial Public Class frmMainMDI
 
                     ' Here RowCount equals the current count, so Insert adds at the end.
                     arrLogin.Insert(RowCount, RowCount.ToString & "|" & DR.Item("PhoneNumber") & "|" & "0")
-                    arrPWD.Insert(RowCount, DF.fnReturnDecrypt(DR.Item("PhonePwd"), "YOUR_PHONE_PWD_KEY"))
+                    arrPWD.Insert(RowCount, DF.fnReturnDecrypt(DR.Item("PhonePwd"), "YOUR_ENCRYPTION_KEY"))
 
                     RowCount = RowCount + 1
                 End If
@@ -531,7 +531,7 @@ Partial Public Class frmMainMDI
                         Dim LI As ListViewItem
                         LI = Me.lvInterNetCidNumberLGPre.Items.Add(rsData("PhoneNumber").ToString, 0)
                         LI.UseItemStyleForSubItems = False
-                        LI.Tag = New CodeItems("", rsData("PhoneNumber"), DF.fnReturnDecrypt(rsData("PhonePwd"), "YOUR_PHONE_PWD_KEY"), rsData("OriginalNumber"))
+                        LI.Tag = New CodeItems("", rsData("PhoneNumber"), DF.fnReturnDecrypt(rsData("PhonePwd"), "YOUR_ENCRYPTION_KEY"), rsData("OriginalNumber"))
                         LI.UseItemStyleForSubItems = False
                         ' This layout puts OriginalNumber in column 1 and the status in column 2.
                         ' Both status routines below index column 2.
