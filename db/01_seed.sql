@@ -14,10 +14,10 @@ INSERT INTO "Default_SchoolDiv" VALUES
 INSERT INTO "Default_PasswordQuestion" VALUES
   (1, '기억에 남는 추억의 장소는?'), (2, '자신의 인생 좌우명은?'), (3, '자신의 보물 제1호는?'),
   (4, '가장 기억에 남는 선생님 성함은?'), (5, '다시 태어나면 되고 싶은 것은?'), (6, '유년시절 가장 생각나는 친구 이름은?');
--- member status values are stored as the code compares them (FUNC_MEMBER): 정상/미납/미등록/예약/연기/퇴교
+-- member status codes as the code compares them (FUNC_MEMBER): A 재원, U 미납, N 미등록, W 예약, R 연기, C 졸업, Q 퇴원
 INSERT INTO "Member_Status" VALUES
-  ('정상', '재원', -16744448, 1), ('미납', '미납', -65536, 2), ('미등록', '미등록', -8355712, 3),
-  ('예약', '예약', -1146130, 4), ('연기', '연기', -23296, 5), ('퇴교', '퇴원', -7077677, 6);
+  ('A', '재원', -16744448, 1), ('U', '미납', -65536, 2), ('N', '미등록', -8355712, 3),
+  ('W', '예약', -1146130, 4), ('R', '연기', -23296, 5), ('C', '졸업', -7077677, 6), ('Q', '퇴원', -7077677, 7);
 INSERT INTO "Member_Subject_Status" VALUES ('A', '정상', -16744448, 1), ('C', '연기', -23296, 2), ('B', '종료', -8355712, 3);
 -- A..E as the attend list panel colours them: attend, late, early leave, home, absent
 INSERT INTO "Member_Attend_Div" VALUES
@@ -54,7 +54,7 @@ INSERT INTO "Buy_Status" VALUES ('A', '입금대기', -65536), ('B', '입금확�
 INSERT INTO "Ngram_Agreement" VALUES (1, '이용약관' || E'\r\n\r\n' || '본 프로그램의 이용에 관한 약관입니다. 회원은 학원 운영을 위하여 원생 정보를 등록하며, 등록한 정보의 관리 책임은 회원에게 있습니다.');
 -- bank accounts shown for deposits (example values, no real account)
 INSERT INTO "Talnemex_BankAccount" VALUES (1, '예시은행', '000-0000-0000-00', '예금주');
-INSERT INTO "WiseMentor_TestDiv" VALUES (1, 'WM01', '학습유형검사', 10000, 5000), (2, 'WM02', '진로적성검사', 15000, 7000);
+INSERT INTO "WiseMentor_TestDiv" VALUES (1, 'fitness', '학과계열 선정검사', 10000, 5000), (2, 'tmg', '특목고 적합도 검사', 15000, 7000), (3, 'lnt', '학부모 유형 검사', 10000, 5000);
 INSERT INTO "Program_Attend_Skin" ("SkinTitle", "SizeWidth", "SizeHeight", "FileName", "IsNew") VALUES
   ('기본', 800, 600, 'skin_default', 2), ('와이드', 1280, 720, 'skin_wide', 2);
 INSERT INTO "Velsaza"."KSNET_Card_Define" VALUES

@@ -128,7 +128,7 @@ LANGUAGE sql STABLE AS $$
     JOIN "Member_WeekAttendTime" w ON w."MemberSubjectIdx" = s."MemberSubjectIdx" AND w."AttendTF"
                                   AND w."WeekNumber" = extract(dow FROM now())::integer + 1
     CROSS JOIN cfg
-    WHERE m."CompanyKey" = $1 AND NOT m."DeleteTF" AND m."MemberStatus" IN ('정상', '미납')
+    WHERE m."CompanyKey" = $1 AND NOT m."DeleteTF" AND m."MemberStatus" IN ('A', 'U')
       AND w."TimeEnter" ~ '^\d{1,2}:\d{2}$'
       AND current_date + w."TimeEnter"::time + make_interval(mins => cfg.mins) <= now())
   SELECT DISTINCT d."MemberIdx", CASE WHEN cfg.classtf THEN d."MemberSubjectIdx" ELSE 0 END

@@ -67,8 +67,8 @@ BEGIN
   IF NOT v_do THEN
     UPDATE "Member_Subject" ms SET "SubjectStatus" = 'B'
     WHERE ms."CompanyKey" = k AND ms."SubjectIdx" = v_idx AND ms."SubjectStatus" <> 'B' AND NOT ms."DeleteTF";
-    UPDATE "Member" m SET "MemberStatus" = '퇴교'
-    WHERE m."CompanyKey" = k AND NOT m."DeleteTF" AND m."MemberStatus" <> '퇴교'
+    UPDATE "Member" m SET "MemberStatus" = 'Q'
+    WHERE m."CompanyKey" = k AND NOT m."DeleteTF" AND m."MemberStatus" <> 'Q'
       AND EXISTS (SELECT 1 FROM "Member_Subject" x WHERE x."MemberIdx" = m."MemberIdx" AND x."SubjectIdx" = v_idx AND NOT x."DeleteTF")
       AND NOT EXISTS (SELECT 1 FROM "Member_Subject" x WHERE x."MemberIdx" = m."MemberIdx" AND x."SubjectStatus" <> 'B' AND NOT x."DeleteTF");
   END IF;

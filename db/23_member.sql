@@ -52,7 +52,7 @@ DECLARE v_idx integer := COALESCE($2, 0);
 BEGIN
   IF COALESCE(trim($3), '') = '' THEN RETURN -1; END IF;
   IF v_idx = 0 THEN
-    INSERT INTO "Member" ("CompanyKey", "MemberName", "MemberStatus") VALUES ($1, trim($3), '미등록') RETURNING "Member"."MemberIdx" INTO v_idx;
+    INSERT INTO "Member" ("CompanyKey", "MemberName", "MemberStatus") VALUES ($1, trim($3), 'N') RETURNING "Member"."MemberIdx" INTO v_idx;
   ELSIF NOT EXISTS (SELECT 1 FROM "Member" x WHERE x."MemberIdx" = v_idx AND x."CompanyKey" = $1 AND NOT x."DeleteTF") THEN
     RETURN -2;
   END IF;
@@ -208,13 +208,13 @@ DECLARE m record;
 BEGIN
   SELECT * INTO m FROM "Member" x WHERE x."CompanyKey" = $1 AND x."MemberIdx" = $2 AND NOT x."DeleteTF";
   IF NOT FOUND THEN RETURN 0; END IF;
-  IF m."MemberEndDate" IS NOT NULL AND m."MemberStatus" IN ('미등록', '퇴교')
+  IF m."MemberEndDate" IS NOT NULL AND m."MemberStatus" IN ('C', 'N', 'Q')
      AND NOT EXISTS (SELECT 1 FROM "Member_Subject" s WHERE s."MemberIdx" = $2 AND s."SubjectStatus" = 'A' AND NOT s."DeleteTF") THEN
     RETURN -2;
   END IF;
   UPDATE "Member_Subject" s SET "SubjectStatus" = 'B', "EndDate" = COALESCE($3, now())
   WHERE s."MemberIdx" = $2 AND s."SubjectStatus" <> 'B' AND NOT s."DeleteTF";
-  UPDATE "Member" x SET "MemberStatus" = '미등록', "MemberEndDate" = COALESCE($3, now()) WHERE x."MemberIdx" = $2;
+  UPDATE "Member" x SET "MemberStatus" = 'C', "MemberEndDate" = COALESCE($3, now()) WHERE x."MemberIdx" = $2;
   RETURN $2;
 END $$;
 
@@ -222,7 +222,7 @@ END $$;
 CREATE OR REPLACE FUNCTION "SP_Member_UPDATE_FOR_Delete"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT NULL)
 RETURNS integer LANGUAGE sql AS $$
   WITH u AS (UPDATE "Member" x SET "DeleteTF" = true
-             WHERE x."CompanyKey" = $1 AND x."MemberIdx" = $2 AND NOT x."DeleteTF" AND x."MemberStatus" NOT IN ('정상', '미납')
+             WHERE x."CompanyKey" = $1 AND x."MemberIdx" = $2 AND NOT x."DeleteTF" AND x."MemberStatus" NOT IN ('A', 'U')
              RETURNING x."MemberIdx")
   SELECT COALESCE((SELECT "MemberIdx" FROM u), 0)
 $$;
@@ -231,7 +231,7 @@ $$;
 CREATE OR REPLACE FUNCTION "SP_UP_Member_SELECT_FOR_OverMemberInfo_List"("CompanyKey" varchar DEFAULT NULL, "MemberStatus" varchar DEFAULT '', "Keyword" varchar DEFAULT '')
 RETURNS SETOF "Member_View" LANGUAGE sql STABLE AS $$
   SELECT * FROM "Member_View" m WHERE m."CompanyKey" = $1 AND NOT m."DeleteTF"
-    AND (m."MemberEndDate" IS NOT NULL OR m."MemberStatus" = '퇴교') AND m."MemberStatus" NOT IN ('정상', '미납')
+    AND (m."MemberEndDate" IS NOT NULL OR m."MemberStatus" = 'Q') AND m."MemberStatus" NOT IN ('A', 'U')
     AND member_status_in(m."MemberStatus", $2) AND member_matches(m, $3)
   ORDER BY m."MemberName", m."MemberIdx"
 $$;
@@ -425,7 +425,7 @@ BEGIN
   WHERE s."MemberSubjectIdx" = v_idx AND s."MemberIdx" = $2;
   IF NOT FOUND THEN RETURN -2; END IF;
   IF v_status = 'A' THEN
-    UPDATE "Member" m SET "MemberStatus" = '정상' WHERE m."MemberIdx" = $2 AND m."MemberStatus" IN ('미등록', '예약', '퇴교');
+    UPDATE "Member" m SET "MemberStatus" = 'A' WHERE m."MemberIdx" = $2 AND m."MemberStatus" IN ('N', 'W', 'Q');
   END IF;
   RETURN v_idx;
 END $$;
@@ -436,7 +436,7 @@ RETURNS integer LANGUAGE plpgsql AS $$
 BEGIN
   UPDATE "Member_Subject" s SET "DeleteTF" = true WHERE s."CompanyKey" = $1 AND s."MemberIdx" = $2 AND s."MemberSubjectIdx" = $3 AND NOT s."DeleteTF";
   IF NOT FOUND THEN RETURN 0; END IF;
-  UPDATE "Member" m SET "MemberStatus" = '미등록' WHERE m."MemberIdx" = $2 AND m."MemberStatus" IN ('정상', '미납')
+  UPDATE "Member" m SET "MemberStatus" = 'N' WHERE m."MemberIdx" = $2 AND m."MemberStatus" IN ('A', 'U')
     AND NOT EXISTS (SELECT 1 FROM "Member_Subject" s WHERE s."MemberIdx" = $2 AND s."SubjectStatus" = 'A' AND NOT s."DeleteTF");
   RETURN $3;
 END $$;

@@ -8,12 +8,9 @@
 CREATE OR REPLACE FUNCTION pay_filter(p varchar) RETURNS integer LANGUAGE sql IMMUTABLE AS $$
   SELECT NULLIF(NULLIF(trim(COALESCE(p, '')), ''), '0')::integer $$;
 
--- a member's unpaid total sets the member's status: 미납 while anything is owed, 정상 once paid
+-- a member who pays is enrolled (재원); what is owed shows in the receivables, not in the status
 CREATE OR REPLACE FUNCTION pay_member_status(p_member integer) RETURNS void LANGUAGE sql AS $$
-  UPDATE "Member" m SET "MemberStatus" = CASE WHEN u.owed > 0 THEN '미납' ELSE '정상' END
-  FROM (SELECT COALESCE(sum("UncollectMoney"), 0) AS owed FROM "Member_Subject"
-        WHERE "MemberIdx" = p_member AND NOT "DeleteTF") u
-  WHERE m."MemberIdx" = p_member AND (m."MemberStatus" IN ('정상', '미납', '미등록')) $$;
+  UPDATE "Member" m SET "MemberStatus" = 'A' WHERE m."MemberIdx" = p_member AND m."MemberStatus" = 'N' $$;
 
 ---------------------------------------------------------------------------------------------
 -- Taking a payment (frmMemberPay)

@@ -57,7 +57,7 @@ DECLARE
   v_last record; v_div varchar; v_text varchar;
 BEGIN
   SELECT x.* INTO m FROM "Member" x
-  WHERE x."CompanyKey" = p_company AND NOT x."DeleteTF" AND x."MemberStatus" <> '퇴교' AND (
+  WHERE x."CompanyKey" = p_company AND NOT x."DeleteTF" AND x."MemberStatus" <> 'Q' AND (
         (p_div = 'B' AND p_key <> '' AND x."SchoolID" = p_key)
      OR (p_div = 'C' AND length(p_key) >= 4 AND x."MobileC" = regexp_replace(p_key, '\D', '', 'g'))
      OR (p_div = 'D' AND length(p_key) >= 4 AND x."MobileP" = regexp_replace(p_key, '\D', '', 'g'))

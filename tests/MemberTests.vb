@@ -35,7 +35,7 @@ Public Class MemberTests
             idx = frm.fnMemberIdx()
             Assert.True(idx > 0)
             Assert.Equal(suggested, Member(idx)("SchoolID"))
-            Assert.Equal("미등록", Member(idx)("MemberStatus"))
+            Assert.Equal("N", Member(idx)("MemberStatus"))
         End Using
         Using closer As New DialogCloser(), frm As New frmMemberReg(idx)
             frm.Show()
@@ -106,6 +106,7 @@ Public Class MemberTests
         Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
             frm.Show()
             frm.btnSearchPanelOpenClose.PerformClick()
+            frm.cboMemberStatusDiv.SelectedIndex = 0
             frm.txtSearchKeyword.Text = Tag
             frm.btnSearch.PerformClick()
             Assert.Contains("정보가" & Tag, Names(frm.lvList))
@@ -123,7 +124,7 @@ Public Class MemberTests
         LoginGuest()
         Dim a As Integer = AddMember("졸업" & Tag)
         Enrol(a)
-        Assert.Equal("정상", Member(a)("MemberStatus"))
+        Assert.Equal("A", Member(a)("MemberStatus"))
         Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
             frm.Show()
             frm.UcMemberInfoBase1.fnGetMemberIdx = a
@@ -131,7 +132,7 @@ Public Class MemberTests
             Assert.Contains("재원상태의 학생은 삭제할 수 없습니다", closer.AllText)
             Assert.NotNull(Member(a))
             Press(frm.btnMemberEnd.btnMyButtons)
-            Assert.Equal("미등록", Member(a)("MemberStatus"))
+            Assert.Equal("C", Member(a)("MemberStatus"))
             Assert.Equal(0, Query("SP_Member_Subject_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Select("SubjectStatus = 'A'").Length)
             Press(frm.btnMemberEnd.btnMyButtons)
             Assert.Contains("이미 졸업한 학생입니다", closer.AllText)
@@ -229,7 +230,7 @@ Public Class MemberTests
             frm.btnOK.PerformClick()
             Assert.Equal(DialogResult.OK, frm.DialogResult)
         End Using
-        Assert.Equal("미등록", Member(a)("MemberStatus"))
+        Assert.Equal("C", Member(a)("MemberStatus"))
         Dim subj As DataRow = Query("SP_Member_Subject_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)
         Assert.Equal("B", subj("SubjectStatus"))
         Assert.Equal(10000, CInt(subj("UncollectMoney")))
