@@ -370,7 +370,7 @@ Public Class frmMemberSubjectReg
                 .Add("@MonthlyDay", SqlDbType.Int).Value = fnComboData(Me.cboMonthlyDay)
 
                 .Add("@AutoTermTF", SqlDbType.Bit).Value = chkAutoTermTF.Checked
-                .Add("@UncollectMoney", SqlDbType.Int).Value = Me.txtUncollectMoney.MoneyValue
+                .Add("@UncollectMoney", SqlDbType.Int).Value = Val(Me.txtUncollectMoney.MoneyValue)
             End With
 
             Call strConn.Open()

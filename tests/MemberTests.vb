@@ -239,4 +239,72 @@ Public Class MemberTests
             Assert.Contains("퇴원" & Tag, Names(frm.lvList))
         End Using
     End Sub
+
+    ''' <summary>Lets act drive each modal form of type T once (posted to its own message loop); others are cancelled.</summary>
+    Private Shared Sub Drive(Of T As Form)(ByVal closer As DialogCloser, ByVal act As Action(Of T))
+        Dim seen As New HashSet(Of Form)
+        closer.OnDialog = Function(f)
+                              If Not TypeOf f Is T Then Return False
+                              If seen.Add(f) Then f.BeginInvoke(Sub()
+                                                                     Try
+                                                                         act(DirectCast(f, T))
+                                                                     Catch ex As Exception
+                                                                         closer.Messages.Add("!" & ex.Message)
+                                                                     End Try
+                                                                     If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
+                                                                 End Sub)
+                              Return True
+                          End Function
+    End Sub
+
+    Private Shared Function Tab(ByVal frm As frmMemberInfo, ByVal page As TabPage) As ListView
+        frm.UcMemberInfoDetail1.TabControl1.SelectedTab = page
+        Application.DoEvents()
+        Return page.Controls.OfType(Of ListView)().Concat(page.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.OfType(Of ListView)())).First()
+    End Function
+
+    <Fact>
+    Public Sub SubjectsAndPointsAreGivenFromMemberInfoAndShownInItsTabs()
+        LoginGuest()
+        Dim subject As String = "수학" & Tag
+        Query("SP_Company_Subject_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@Idx", 0, "@Subject", subject, "@DoTF", True, "@Price", 90000, "@AttendTimeIdx", 0)
+        Dim a As Integer = AddMember("수업" & Tag)
+        Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
+            frm.Show()
+            frm.UcMemberInfoBase1.fnGetMemberIdx = a
+            Dim d As ucMemberInfoDetail = frm.UcMemberInfoDetail1
+            Drive(Of frmMemberSubjectReg)(closer, Sub(f)
+                                                     f.cboSubject.SelectedIndex = f.cboSubject.FindStringExact(subject)
+                                                     Assert.Equal("90,000", f.txtPrice.Text)
+                                                     f.btnOK.PerformClick()
+                                                 End Sub)
+            Press(frm.btnSubjectReg.btnMyButtons)
+            Dim lv As ListView = Tab(frm, d.TabPage2)
+            Assert.Equal(subject, lv.Items(0).Text)
+            Assert.Equal("90,000", lv.Items(0).SubItems(4).Text)
+            Drive(Of frmMemberPointReg)(closer, Sub(f)
+                                                   f.txtPoint.Text = "500" : f.txtMemo.Text = "상점"
+                                                   f.btnOK.PerformClick()
+                                               End Sub)
+            Press(frm.btnPoint.btnMyButtons)
+            lv = Tab(frm, d.TabPage6)
+            Assert.Equal("500|상점", lv.Items(0).SubItems(2).Text & "|" & lv.Items(0).SubItems(3).Text)
+            lv.Items(0).Selected = True
+            Drive(Of frmMemberPointReg)(closer, Sub(f)
+                                                   Assert.Equal("500", f.txtPoint.Text)
+                                                   f.rdoMinus.Checked = True
+                                                   f.btnOK.PerformClick()
+                                               End Sub)
+            d.btnPointModify.PerformClick()
+            Assert.Equal("차감|-500", lv.Items(0).SubItems(1).Text & "|" & lv.Items(0).SubItems(2).Text)
+            lv.Items(0).Selected = True
+            d.btnPointRemove.PerformClick()
+            Assert.Equal(0, lv.Items.Count)
+            Query("SP_Member_Point_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a, "@PointIdx", 0, "@MemberPoint", 70, "@EtcMemo", "")
+            d.btnPointInit.PerformClick()
+            Assert.Equal(0, Query("SP_Member_Point_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", CStr(a)).Rows.Count)
+            Assert.Contains("포인트를 초기화", closer.AllText)
+            Assert.DoesNotContain("!", closer.AllText)
+        End Using
+    End Sub
 End Class
