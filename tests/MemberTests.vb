@@ -1,4 +1,5 @@
 Imports RaldeLin
+Imports System.Drawing
 
 Public Class MemberTests
     Private Shared ReadOnly Tag As String = DateTime.Now.ToString("HHmmssfff")
@@ -305,6 +306,42 @@ Public Class MemberTests
             Assert.Equal(0, Query("SP_Member_Point_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", CStr(a)).Rows.Count)
             Assert.Contains("포인트를 초기화", closer.AllText)
             Assert.DoesNotContain("!", closer.AllText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub APhotoPickedFromAFileIsSavedAndViewed()
+        LoginGuest()
+        Dim a As Integer = AddMember("사진" & Tag)
+        Dim png As String = IO.Path.Combine(IO.Path.GetTempPath(), "photo" & Tag & ".png")
+        Using bmp As New Bitmap(40, 50)
+            bmp.SetPixel(1, 1, Color.Red) : bmp.Save(png, Imaging.ImageFormat.Png)
+        End Using
+        Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
+            frm.Show()
+            frm.UcMemberInfoBase1.fnGetMemberIdx = a
+            Dim seen As New HashSet(Of Form)
+            closer.OnDialog = Function(f)
+                                  Dim t = TryCast(f, frmMemberPhotoTake)
+                                  If t Is Nothing Then ' Mono's file dialog, already in the temp folder with the file's name: its Open button
+                                      f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                                      Return True
+                                  End If
+                                  If seen.Add(f) Then t.BeginInvoke(Sub()
+                                                                        t.OpenFileDialog1.FileName = png
+                                                                        t.btnPhotoTake.PerformClick()
+                                                                        t.btnOK.PerformClick()
+                                                                    End Sub)
+                                  Return True
+                              End Function
+            Press(frm.btnPhoto.btnMyButtons)
+            Dim pic As PictureBox = frm.UcMemberInfoBase1.UcMemberPhoto1.picMemberPhoto
+            Assert.Equal(New Size(40, 50), pic.Image.Size)
+            Assert.True(CType(Query("SP_Member_Photo_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)("PhotoImage"), Byte()).Length > 0)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pic, {EventArgs.Empty})
+            Dim view As frmMemberPhotoView = Application.OpenForms.OfType(Of frmMemberPhotoView)().Single()
+            Assert.Equal(New Size(40, 50), view.picMemberPhoto.Image.Size)
+            view.Close()
         End Using
     End Sub
 End Class
