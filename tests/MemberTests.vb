@@ -344,4 +344,22 @@ Public Class MemberTests
             view.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub MembersByClassListsTheClassMembers()
+        LoginGuest()
+        Dim subject As String = "반별" & Tag
+        Dim sIdx As Integer = CInt(Query("SP_Company_Subject_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@Idx", 0, "@Subject", subject, "@Price", 1000).Rows(0)(0))
+        For Each name As String In {"반가" & Tag, "반나" & Tag}
+            Query("SP_Member_Subject_INSERT2", "@CompanyKey", VAR_COMPANY_KEY, "@Memberidx", AddMember(name), "@MemberSubjectidx", 0, "@Price", 1000,
+                  "@StartDate", Today, "@EndDate", Today.AddMonths(1), "@SubjectStatus", "A", "@Subjectidx", sIdx, "@UncollectMoney", 0)
+        Next
+        Using closer As New DialogCloser(), frm As New frmMemberStatusForClassDetail()
+            frm.Show()
+            frm.lvSubject.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = subject).Selected = True
+            Application.DoEvents()
+            Assert.Equal("반가" & Tag & "|반나" & Tag, String.Join("|", frm.lvMember.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).OrderBy(Function(n) n)))
+            Assert.Equal("", closer.AllText)
+        End Using
+    End Sub
 End Class
