@@ -1,5 +1,4 @@
 Imports RaldeLin
-Imports System.Drawing
 
 Public Class MemberTests
     Private Shared ReadOnly Tag As String = DateTime.Now.ToString("HHmmssfff")
@@ -314,8 +313,8 @@ Public Class MemberTests
         LoginGuest()
         Dim a As Integer = AddMember("사진" & Tag)
         Dim png As String = IO.Path.Combine(IO.Path.GetTempPath(), "photo" & Tag & ".png")
-        Using bmp As New Bitmap(40, 50)
-            bmp.SetPixel(1, 1, Color.Red) : bmp.Save(png, Imaging.ImageFormat.Png)
+        Using bmp As New Drawing.Bitmap(40, 50)
+            bmp.SetPixel(1, 1, Drawing.Color.Red) : bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
         Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
             frm.Show()
@@ -336,11 +335,11 @@ Public Class MemberTests
                               End Function
             Press(frm.btnPhoto.btnMyButtons)
             Dim pic As PictureBox = frm.UcMemberInfoBase1.UcMemberPhoto1.picMemberPhoto
-            Assert.Equal(New Size(40, 50), pic.Image.Size)
+            Assert.Equal(New Drawing.Size(40, 50), pic.Image.Size)
             Assert.True(CType(Query("SP_Member_Photo_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)("PhotoImage"), Byte()).Length > 0)
             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pic, {EventArgs.Empty})
             Dim view As frmMemberPhotoView = Application.OpenForms.OfType(Of frmMemberPhotoView)().Single()
-            Assert.Equal(New Size(40, 50), view.picMemberPhoto.Image.Size)
+            Assert.Equal(New Drawing.Size(40, 50), view.picMemberPhoto.Image.Size)
             view.Close()
         End Using
     End Sub
