@@ -361,4 +361,71 @@ Public Class MemberTests
             Assert.Equal("", closer.AllText)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AFingerprintIsReadSavedAndRemovedFromMemberInfo()
+        LoginGuest()
+        Dim a As Integer = AddMember("지문" & Tag)
+        VARS_DBCONNECT.VAR_FINGERDB_PATH = IO.Path.Combine(IO.Path.GetTempPath(), "FingerDB" & Tag & ".mdb")
+        IO.File.WriteAllBytes(VARS_DBCONNECT.VAR_FINGERDB_PATH, {})
+        Suprema.UFScannerManager.AttachScanner({7, 8, 9})
+        Dim have = Function() CInt(Query("SP_Member_SELECT_FOR_MemberInfoDetail", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)("HaveFingerTF"))
+        Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
+            frm.Show()
+            frm.UcMemberInfoBase1.fnGetMemberIdx = a
+            Dim d As ucMemberInfoDetail = frm.UcMemberInfoDetail1
+            d.fnGetMemberIdx = a ' as the list's selection sets both
+            Drive(Of frmMemberRegFingerprint)(closer, Sub(f)
+                                                         f.btnRead.PerformClick()
+                                                         Dim until As Date = Now.AddSeconds(15)
+                                                         Do Until f.btnOK.Enabled OrElse Now > until
+                                                             Application.DoEvents() : Threading.Thread.Sleep(20)
+                                                         Loop
+                                                         f.btnOK.PerformClick()
+                                                     End Sub)
+            Press(d.btnChangeFinger)
+            Assert.True(have() = 1, closer.AllText)
+            Assert.Equal("등록됨", d.txtFingerPrint.Text)
+            Drive(Of frmMemberRegFingerprint)(closer, Sub(f) f.btnRemove.PerformClick())
+            Press(d.btnChangeFinger)
+            Assert.Equal(0, have())
+            Assert.DoesNotContain("!", closer.AllText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MemberInfoTabsShowPaymentsAttendanceCounsellingSmsAndCalls()
+        LoginGuest()
+        Sql("INSERT INTO ""Company_SmsCharge"" (""CompanyKey"", ""ChargePoint"", ""PayedTF"", ""ChargeTF"") VALUES ('DEMO000001', 1000, true, true)")
+        Dim n As String = StrReverse(Tag), mobile As String = "011" & Tag.Substring(1, 8)
+        Dim a As Integer = AddMember("탭" & n, mobile)
+        Assert.True(FUNC_MEMBER.fnMember_SubjectReg(a, 30000, Today.AddMonths(-1), Today, "", "A", 0, 0, 0))
+        Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
+            Using pay As New frmMemberPay(a) ' as PayTests pays in cash
+                pay.Show()
+                NControlLibrary3.DF.fnSetComboIdx(pay.cboPaymentDiv, "A")
+                pay.lvPayment.Items(pay.lvPayment.Items.Count - 1).Checked = True
+                pay.btnOK.PerformClick()
+            End Using
+            Assert.True(FUNC_MEMBER.fnMemberAttend(a, 0, 0, Now, "A", "출석" & n, False, False))
+            Query("SP_Member_Counsel_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@Memberidx", a, "@CounselTitle", "상담" & n, "@RegDate", Now)
+            Assert.True(mdCommonFunction.fnSendSMS_ForMember(frm, CStr(a), mobile, "0212345678", "문자" & n, False, Now, "A"))
+            Query("SP_Company_Call_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@CallIdx", 0, "@SenderNumber", mobile, "@ReceiverLine", "07011112222")
+            frm.Show()
+            frm.UcMemberInfoBase1.fnGetMemberIdx = a
+            Dim d As ucMemberInfoDetail = frm.UcMemberInfoDetail1
+            d.fnGetMemberIdx = a ' as the list's selection sets both
+            Dim shown = Function(page As TabPage, lv As ListView)
+                            d.TabControl1.SelectedTab = page
+                            Application.DoEvents()
+                            Return String.Join("|", lv.Items.Cast(Of ListViewItem)().SelectMany(Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem)()).Select(Function(x) x.Text))
+                        End Function
+            Assert.Contains("30,000", shown(d.TabPage9, d.lvPayment))
+            Assert.Contains("출석" & n, shown(d.TabPage3, d.lvAttendList))
+            Assert.Contains("상담" & n, shown(d.TabPage4, d.lvCounsel))
+            Assert.Contains("문자" & n, shown(d.TabPage5, d.lvSMS))
+            Assert.Contains(mobile.Substring(3), shown(d.TabPage7, d.lvCall).Replace("-", ""))
+            Assert.Equal("", closer.AllText)
+        End Using
+    End Sub
 End Class
