@@ -83,6 +83,7 @@ Public Class AttendTests
             For Each m In {late, onTime, noCheck}
                 Assert.True(desk.fnAttendProcess("B", SchoolID(m(0)), "K"))
             Next
+            desk.Close()
         End Using
         Assert.Equal("B", AttendOf(late(0)))
         Assert.Equal("A", AttendOf(onTime(0)))
@@ -135,6 +136,7 @@ Public Class AttendTests
                 Using desk As New frmMainAttendManager(Nothing)
                     desk.Show()
                     desk.fnAttendProcess("B", SchoolID(m(0)), "K")
+                    desk.Close()
                 End Using
             Next
             frm.btnSearch.PerformClick()
@@ -182,6 +184,7 @@ Public Class AttendTests
         Using desk As New frmMainAttendManager(Nothing)
             desk.Show()
             desk.fnAttendProcess("B", SchoolID(m(0)), "K")
+            desk.Close()
         End Using
         Dim days As Integer = Date.DaysInMonth(Today.Year, Today.Month)
         Dim due As Integer = Enumerable.Range(1, days).Count(Function(d) New Date(Today.Year, Today.Month, d).DayOfWeek = Today.DayOfWeek)
@@ -219,6 +222,7 @@ Public Class AttendTests
             desk.Show()
             desk.mnuSkinReg.PerformClick()
             Assert.Contains("테스트스킨", desk.Text)
+            desk.Close()
         End Using
         VAR_IS_ADMIN = False
         Dim skins = Query("SP_UP_Program_Attend_Skin_SELECT_FOR_Combo", "@IsNew", 2)
