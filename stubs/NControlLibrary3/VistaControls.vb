@@ -44,11 +44,6 @@ Namespace VistaControls
             Return d.ToString(If(InputAutoComma, "#,##0.##########", "0.##########"))
         End Function
 
-        Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
-            If keyData = Keys.Enter Then Return True
-            Return MyBase.IsInputKey(keyData)
-        End Function
-
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
             If e.KeyCode <> Keys.Enter OrElse e.Handled OrElse (Multiline AndAlso AcceptsReturn) Then Exit Sub
