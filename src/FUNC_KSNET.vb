@@ -67,7 +67,7 @@ Module FUNC_KSNET
     Public Declare Function CATAsyncPrintLineFeed Lib "ksnetcomm.dll" (Optional ByVal feedCnt As Integer = 1) As Integer
     Public Declare Function CATAsyncPrintPaperCut Lib "ksnetcomm.dll" () As Integer
     Public Declare Function CATAsyncPrintBarCode Lib "ksnetcomm.dll" (ByVal printNumber As String) As Integer
-    Public Declare Function CATAsyncPrintString Lib "ksnetcomm.dll" (ByVal printData As String, Optional ByVal nFlag As Integer = 0) As Integer
+    Public Declare Function CATAsyncPrintString Lib "ksnetcomm.dll" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal printData As String, Optional ByVal nFlag As Integer = 0) As Integer
 
     Public Declare Function CallWindow Lib "user32" Alias "CallWindowProcA" (ByVal lpPrevWndFunc As Integer, ByVal hwnd As Integer, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public Declare Function SetWindow Lib "user32" Alias "SetWindowLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
