@@ -39,11 +39,6 @@ Public Class AccountTests
         End Sub
     End Class
 
-    ''' <summary>Clicks a control that its hidden or label-made button would not let PerformClick reach.</summary>
-    Private Shared Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub RegistrationMakesATrialCompanyAndLogsIn()
         Dim id As String = NewID(), pwd As String = "Abcdef!234"
@@ -206,7 +201,7 @@ Public Class AccountTests
             Assert.Equal(0, frm.lvList.Items.Count)
             frm.txtSearchKeyword.Text = ""
             frm.btnSearch.PerformClick()
-            Click(frm.btnPrint.btnMyButtons)
+            Press(frm.btnPrint.btnMyButtons)
             Assert.Equal("", errs.Text)
         End Using
     End Sub
@@ -255,10 +250,10 @@ Public Class AccountTests
             mdi.mnuFileLock.PerformClick()
             Assert.False(mdi.MenuStrip.Enabled)
             mdi.txtUserPWD.Text = "wrong"
-            Click(mdi.btnUnLock)
+            Press(mdi.btnUnLock)
             Assert.False(mdi.MenuStrip.Enabled)
             mdi.txtUserPWD.Text = "guest"
-            Click(mdi.btnUnLock)
+            Press(mdi.btnUnLock)
             Assert.True(mdi.MenuStrip.Enabled)
             ' view toggles are kept in the settings
             mdi.ToolBarToolStripMenuItem.Checked = False

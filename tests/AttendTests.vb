@@ -33,10 +33,6 @@ Public Class AttendTests
     End Function
 
     ' a click on a label-based button (ucMiniButton) as the user makes it
-    Private Shared Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function SchoolID(ByVal member As Integer) As String
         Return Query("SP_Member_SELECT_For_Modify", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", member).Rows(0)("SchoolID").ToString
     End Function
@@ -51,15 +47,15 @@ Public Class AttendTests
             desk.Show()
             Assert.True(VAR_IS_ATTEND_MANAGER_RUN)
             desk.txtKeypad.Text = SchoolID(a(0))
-            Click(desk.btnKeypad)
+            Press(desk.btnKeypad)
             Assert.Contains("등원", desk.lblResult.Text)
             Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmMainAttendAlert)
             Assert.Equal(1, mdi.UcMdiAttendListPanel1.lvTodayAttend.Items.Count)
             desk.txtKeypad.Text = SchoolID(a(0))
-            Click(desk.btnKeypad)
+            Press(desk.btnKeypad)
             Assert.Contains("이미 등원", desk.lblResult.Text)
             desk.txtKeypad.Text = "0000000"
-            Click(desk.btnKeypad)
+            Press(desk.btnKeypad)
             Assert.Contains("등록되지 않은", desk.lblResult.Text)
             desk.fnReaderDataReceived(Chr(2) & card & vbCr & Chr(3), "R")
             desk.Close()
@@ -142,11 +138,11 @@ Public Class AttendTests
             frm.btnSearch.PerformClick()
             Assert.Equal(2, frm.lvList.Items.Count)
             For Each it As ListViewItem In frm.lvList.Items : it.Checked = True : it.Selected = True : Next
-            Click(frm.btnAttend.btnMyButtons)
+            Press(frm.btnAttend.btnMyButtons)
             frm.btnSearch.PerformClick()
             Assert.Equal(4, frm.lvList.Items.Count)
             frm.lvList.Items(0).Selected = True
-            Click(frm.btmAttendDelete.btnMyButtons)
+            Press(frm.btmAttendDelete.btnMyButtons)
             Assert.Equal(3, frm.lvList.Items.Count)
         End Using
         Assert.Equal(3, (AttendOf(a(0)) & "," & AttendOf(b(0))).Split(","c).Length)
@@ -169,7 +165,7 @@ Public Class AttendTests
             frm.txtSearchKeyword.Text = "일일생"
             frm.btnSearch.PerformClick()
             frm.lvList.Items(0).Selected = True
-            Click(frm.btnAttend.btnMyButtons)
+            Press(frm.btnAttend.btnMyButtons)
             Assert.Equal("지각", frm.lvList.Items(0).SubItems(7).Text)
             Assert.Equal("출석:1명", frm.lblStatus4.Text)
         End Using

@@ -27,11 +27,6 @@ Public Class ConfigTests
         Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function
 
-    ''' <summary>Clicks a list form's ucMiniButton (its label raises the Click).</summary>
-    Private Shared Sub Click(ByVal b As ucMiniButton)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b.btnMyButtons, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Unique(ByVal prefix As String) As String
         Return prefix & (DateTime.Now.Ticks \ 10000 Mod 100000000).ToString()
     End Function
@@ -242,10 +237,10 @@ Public Class ConfigTests
                                       f.DialogResult = DialogResult.Cancel
                                   End If
                               End Sub)
-                Click(frm.btnReg)
+                Press(frm.btnReg)
                 Assert.Equal(before + 1, frm.lvList.Items.Count)
                 Assert.Equal("미입금", frm.lvList.Items(0).SubItems(4).Text)
-                Click(frm.btnPrint)
+                Press(frm.btnPrint)
             End Using
         Finally
             Query("SP_Company_Teacher_DELETE", "@Idx", teacher, "@CompanyKey", VAR_COMPANY_KEY)

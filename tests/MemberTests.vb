@@ -90,11 +90,6 @@ Public Class MemberTests
                                "@UncollectMoney", uncollected).Rows(0)(0)) > 0)
     End Sub
 
-    ''' <summary>Clicks a ucMiniButton's label as the user does.</summary>
-    Private Shared Sub Press(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Names(ByVal lv As ListView) As String
         Return String.Join("|", lv.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
     End Function
@@ -337,7 +332,7 @@ Public Class MemberTests
             Dim pic As PictureBox = frm.UcMemberInfoBase1.UcMemberPhoto1.picMemberPhoto
             Assert.Equal(New Drawing.Size(40, 50), pic.Image.Size)
             Assert.True(CType(Query("SP_Member_Photo_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)("PhotoImage"), Byte()).Length > 0)
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pic, {EventArgs.Empty})
+            Press(pic)
             Dim view As frmMemberPhotoView = Application.OpenForms.OfType(Of frmMemberPhotoView)().Single()
             Assert.Equal(New Drawing.Size(40, 50), view.picMemberPhoto.Image.Size)
             view.Close()

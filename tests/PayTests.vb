@@ -23,10 +23,6 @@ Public Class PayTests
         Return Query("SP_Member_Pay_SELECT_FOR_PayList_Total", "@CompanyKey", VAR_COMPANY_KEY, "@Keyword", name)
     End Function
 
-    Private Shared Sub ClickMini(ByVal b As ucMiniButton)
-        GetType(ucMiniButton).GetMethod("btnMyButtons_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {b, EventArgs.Empty})
-    End Sub
-
     ''' <summary>Hands each queued terminal answer to the form's handler, as its window procedure would.</summary>
     Private Shared Sub Pump(ByVal handle As Action(Of Integer, Byte()))
         Dim buf(255) As Byte, n As Integer = CATAsyncPending(buf, 256)
@@ -103,10 +99,10 @@ Public Class PayTests
             frm.Show()
             Dim row = frm.lvMember.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "수납이체")
             Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "30,000")
-            ClickMini(frm.btnExcel)
-            ClickMini(frm.btnPrint)
+            Press(frm.btnExcel)
+            Press(frm.btnPrint)
             row.Selected = True
-            ClickMini(frm.btnUncollectMemoModify)
+            Press(frm.btnUncollectMemoModify)
             Assert.Contains("[frmUncollectMemoModify]", closer.AllText)
             ' the unpaid entry comes first in the pay screen; paying it clears the receivable
             Dim pay As New frmMemberPay(m)
@@ -114,7 +110,7 @@ Public Class PayTests
             Assert.Equal("A", pay.lvPayment.Items(0).Group.Name)
             pay.lvPayment.Items(0).Checked = True
             pay.btnOK.PerformClick()
-            ClickMini(frm.btnRefresh)
+            Press(frm.btnRefresh)
             Assert.DoesNotContain(frm.lvMember.Items.Cast(Of ListViewItem), Function(i) i.SubItems(1).Text = "수납이체")
         End Using
         Assert.Equal(0, CInt(Subject(m)("UncollectMoney")))
@@ -155,7 +151,7 @@ Public Class PayTests
                 frm.Show()
                 frm.txtSearchKeyword.Text = "수납수정"
                 frm.btnSearch.PerformClick()
-                frm.btnExcel.Visible = True : ClickMini(frm.btnExcel)
+                frm.btnExcel.Visible = True : Press(frm.btnExcel)
                 Assert.Equal(1, frm.lvList.Items.Count)
                 frm.lvList.Items(0).Selected = True
                 closer.OnDialog = Function(f)
@@ -164,11 +160,11 @@ Public Class PayTests
                                       Assert.Equal("80,000", md.txtPayMoney.Text)
                                       md.txtPayMoney.Text = "60,000" : md.btnOK.PerformClick() : Return True
                                   End Function
-                ClickMini(frm.btnModify)
+                Press(frm.btnModify)
                 Assert.Equal("60,000", frm.lvList.Items(0).SubItems(10).Text)
                 Assert.Equal(20000, CInt(Subject(m)("UncollectMoney")))
                 frm.lvList.Items(0).Selected = True
-                ClickMini(frm.btnDel)
+                Press(frm.btnDel)
                 Assert.Equal(0, frm.lvList.Items.Count)
                 Assert.Equal(80000, CInt(Subject(m)("UncollectMoney")))
             End Using
@@ -194,7 +190,7 @@ Public Class PayTests
                                   NControlLibrary3.DF.fnSetComboIdx(sp.cboMonthlyDay, "25")
                                   sp.btnOK.PerformClick() : Return True
                               End Function
-            ClickMini(lst.btnSubjectPayment)
+            Press(lst.btnSubjectPayment)
             row = lst.lvList.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "수납납부일")
             Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "매월 25일")
             Assert.Equal(25, CInt(Subject(m)("MonthlyDay")))
@@ -261,7 +257,7 @@ Public Class PayTests
                     Pump(Sub(n, d) cancel.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
                     Assert.Equal(DialogResult.OK, cancel.DialogResult)
                     cancel.Close()
-                    ClickMini(mgr.btnRefresh)
+                    Press(mgr.btnRefresh)
                     Assert.Contains(mgr.lvList.Items.Cast(Of ListViewItem), Function(i) i.SubItems(1).Text = "수납카드" AndAlso i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(s) s.Text = "신용취소"))
                 End Using
             End Using

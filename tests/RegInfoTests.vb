@@ -38,11 +38,6 @@ Public Class RegInfoTests
         frm.lvMenu.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = tag).Selected = True
     End Sub
 
-    ''' <summary>Clicks one of the program's mini buttons (its label raises the button's Click).</summary>
-    Private Shared Sub Press(ByVal btn As ucMiniButton)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn.btnMyButtons, {EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub RegInfoSavesDetailsAndSettingsAndShowsThemAgain()
         LoginOwnAcademy()

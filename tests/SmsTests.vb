@@ -14,12 +14,6 @@ Public Class SmsTests
         charged = True
     End Sub
 
-    ''' <summary>Clicks a button or menu item (a ucMiniButton through its label), shown or not.</summary>
-    Private Shared Sub Press(ByVal b As Object)
-        If TypeOf b Is ucMiniButton Then b = CType(b, ucMiniButton).btnMyButtons
-        b.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Phone() As String
         Return "010" & rnd.Next(10000000, 99999999).ToString()
     End Function

@@ -89,4 +89,10 @@ Public Module TestSteps
             Assert.Equal(0, p.ExitCode)
         End Using
     End Sub
+    ''' <summary>Clicks a control or menu item (a ucMiniButton through its label), shown or not, as the user does.</summary>
+    Public Sub Press(ByVal b As Object)
+        If TypeOf b Is RaldeLin.ucMiniButton Then b = CType(b, RaldeLin.ucMiniButton).btnMyButtons
+        Dim t As Type = If(TypeOf b Is Control, GetType(Control), b.GetType())
+        t.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
 End Module
