@@ -34,8 +34,8 @@ Public Class frmMainAttendManager
     Private Sub frmLoad_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         VAR_IS_ATTEND_MANAGER_RUN = True
         lblCompany.Text = VAR_COMPANY_NAME
-        ' "" (never set) takes the school number; "A" switches the keypad off.
-        strKeypadDiv = IIf(My.Settings.SET_CFG_ReaderKeyPad = "", "B", My.Settings.SET_CFG_ReaderKeyPad)
+        ' "A" switches the keypad off.
+        strKeypadDiv = My.Settings.SET_CFG_ReaderKeyPad
         txtKeypad.Enabled = strKeypadDiv <> "A" : btnKeypad.Enabled = txtKeypad.Enabled
         lblKeypadGuide.Text = Choose(Math.Max(1, Asc(strKeypadDiv) - 64), "*키패드는 사용하지 않습니다.", "학번을 입력한 후 엔터키를 누르세요.", _
                                      "학생 휴대폰번호를 입력한 후 엔터키를 누르세요.", "학부모 휴대폰번호를 입력한 후 엔터키를 누르세요.", _

@@ -379,6 +379,8 @@ Partial Public Class frmMainMDI
         End If
 
         My.Settings.SET_IS_UPDATE = True
+        ' Logout and the other ends that stop the program with End skip the save on exit: saved here.
+        My.Settings.Save()
 
         '로그인완료여부
         isFormLoadComplete = False

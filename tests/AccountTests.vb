@@ -114,7 +114,12 @@ Public Class AccountTests
                 frm.btnLogin.PerformClick()
                 Assert.Equal(DialogResult.OK, frm.DialogResult)
             End Using
-            Assert.Equal(id, st.SET_LOGIN_SAVE_USERID)
+            ' saved at the program's end and read back from disk at the next start; defaults stay
+            st.Save()
+            Dim disk As New RaldeLin.My.MySettings()
+            Assert.Equal(id, disk.SET_LOGIN_SAVE_USERID)
+            Assert.Equal("first12345", disk.SET_LOGIN_SAVE_USERPWD)
+            Assert.Equal("127.0.0.1", disk.SET_CFG_LGSC_CID_IP)
             st.SET_LOGIN_AUTOLOGIN = True
             VAR_USER_ID = ""
             Using closer As New DialogCloser(), frm As New frmMainLogin()
@@ -124,7 +129,7 @@ Public Class AccountTests
                 Assert.Equal(id, VAR_USER_ID)
             End Using
         Finally
-            st.SET_LOGIN_AUTOLOGIN = False : st.SET_LOGIN_SAVE_USERID = "" : st.SET_LOGIN_SAVE_USERPWD = ""
+            st.SET_LOGIN_AUTOLOGIN = False : st.SET_LOGIN_SAVE_USERID = "" : st.SET_LOGIN_SAVE_USERPWD = "" : st.Save()
         End Try
     End Sub
 
@@ -187,12 +192,28 @@ Public Class AccountTests
         Assert.Equal(DialogResult.OK, Login(id, "Second#2345"))
     End Sub
 
+    ''' <summary>The job log lists the login; its 출력 prints from the preview's print button through the print
+    ''' dialog to the printer (the CUPS PDF printer that .ci/run sets up), and the PDF holds the row.</summary>
     <Fact>
     Public Sub JobLogListShowsTheLoginAndPrints()
         Dim id As String = NewID()
         NewAccount(id, "first12345")
         Assert.Equal(DialogResult.OK, Login(id, "first12345"))
+        Dim since As Date = Now.AddSeconds(-1), printing As Boolean
         Using errs As New ErrorLog(), closer As New DialogCloser(), frm As New frmFileJobList()
+            closer.OnDialog = Function(f As Form)
+                                  Dim bar As ToolBar = f.Controls.OfType(Of ToolBar)().FirstOrDefault()
+                                  If bar Is Nothing Then            ' the print dialog: OK on the default printer
+                                      CType(f.AcceptButton, Button).PerformClick()
+                                  ElseIf Not printing Then          ' the preview: its print button, once, from its own loop
+                                      printing = True
+                                      f.BeginInvoke(New Action(Sub()
+                                                                   GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                                                                   f.DialogResult = DialogResult.Cancel
+                                                               End Sub))
+                                  End If
+                                  Return True
+                              End Function
             frm.Show()
             Assert.Equal(1, frm.lvList.Items.Count)
             Assert.Contains("로그인(" & id & ")", frm.lvList.Items(0).SubItems(3).Text)
@@ -204,6 +225,19 @@ Public Class AccountTests
             Press(frm.btnPrint.btnMyButtons)
             Assert.Equal("", errs.Text)
         End Using
+        ' cups-pdf writes the job into the PDF folder of the user's home
+        Dim pdfs As String = IO.Path.Combine(IO.File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5), "PDF")
+        Dim text As String = ""
+        For i As Integer = 1 To 60
+            Threading.Thread.Sleep(500)
+            Dim pdf As String = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs, "*.pdf").Where(Function(x) IO.File.GetLastWriteTime(x) >= since).LastOrDefault(), Nothing)
+            If pdf Is Nothing Then Continue For
+            Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                text = p.StandardOutput.ReadToEnd()
+            End Using
+            If text.Contains(id) Then Exit For
+        Next
+        Assert.Contains("로그인(" & id & ")", text)
     End Sub
 
     <Fact>

@@ -53,6 +53,7 @@ Public Class RegInfoTests
             frm.chkJumin.Checked = True
             frm.chkAutoLogin.Checked = True
             frm.cboBarcodePort.SelectedIndex = 3
+            frm.chkStartMemberInfo.Checked = True
             frm.rdoBackgroundNothing.Checked = True
             frm.txtKeNetMessage.Text = "감사합니다"
             frm.rodCreditCheckB.Checked = True
@@ -60,6 +61,11 @@ Public Class RegInfoTests
             Assert.Equal(DialogResult.OK, frm.DialogResult)
             Assert.DoesNotContain("권한", closer.AllText)
         End Using
+        ' the settings are read back from disk, as at the next start
+        Dim disk As New Global.RaldeLin.My.MySettings()
+        Assert.True(disk.SET_LOGIN_AUTOLOGIN AndAlso disk.SET_CFG_START_MemberInfo)
+        Assert.Equal(Global.RaldeLin.My.MySettings.Default.SET_CFG_BarcodePORT, disk.SET_CFG_BarcodePORT)
+        Assert.Equal("B", disk.SET_CFG_ReaderKeyPad)
         Global.RaldeLin.My.MySettings.Default.Reload()
         Using closer As New DialogCloser(), frm As New frmCfgRegInfo()
             frm.Show()

@@ -82,7 +82,8 @@ Public Class ShellTests
     End Sub
 
     ''' <summary>Logout and exit ask first; logout runs the login again in the same window (cancelling that
-    ''' login reaches End, which stops the process, so it is not taken here); exit closes the window.</summary>
+    ''' login reaches End, which stops the process, so it is not taken here); exit closes the window and
+    ''' saves the view toggles.</summary>
     <Fact>
     Public Sub LogoutLogsInAgainAndExitClosesTheWindow()
         Using closer As New DialogCloser(DialogResult.No), mdi As frmMainMDI = StartMain(closer)
@@ -99,6 +100,8 @@ Public Class ShellTests
                     closer.Answer = DialogResult.No
                     mdi.mnuFileExit.PerformClick()
                     Assert.True(mdi.Visible)
+                    mdi.ToolBarToolStripMenuItem.Checked = True : mdi.ToolBarToolStripMenuItem.PerformClick()
+                    mdi.mnuWindowAttendList.Checked = True : mdi.mnuWindowAttendList.PerformClick()
                     closer.Answer = DialogResult.Yes
                     mdi.btnExit.PerformClick()
                     Assert.False(mdi.Visible)
@@ -107,5 +110,10 @@ Public Class ShellTests
             Assert.Contains("로그아웃하시겠습니까?", closer.AllText)
             Assert.Contains("계속 하시겠습니까?", closer.AllText)
         End Using
+        ' the hidden toolbar and attendance panel were saved at the exit and are read back from disk
+        Dim disk As New RaldeLin.My.MySettings()
+        Assert.False(disk.SET_MAINFORM_IS_TOOLBAR OrElse disk.SET_MAINFORM_IS_ATTENDTOOL)
+        disk.SET_MAINFORM_IS_TOOLBAR = True : disk.SET_MAINFORM_IS_ATTENDTOOL = True : disk.Save()
+        RaldeLin.My.MySettings.Default.Reload()
     End Sub
 End Class

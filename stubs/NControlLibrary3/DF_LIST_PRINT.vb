@@ -26,6 +26,19 @@ Public Class DF_LIST_PRINT
             AddHandler doc.BeginPrint, AddressOf sbBeginPrint
             AddHandler doc.PrintPage, AddressOf sbPrintPage
             dlg.Document = doc
+            ' Mono's preview has a ToolBar whose print button (the first) prints nothing: it sends the
+            ' document to the printer picked in a PrintDialog here, through the printer's own controller
+            ' (the preview leaves its own on the document).
+            For Each bar As ToolBar In dlg.Controls.OfType(Of ToolBar)()
+                AddHandler bar.ButtonClick, Sub(sender As Object, e As ToolBarButtonClickEventArgs)
+                                                If bar.Buttons.IndexOf(e.Button) <> 0 Then Return
+                                                Using pd As New PrintDialog With {.Document = doc}
+                                                    If pd.ShowDialog(dlg) <> DialogResult.OK Then Return
+                                                    doc.PrintController = New StandardPrintController()
+                                                    doc.Print()
+                                                End Using
+                                            End Sub
+            Next
             dlg.ShowDialog()
         End Using
     End Sub
@@ -36,9 +49,13 @@ Public Class DF_LIST_PRINT
 
     Private Sub sbPrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics, r As Rectangle = e.MarginBounds
+        ' Mono's printer graphics place text in points but lines in hundredths of an inch: the printer
+        ' draws in points scaled to hundredths of an inch, with the fonts enlarged to match.
+        Dim k As Single = If(CType(sender, PrintDocument).PrintController.IsPreview, 1.0F, 0.72F)
+        If k <> 1 Then g.PageUnit = GraphicsUnit.Point : g.ScaleTransform(k, k)
         intPage += 1
-        Using fTitle As New Font(SystemFonts.DefaultFont.FontFamily, 14, FontStyle.Bold), f As New Font(SystemFonts.DefaultFont.FontFamily, sngFontSize),
-              fBold As New Font(SystemFonts.DefaultFont.FontFamily, sngFontSize, FontStyle.Bold)
+        Using fTitle As New Font(SystemFonts.DefaultFont.FontFamily, 14 / k, FontStyle.Bold), f As New Font(SystemFonts.DefaultFont.FontFamily, sngFontSize / k),
+              fBold As New Font(SystemFonts.DefaultFont.FontFamily, sngFontSize / k, FontStyle.Bold)
             Dim y As Single = r.Top
             g.DrawString(strTitle, fTitle, Brushes.Black, r.Left, y)
             y += fTitle.GetHeight(g) + 2
