@@ -158,9 +158,9 @@ CREATE OR REPLACE FUNCTION "SP_MMS_SELECT_RESERVE"("CompanyKey" varchar DEFAULT 
   "TargetDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL)
 RETURNS SETOF sms_row LANGUAGE sql STABLE AS $$ SELECT * FROM sms_list($1, false, 'R', '', $2, $6, $7) $$;
 
--- one message (SmsIdx, frmSmsMMSDetail: any date) or a member's messages (AdminCode/MemberCode,
--- member information's SMS tab) of the letters in SelectDiv; OneDayTF: TargetDate..EndDate
--- (one day without EndDate), else from TargetDate on
+-- one message (SmsIdx, frmSmsMMSDetail: any date, any kind, its number alone names it) or a member's
+-- messages (AdminCode/MemberCode, member information's SMS tab) of the letters in SelectDiv;
+-- OneDayTF: TargetDate..EndDate (one day without EndDate), else from TargetDate on
 CREATE OR REPLACE FUNCTION "SP_SMS_SELECT_FOR_ALL"("SmsIdx" integer DEFAULT 0, "AdminCode" varchar DEFAULT NULL,
   "MemberCode" varchar DEFAULT '0', "TargetDate" timestamp DEFAULT NULL, "EndDate" timestamp DEFAULT NULL,
   "OneDayTF" boolean DEFAULT false, "SelectDiv" varchar DEFAULT '', "CompanyKey" varchar DEFAULT NULL)
@@ -170,7 +170,7 @@ DECLARE p_idx integer := COALESCE($1, 0); p_member varchar := trim(COALESCE($3, 
         p_company varchar := COALESCE($2, $8, (SELECT t."CompanyKey" FROM "Sms_Tran" t WHERE t."TR_NUM" = $1));
 BEGIN
   RETURN QUERY SELECT * FROM sms_rows(p_company) s
-  WHERE position(s."SelectDiv" IN p_div) > 0
+  WHERE (p_idx > 0 OR position(s."SelectDiv" IN p_div) > 0)
     AND CASE WHEN p_idx > 0 THEN s."TR_NUM" = p_idx
              ELSE s."MemberIdx"::varchar = p_member
                   AND s."TR_SENDDATE" >= date_trunc('day', COALESCE(p_from, '-infinity'))

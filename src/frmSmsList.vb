@@ -247,7 +247,8 @@ Public Class frmSmsList
     '상세정보 보기
     Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
         If Not lvList.vcValidListSelect(NControlLibrary3.DF.ValidListItem.One, "SMS") Then Exit Sub
-
+        Dim frm As New frmSmsMMSDetail(CType(NControlLibrary3.CodeItems.fnCtype(lvList).CodeAString, Integer))
+        frm.ShowDialog()
     End Sub
 
     '예약삭제

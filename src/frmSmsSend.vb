@@ -392,9 +392,9 @@ Public Class frmSmsSend
             ' The list is rebuilt from the text box each time, so any check marks changed by hand
             ' in lvMember are lost.
             lvMember.Items.Clear()
-            ' Split gets a single Char here, the carriage return, so every piece after the first
-            ' still starts with its line feed. The TrimStart below removes it.
-            For Each strTemp In txtMobile.Text.Split(vbCrLf)
+            ' Split gets a single Char here, the line feed, so with CR LF line ends every piece
+            ' but the last still ends with its carriage return. The TrimEnd below removes it.
+            For Each strTemp In txtMobile.Text.Split(vbLf)
                 strTemp = strTemp.Replace("-", "").Replace(" ", "").Replace(".", "")
                 strTemp = strTemp.TrimStart.TrimEnd
                 ' A line is taken as a mobile number when it has more than 9 characters after
