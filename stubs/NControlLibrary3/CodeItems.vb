@@ -1,14 +1,15 @@
 ' Stand-in for the maker's NControlLibrary3 (not in the repository, served by no registry):
 ' CodeItems, the text/value item that combos, list rows and tags hold. Written from its callers.
 Public Class CodeItems
-    Public TextData As Object
+    ''' <summary>The item's text: the caller-ID code joins it into its log lines with +, as text.</summary>
+    Public TextData As String
     Public CodeData As Object
     Public CodeData2 As Object
     Public CodeData3 As Object
     Public CodeObject As Object()
 
     Public Sub New(ByVal text As Object, ByVal code As Object, Optional ByVal code2 As Object = Nothing, Optional ByVal code3 As Object = Nothing, Optional ByVal codeObj As Object() = Nothing)
-        TextData = text : CodeData = code : CodeData2 = code2 : CodeData3 = code3 : CodeObject = codeObj
+        TextData = If(text Is Nothing, Nothing, text.ToString()) : CodeData = code : CodeData2 = code2 : CodeData3 = code3 : CodeObject = codeObj
     End Sub
 
     ''' <summary>The first value as text (the key that lists carry in their tags).</summary>
