@@ -235,4 +235,67 @@ Public Class SmsTests
             Assert.True(prices > 0)
         End Using
     End Sub
+    <Fact>
+    Public Sub TypedNumbersOnLineFeedLinesQueueEachValidOne()
+        Prepare()
+        Dim a = Phone(), b = Phone(), c = Phone(), before = Remain()
+        Using closer As New DialogCloser(), mdi As New frmMainMDI()
+            closer.OnDialog = SendDialog(a & vbLf & b & vbLf & "12345" & vbLf & c, "lf lines")
+            Press(mdi.mnuMessageSend)
+        End Using
+        Assert.Equal(before - 3 * 20, Remain())
+    End Sub
+
+    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        Dim limit As Date = Now.AddSeconds(10)
+        Do Until condition() OrElse Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return condition()
+    End Function
+
+    <Fact>
+    Public Sub LgLineLogsInAtLoginAndCallsFromThisMachineRingIt()
+        Prepare()
+        Dim name = "벨" & rnd.Next(1000, 9999), mobile = Phone(), other = "031" & rnd.Next(1000000, 9999999).ToString()
+        Dim line = "070" & rnd.Next(10000000, 99999999).ToString()
+        NewMember(name, mobile)
+        Dim lines = {Query("SP_Company_Cfg_Voip_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@ServiceProvider", "LG", "@PhoneNumber", line, "@OriginalNumber", "0212345678").Rows(0)(0),
+                     Query("SP_Company_Cfg_Voip_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@ServiceProvider", "SS", "@PhoneNumber", "07011112222").Rows(0)(0)}
+        Try
+            Using closer As New DialogCloser(), mdi As New frmMainMDI()
+                closer.OnDialog = Function(f As Form)
+                                      Dim login As frmMainLogin = TryCast(f, frmMainLogin)
+                                      If login Is Nothing OrElse login.txtUserID.Text = "guest" Then Return False
+                                      login.txtUserID.Text = "guest" : login.txtUserPWD.Text = "guest"
+                                      login.btnLogin.PerformClick()
+                                      Return True
+                                  End Function
+                mdi.Show()
+                Assert.True(WaitFor(Function() mdi.lblStatusCID.Text = "CID동작 중 - LG U+"))
+                For Each caller In {mobile, other}
+                    Using phone As New Net.Sockets.TcpClient("127.0.0.1", 7070)
+                        Dim w As New IO.StreamWriter(phone.GetStream()) With {.AutoFlush = True}
+                        w.WriteLine(line & " " & caller)
+                        Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of frmMainCallAlert)().Any(Function(p) p.lblPhone.Text.Replace("-", "") = caller)))
+                    End Using
+                    Assert.True(WaitFor(Function() mdi.lblStatusCID.Text.EndsWith("CID동작 중")))
+                Next
+                Assert.Equal(name, Application.OpenForms.OfType(Of frmMainCallAlert)().First(Function(p) p.lblPhone.Text.Replace("-", "") = mobile).lblName.Text)
+                For Each p In Application.OpenForms.OfType(Of frmMainCallAlert)().ToList()
+                    p.Close()
+                Next
+            End Using
+            For Each caller In {mobile, other}
+                Dim saved = Query("SP_Company_Call_SELECT_FOR_List", "@CompanyKey", VAR_COMPANY_KEY, "@Keyword", caller).Rows(0)
+                Assert.Equal("0212345678", saved("ReceiverLine"))
+                Assert.True(CBool(saved("AbsentTF")))
+            Next
+        Finally
+            For Each idx In lines
+                Query("SP_Company_Cfg_Voip_DELETE", "@CompanyKey", VAR_COMPANY_KEY, "@VoipIdx", idx)
+            Next
+        End Try
+    End Sub
 End Class
