@@ -197,6 +197,7 @@ CREATE TABLE "Member" (
   "Email" varchar(100) NOT NULL DEFAULT '', "Zip" varchar(10) NOT NULL DEFAULT '',
   "Address1" varchar(200) NOT NULL DEFAULT '', "Address2" varchar(200) NOT NULL DEFAULT '',
   "EtcMemo" text NOT NULL DEFAULT '',
+  "UncollectMemo" text NOT NULL DEFAULT '', "PayPlanDate" timestamp,   -- 미납 메모 and its promised pay date (frmUncollectMemoModify)
   "MemberEndDate" timestamp,                     -- withdrawal date (SP_Member_UPDATE_FOR_End)
   "DeleteTF" boolean NOT NULL DEFAULT false,
   "RegDate" timestamp NOT NULL DEFAULT now());

@@ -301,3 +301,16 @@ LANGUAGE sql STABLE AS $$
   ORDER BY m."MemberName", ms."MemberSubjectIdx" $$;
 
 
+
+-- the receivables' memo and promised pay date of one member (frmUncollectMemoModify); a NULL date is "예정일 없음"
+CREATE OR REPLACE FUNCTION "SP_UP_MEMBER_UNCOLLECT_SELECT_FOR_MEMO"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT NULL)
+RETURNS TABLE("UncollectMemo" text, "PayPlanDate" timestamp)
+LANGUAGE sql STABLE AS $$
+  SELECT m."UncollectMemo", m."PayPlanDate" FROM "Member" m WHERE m."CompanyKey" = $1 AND m."MemberIdx" = $2 $$;
+
+CREATE OR REPLACE FUNCTION "SP_UP_MEMBER_UNCOLLECT_UPDATE_FOR_MEMO"("CompanyKey" varchar DEFAULT NULL, "MemberIdx" integer DEFAULT NULL,
+  "UncollectMemo" varchar DEFAULT '', "PayPlanDate" timestamp DEFAULT NULL)
+RETURNS integer LANGUAGE sql AS $$
+  WITH u AS (UPDATE "Member" m SET "UncollectMemo" = COALESCE($3, ''), "PayPlanDate" = $4
+             WHERE m."CompanyKey" = $1 AND m."MemberIdx" = $2 RETURNING 1)
+  SELECT count(*)::integer FROM u $$;

@@ -98,7 +98,7 @@ Public Class frmCfgSmsChargeReg
                 .Add("@CompanyKey", SqlDbType.VarChar).Value = VAR_COMPANY_KEY
                 .Add("@SmsChargeidx", SqlDbType.Int).Value = intIdx
                 .Add("@SmsGoodsIdx", SqlDbType.Int).Value = intSmsGoodsIdx
-                .Add("@PayMethodDiv", SqlDbType.VarChar).Value = "C"
+                .Add("@PayMethodDiv", SqlDbType.VarChar).Value = strPayWay
                 .Add("@CreditNum", SqlDbType.VarChar).Value = ""
                 .Add("@Jumin", SqlDbType.VarChar).Value = txtJumin.fnGetJuminValue14
                 .Add("@PriceTotal", SqlDbType.Int).Value = txtPaymentPrice.MoneyValue

@@ -64,7 +64,7 @@ Public Class frmMemberPay
                             .SubItems.Add("").Name = "NextPayDate"
                             .SubItems.Add(NControlLibrary3.DF.fnFormatComma(Row("UncollectMoney"))).Name = "Price"
                             .SubItems.Add(NControlLibrary3.DF.fnFormatComma(Row("UncollectMoney"))).ForeColor = Color.Red
-                            intPriceTotal += Row("Price")
+                            intPriceTotal += Row("UncollectMoney")
 
                             If Row("SubjectStatus") = "B" Then
                                 .ImageIndex = 1

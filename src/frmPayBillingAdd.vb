@@ -88,6 +88,11 @@ Public Class frmPayBillingAdd
     End Sub
 
     Private Sub rdoPayDivCredit_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoPayDivCredit.CheckedChanged, rdoPayDivOnline.CheckedChanged, rdoPayDivSelBank.CheckedChanged, rdoPayDivSelMobile.CheckedChanged
+        ' The checked button's Tag is the pay-way code that btnOK_Click and fnServiceInsert use
+        ' (none yet while the designer checks the card button: strPayWay starts at its "A").
+        With CType(sender, RadioButton)
+            If .Checked AndAlso .Tag IsNot Nothing Then strPayWay = .Tag
+        End With
         ' The bank account panel is only needed for the bank-deposit option, tagged "C".
         If rdoPayDivOnline.Checked Then
             pnBank.Visible = True
@@ -167,7 +172,7 @@ Public Class frmPayBillingAdd
             intAns = fnGetExecProcScalar("PJ_RaldeLinDB..SP_UP_ADMIN_SERVICE_FEE_ORDER_INSERT", _
                                                      New SqlClient.SqlParameter("@CompanyKey", VAR_COMPANY_KEY), _
                                                      New SqlClient.SqlParameter("@ServiceIdx", intSeriviceIdx), _
-                                                     New SqlClient.SqlParameter("@PayMethod", "C"), _
+                                                     New SqlClient.SqlParameter("@PayMethod", strPayWay), _
                                                      New SqlClient.SqlParameter("@Price", txtServicePrice.MoneyValue), _
                                                      New SqlClient.SqlParameter("@BankAccount", fnComboData(cboBank)), _
                                                      New SqlClient.SqlParameter("@PayName", txtName.Text))

@@ -108,6 +108,7 @@ Public Class PayTests
             Dim pay As New frmMemberPay(m)
             pay.Show()
             Assert.Equal("A", pay.lvPayment.Items(0).Group.Name)
+            Assert.Equal("130,000", pay.txtTotal.Text)
             pay.lvPayment.Items(0).Checked = True
             pay.btnOK.PerformClick()
             Press(frm.btnRefresh)
@@ -245,10 +246,13 @@ Public Class PayTests
                     Dim receipt As String = IO.Path.GetTempFileName()
                     Environment.SetEnvironmentVariable("KSNET_PRINTER", receipt)
                     row.Checked = True
+                    ' the slip's 43-byte line "사업자번호: 000-00-00000대표: " & the academy holds a title of up to 13 bytes
+                    VAR_COMPANY_NAME = "샘플학원"
                     Using prn As New frmKsNetPrintAll(mgr.lvList)
                         prn.Show() : prn.btnOK.PerformClick()
                     End Using
                     Assert.Contains("영수증]", IO.File.ReadAllText(receipt))
+                    Assert.Contains("결제금액:", IO.File.ReadAllText(receipt))
                     Environment.SetEnvironmentVariable("KSNET_PRINTER", Nothing)
                     Dim cancel As New frmKsNetCancel(m, CInt(fnGetCsData(row.Tag).prIdx1))
                     cancel.Show()
@@ -294,5 +298,34 @@ Public Class PayTests
             CATAsyncClose()
         End Using
         FUNC_KSNET.VARS_KSNET_CREDITCHECK_TYPE = "A"
+    End Sub
+
+    <Fact>
+    Public Sub UncollectMemoAndPromisedDateAreShownAgainPerMember()
+        LoginGuest()
+        Dim a As Integer = NewMember("미납메모갑", 50000), b As Integer = NewMember("미납메모을", 50000)
+        Sql("UPDATE ""Member_Subject"" SET ""UncollectMoney"" = 20000 WHERE ""MemberIdx"" IN (" & a & ", " & b & ")")
+        Using closer As New DialogCloser(), frm As New frmUncollectStatus()
+            frm.Show()
+            ' opens 미납 메모 for the member's row, returns what it shows, then saves text and date (none: 예정일 없음)
+            Dim memo = Function(name As String, text As String, day As Date?) As String
+                           Dim shown As String = Nothing
+                           closer.OnDialog = Function(f)
+                                                 Dim d = CType(f, frmUncollectMemoModify)
+                                                 shown = d.txtMemo.Text & "|" & If(d.chkPayPlan.Checked, "", d.dtpPayPlanDate.Value.ToString("yyyy-MM-dd"))
+                                                 d.txtMemo.Text = text : d.chkPayPlan.Checked = Not day.HasValue
+                                                 If day.HasValue Then d.dtpPayPlanDate.Value = day.Value
+                                                 d.btnOK.PerformClick() : Return True
+                                             End Function
+                           frm.lvMember.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = name).Selected = True
+                           Press(frm.btnUncollectMemoModify)
+                           Return shown
+                       End Function
+            Assert.Equal("|", memo("미납메모갑", "25일 입금 약속", Today.AddDays(7)))
+            Assert.Equal("|", memo("미납메모을", "월말 입금", Today.AddDays(14)))
+            Assert.Equal("25일 입금 약속|" & Today.AddDays(7).ToString("yyyy-MM-dd"), memo("미납메모갑", "25일 입금 약속", Nothing))
+            Assert.Equal("월말 입금|" & Today.AddDays(14).ToString("yyyy-MM-dd"), memo("미납메모을", "월말 입금", Nothing))
+            Assert.Equal("25일 입금 약속|", memo("미납메모갑", "", Nothing))
+        End Using
     End Sub
 End Class

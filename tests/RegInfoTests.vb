@@ -172,6 +172,7 @@ Public Class RegInfoTests
             Press(frm.btnReg)
             Assert.Equal(1, frm.lvList.Items.Count)
             Assert.Equal("10,000", frm.lvList.Items(0).SubItems(3).Text)
+            Assert.Equal("무통장입금", frm.lvList.Items(0).SubItems(4).Text)
             Dim idx As Integer = CInt(frm.lvList.Items(0).Tag)
             Dim row As DataRow = Query("SP_Company_SmsCharge_SELECT_FOR_Modify", "@CompanyKey", VAR_COMPANY_KEY, "@SmsChargeIdx", idx).Rows(0)
             Assert.False(CBool(row("PayedTF")) OrElse CBool(row("ChargeTF")))
@@ -180,10 +181,15 @@ Public Class RegInfoTests
 
             ' a second request first offers the unpaid one, which opens with its amounts
             Dim shown As String = Nothing
-            closer.OnDialog = Drive(Of frmCfgSmsChargeReg)(Sub(d) shown = d.txtChargePrice.Text)
+            closer.OnDialog = Drive(Of frmCfgSmsChargeReg)(Sub(d)
+                                                              shown = d.txtChargePrice.Text
+                                                              d.rdoPayDivCredit.Checked = True
+                                                              d.btnOK.PerformClick()
+                                                          End Sub)
             Press(frm.btnReg)
             Assert.Contains("입금되지 않은 신청내역", closer.AllText)
             Assert.Equal("10,000", shown)
+            Assert.Equal("신용카드", frm.lvList.Items(0).SubItems(4).Text)
         End Using
     End Sub
 
@@ -202,10 +208,30 @@ Public Class RegInfoTests
             Assert.Equal(before + 1, frm.lvList.Items.Count)
             Assert.Equal("입금대기", frm.lvList.Items(0).SubItems(1).Text)
             Assert.Equal("30,000", frm.lvList.Items(0).SubItems(3).Text)
+            Assert.Equal("신용카드", frm.lvList.Items(0).SubItems(4).Text)
         End Using
         Using closer As New DialogCloser(), info As New frmPayInfo()
             info.Show()
             Assert.Equal("20원", info.txtPriceSms.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub BankDepositServiceOrderStaysUnpaidAndQueuesTheDepositNotice()
+        LoginOwnAcademy()
+        Using closer As New DialogCloser(), frm As New frmPayBillingList()
+            closer.OnDialog = Drive(Of frmPayBillingAdd)(Sub(d)
+                                                            d.lvService.Items(0).Selected = True
+                                                            d.rdoPayDivOnline.Checked = True
+                                                            d.btnOK.PerformClick()
+                                                        End Sub)
+            frm.Show()
+            Press(frm.btnBillingAdd)
+            Press(frm.btnRefresh)
+            Assert.Contains("구매 신청이 완료되었습니다", closer.AllText)
+            Assert.Equal("입금대기", frm.lvList.Items(0).SubItems(1).Text)
+            Assert.Equal("무통장입금", frm.lvList.Items(0).SubItems(4).Text)
+        End Using
+        Assert.Contains(Query("SP_Sms_Select_For_Reserve", "@CompanyKey", VAR_COMPANY_KEY).Rows.Cast(Of DataRow)(), Function(r) r("TR_MSG").ToString().Contains("이용권 구매 입금안내"))
     End Sub
 End Class
