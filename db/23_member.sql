@@ -294,22 +294,22 @@ LANGUAGE sql STABLE AS $$
   ORDER BY m."MemberName", m."MemberIdx", s."MemberSubjectIdx"
 $$;
 
--- HaveCardTF: 0/NULL all, 1 with an RF card, 2 without
+-- HaveCardTF (fnSetComboAttendCardReg): 2/NULL all, 1 with an RF card, 0 without
 CREATE OR REPLACE FUNCTION "SP_Member_SELECT_FOR_AttendCard"("CompanyKey" varchar DEFAULT NULL, "MemberStatus" varchar DEFAULT '',
-  "HaveCardTF" integer DEFAULT 0, "Keyword" varchar DEFAULT '')
+  "HaveCardTF" integer DEFAULT 2, "Keyword" varchar DEFAULT '')
 RETURNS SETOF "Member_View" LANGUAGE sql STABLE AS $$
   SELECT * FROM "Member_View" m WHERE m."CompanyKey" = $1 AND NOT m."DeleteTF" AND member_status_in(m."MemberStatus", $2)
-    AND CASE COALESCE($3, 0) WHEN 1 THEN m."RfCardNumber" <> '' WHEN 2 THEN m."RfCardNumber" = '' ELSE true END
+    AND CASE COALESCE($3, 2) WHEN 1 THEN m."RfCardNumber" <> '' WHEN 0 THEN m."RfCardNumber" = '' ELSE true END
     AND member_matches(m, $4)
   ORDER BY m."MemberName", m."MemberIdx"
 $$;
 
--- SmsDenyTF: 0/NULL all, 1 refusing, 2 receiving
+-- SmsDenyTF (fnSetComboSmsDeny): 2/NULL all, 1 refusing, 0 receiving
 CREATE OR REPLACE FUNCTION "SP_Member_SELECT_FOR_SmsDeny_List"("CompanyKey" varchar DEFAULT NULL, "MemberStatus" varchar DEFAULT '',
-  "SmsDenyTF" integer DEFAULT 0, "Keyword" varchar DEFAULT '')
+  "SmsDenyTF" integer DEFAULT 2, "Keyword" varchar DEFAULT '')
 RETURNS SETOF "Member_View" LANGUAGE sql STABLE AS $$
   SELECT * FROM "Member_View" m WHERE m."CompanyKey" = $1 AND NOT m."DeleteTF" AND member_status_in(m."MemberStatus", $2)
-    AND CASE COALESCE($3, 0) WHEN 1 THEN m."SmsDenyTF" WHEN 2 THEN NOT m."SmsDenyTF" ELSE true END
+    AND CASE COALESCE($3, 2) WHEN 1 THEN m."SmsDenyTF" WHEN 0 THEN NOT m."SmsDenyTF" ELSE true END
     AND member_matches(m, $4)
   ORDER BY m."MemberName", m."MemberIdx"
 $$;

@@ -81,6 +81,8 @@ Public Class frmCfgCardAdd
             Exit Sub
         End If
 
+        ' A fee box hidden by the designer cannot be filled, so its fee is sent as 0.
+        If Not txtCardRate.Visible AndAlso txtCardRate.MoneyValue.Length = 0 Then txtCardRate.Text = "0"
         If txtCardRate.MoneyValue.Length = 0 Then
             MsgBox("신용카드의 수수료를 입력하여 주세요.", MsgBoxStyle.Exclamation)
             txtCardRate.Focus()

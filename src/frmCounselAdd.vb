@@ -59,6 +59,10 @@ Public Class frmCounselAdd
         cboViewMode.Items.Add(New CodeItems("전체(나만 수정 가능)", "B"))
         cboViewMode.Items.Add(New CodeItems("비공개", "C"))
         cboViewMode.SelectedIndex = 0
+        ' As frmMemberCounselReg: the category list is filled before a stored record is loaded, and
+        ' the panel shows the member.
+        fnSetComboCounselDiv(cboCounselDiv, False)
+        MemberNamePanel.SetMemberCode = strMemberCode
 
         GetRecentCounselIdx()
 

@@ -80,6 +80,8 @@ Public Class frmFileChangePWD
             Select Case intResult
                 Case Is > 0
                     returnValue = True
+                    ' fnLock compares with the session's password, so it follows the change.
+                    VAR_USER_PWD = DF.fnReturnMD5(Me.txtNewPWD1.Text)
                 Case Else
                     Call fnMessageBox(DF.MessageType.msgBoxWarning3, "기존 비밀번호를 확인하세요")
             End Select

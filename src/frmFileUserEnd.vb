@@ -54,7 +54,7 @@ Partial Public Class frmFileUserEnd
             If flag = False Then Return False
 
             '데이터 필드 체크
-            If txtJumin.fnGetValidNumberTF = False Then
+            If txtJumin.Visible AndAlso txtJumin.fnGetValidNumberTF = False Then
                 fnMessageBox(DF.MessageType.Error_Information, "주민등록번호를 입력하세요.")
                 txtJumin.Focus()
                 Return False

@@ -184,13 +184,20 @@ Public Class frmMemberInfo
     ''' 멤버 정보 디테일 업데이트
     ''' </summary>
     Private Sub fnUpdateMemberInfo(ByVal MemberIdx As Integer)
+        ' The header raises evMemberChange, which brings the detail tabs along.
+        UcMemberInfoBase1.fnGetMemberIdx = MemberIdx
+
+    End Sub
+
+    ''' <summary>
+    ''' The header's member changed (from the list or its own search): the detail tabs follow.
+    ''' </summary>
+    Private Sub UcMemberInfoBase1_evMemberChange(sender As Object, e As EventArgs, intMemberIdx As Integer) Handles UcMemberInfoBase1.evMemberChange
         ' Any pending memo edit is resolved before the shown member changes. Running it after the
         ' index assignments would tie the memo to the wrong student.
         UcMemberInfoDetail1.fnMemoUpdateQuestion()
 
-        UcMemberInfoBase1.fnGetMemberIdx = MemberIdx
-        UcMemberInfoDetail1.fnGetMemberIdx = MemberIdx
-
+        UcMemberInfoDetail1.fnGetMemberIdx = intMemberIdx
     End Sub
 
     Public Sub New(InfrmMain As frmMainMDI)

@@ -183,6 +183,15 @@ Public Class AccountTests
             frm.btnOK.PerformClick()
             Assert.Equal(DialogResult.OK, frm.DialogResult)
         End Using
+        Using closer As New DialogCloser(), mdi As New frmMainMDI()
+            mdi.mnuFileLock.PerformClick()
+            mdi.txtUserPWD.Text = "first12345"
+            Press(mdi.btnUnLock)
+            Assert.False(mdi.MenuStrip.Enabled)
+            mdi.txtUserPWD.Text = "Second#2345"
+            Press(mdi.btnUnLock)
+            Assert.True(mdi.MenuStrip.Enabled)
+        End Using
         Assert.Equal(DialogResult.None, Login(id, "first12345"))
         Assert.Equal(DialogResult.OK, Login(id, "Second#2345"))
     End Sub
@@ -214,7 +223,6 @@ Public Class AccountTests
         Using closer As New DialogCloser(), frm As New frmFileUserEnd()
             frm.Show()
             Assert.Equal(id, frm.txtUserID.Text)
-            frm.txtJumin.fnSetJuminValue = Jumin
             frm.txtUserPWD.Text = "wrong12345"
             frm.chkAgree.Checked = True
             frm.btnOK.PerformClick()

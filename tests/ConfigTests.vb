@@ -169,7 +169,6 @@ Public Class ConfigTests
                                   DirectCast(f, frmCfgDiscountAdd).txtRate1.Text = "10"
                               Else
                                   DirectCast(f, frmCfgCardAdd).txtCardName.Text = card
-                                  DirectCast(f, frmCfgCardAdd).txtCardRate.Text = "2.5"
                               End If
                               DirectCast(f, frm1ShowDialogParent).btnOK.PerformClick()
                               If f.DialogResult <> DialogResult.OK Then f.DialogResult = DialogResult.Cancel
@@ -187,7 +186,7 @@ Public Class ConfigTests
             frm.btnCreditCardAdd.PerformClick()
             frm.btnCreditCardAdd.PerformClick()
             Assert.Contains("이미 등록된 신용카드 이름입니다.", closer.AllText)
-            Assert.Equal("2.5%", Pick(frm.lvCard, card).SubItems(1).Text)
+            Assert.Equal("0%", Pick(frm.lvCard, card).SubItems(1).Text)
             frm.btnCreditCardRemove.PerformClick()
             Tab(frm, "Discount")
             Pick(frm.lvDiscount, program)

@@ -423,4 +423,66 @@ Public Class MemberTests
             Assert.Equal("", closer.AllText)
         End Using
     End Sub
+    <Fact>
+    Public Sub HeaderSearchBringsTheTabsToTheFoundMember()
+        LoginGuest()
+        Dim a As Integer = AddMember("머리가" & Tag)
+        Dim b As Integer = CInt(Query("SP_Member_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", 0, "@MemberName", "머리나" & Tag,
+                                      "@SchoolID", "H" & Tag, "@EtcMemo", "메모" & Tag).Rows(0)(0))
+        Using closer As New DialogCloser(), frm As New frmMemberInfo(Nothing)
+            closer.OnDialog = Function(f) TypeOf f Is frmMemberSearch ' one match: it closes itself with OK
+            frm.Show()
+            frm.UcMemberInfoBase1.fnGetMemberIdx = a
+            frm.UcMemberInfoBase1.txtSchoolID.Text = "H" & Tag
+            Press(frm.UcMemberInfoBase1.btnSearchClassNum)
+            Assert.Equal(b, frm.UcMemberInfoBase1.fnGetMemberIdx)
+            Assert.Equal(b, frm.UcMemberInfoDetail1.fnGetMemberIdx)
+            Assert.Equal("메모" & Tag, frm.UcMemberInfoDetail1.txtEtcMemo.Text)
+            Assert.Equal("", closer.AllText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DetailedCounsellingShowsItsMemberAndSavesTheCategory()
+        LoginGuest()
+        Dim a As Integer = AddMember("상세" & StrReverse(Tag))
+        Using closer As New DialogCloser(), frm As New frmCounselAdd(CStr(a), True)
+            frm.Show()
+            Assert.Equal("상세" & StrReverse(Tag), frm.MemberNamePanel.txtName.Text)
+            frm.cboCounselDiv.Text = "진로상담"
+            frm.txtCounsel.Text = "내용"
+            frm.btnOK.PerformClick()
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        End Using
+        Assert.Equal("진로상담", Query("SP_3000_MEMBER_COUNSEL_SELECT_RECENT", "@MemberCode", CStr(a)).Rows(0)("CounselDiv"))
+    End Sub
+
+    <Fact>
+    Public Sub CardAndSmsDenyListsFollowTheirFilters()
+        LoginGuest()
+        Dim idx() As Integer = {AddMember("가" & StrReverse(Tag)), AddMember("나" & StrReverse(Tag)), AddMember("다" & StrReverse(Tag))}
+        Query("SP_Member_UPDATE_FOR_RfCard", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", idx(0), "@RfCardNumber", "R" & Tag)
+        Query("SP_Member_UPDATE_FOR_SmsDeny", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", idx(1), "@SmsDenyTF", True)
+        Dim counts = Function(lv As ListView, filter As ComboBox, search As Control) As String
+                         Dim n As New List(Of Integer)
+                         For i As Integer = 0 To 2
+                             filter.SelectedIndex = i
+                             Press(search)
+                             n.Add(lv.Items.Count)
+                         Next
+                         Return String.Join("/", n)
+                     End Function
+        Using closer As New DialogCloser(), frm As New frmMemberAttendCardList()
+            frm.Show()
+            frm.cboMemberStatusDiv.SelectedIndex = 0
+            frm.txtSearchKeyword.Text = StrReverse(Tag)
+            Assert.Equal("3/1/2", counts(frm.lvList, frm.cboHaveCard, frm.btnSearch))
+        End Using
+        Using closer As New DialogCloser(), frm As New frmMemberSmsDenyList()
+            frm.Show()
+            frm.cboMemberStatusDiv.SelectedIndex = 0
+            frm.txtSearchKeyword.Text = StrReverse(Tag)
+            Assert.Equal("3/2/1", counts(frm.lvList, frm.cboSmsDeny, frm.btnSearch))
+        End Using
+    End Sub
 End Class
