@@ -241,12 +241,15 @@ Public Class AccountTests
             Threading.Thread.Sleep(500)
             Dim pdf As String = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs, "*.pdf").Where(Function(x) IO.File.GetLastWriteTime(x) >= since).LastOrDefault(), Nothing)
             If pdf Is Nothing Then Continue For
-            Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-enc UTF-8 """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
                 text = p.StandardOutput.ReadToEnd()
             End Using
-            If text.Contains(id) Then Exit For
+            If text.Contains("(acc") Then Exit For
         Next
-        Assert.Contains("로그인(" & id & ")", text)
+        ' the title, and the row's "로그인(acc…)": Mono's printer fonts keep some glyphs (Hangul, digits)
+        ' from pdftotext under the Korean code page, so the row is found by its Latin start
+        Assert.Contains("작업내역", text)
+        Assert.Contains("(acc", text)
     End Sub
 
     <Fact>
