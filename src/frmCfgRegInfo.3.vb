@@ -404,7 +404,7 @@ Partial Public Class frmCfgRegInfo
             If System.IO.File.Exists(BackgroundPath) = True Then
                 txtBackgroundFileNotFound.Visible = False
                 picBackgroundInfo.Visible = True
-                picBackgroundInfo.BackgroundImage = System.Drawing.Image.FromFile(BackgroundPath)
+                picBackgroundInfo.BackgroundImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(BackgroundPath)))
             Else
                 txtBackgroundFileNotFound.Text = "이 배경의 파일을 찾을 수 없습니다." & vbCrLf & "(" & BackgroundPath & ")"
                 txtBackgroundFileNotFound.Visible = True

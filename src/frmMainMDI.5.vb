@@ -419,10 +419,11 @@ Partial Public Class frmMainMDI
             If My.Settings.SET_CFG_Background.Length = 0 Then
                 Me.BackgroundImage = Nothing
             Else
+                ' The bytes are read through IO: Mono's GDI+ opens a file by itself, without MONO_IOMAP's \ paths.
                 If System.IO.File.Exists(My.Settings.SET_CFG_Background) Then
-                    Me.BackgroundImage = Image.FromFile(My.Settings.SET_CFG_Background)
+                    Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.SET_CFG_Background)))
                 Else
-                    Me.BackgroundImage = Image.FromFile(imageFilePath)
+                    Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(imageFilePath)))
                 End If
 
 

@@ -81,6 +81,24 @@ Public Class RegInfoTests
         Assert.Equal("", Global.RaldeLin.My.MySettings.Default.SET_CFG_Background)
     End Sub
 
+    ''' <summary>기본배경 chosen in registration info is the placeholder shipped next to the program, and the main
+    ''' window shows it (Background\background.jpg, read past Mono's GDI+, which does not map \ paths).</summary>
+    <Fact>
+    Public Sub BasicBackgroundIsShownByTheMainWindow()
+        LoginOwnAcademy()
+        Using closer As New DialogCloser(), mdi As New frmMainMDI()
+            closer.OnDialog = Drive(Of frmCfgRegInfo)(Sub(d)
+                                                          d.txtAttendMoto.Text = "원훈"
+                                                          d.rdoBackgroundBasic.Checked = True
+                                                          d.btnOK.PerformClick()
+                                                      End Sub)
+            mdi.mnuCfgRegInfo.PerformClick()
+            Assert.EndsWith("\Background\background.jpg", Global.RaldeLin.My.MySettings.Default.SET_CFG_Background)
+            Assert.Equal(New Drawing.Size(64, 48), mdi.BackgroundImage.Size)    ' the placeholder's size
+        End Using
+        Global.RaldeLin.My.MySettings.Default.SET_CFG_Background = ""
+    End Sub
+
     <Fact>
     Public Sub VoipLinePasswordIsStoredEncryptedAndReadBack()
         LoginOwnAcademy()
