@@ -83,7 +83,7 @@ $$;
 -- MD5 of the UTF-8 text (the login compares case-insensitively).
 INSERT INTO "Company" ("CompanyKey", "CompanyStatus", "CompanyDiv", "CompanyTitle", "CompanyName", "CompanyNumber",
                        "Zip", "Address1", "Address2", "Tel", "Mobile", "IDcount", "BillingDate")
-VALUES ('DEMO000001', 'UA', 'A', '샘플학원(체험)', '홍길동', '000-00-00000',
+VALUES ('DEMO000001', 'UA', 'A', '샘플학원', '홍길동', '000-00-00000',
         '00000', '서울특별시 예시구 예시로 1', '2층', '0200000000', '01000000000', 3, date_trunc('day', now()) + interval '30 days');
 DO $$ BEGIN PERFORM company_init_defaults('DEMO000001'); END $$;
 INSERT INTO "Users" ("CompanyKey", "UserID", "UserPWD", "UserName", "Mobile", "IsAdminTF")

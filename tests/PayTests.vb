@@ -246,8 +246,6 @@ Public Class PayTests
                     Dim receipt As String = IO.Path.GetTempFileName()
                     Environment.SetEnvironmentVariable("KSNET_PRINTER", receipt)
                     row.Checked = True
-                    ' the slip's 43-byte line "사업자번호: 000-00-00000대표: " & the academy holds a title of up to 13 bytes
-                    VAR_COMPANY_NAME = "샘플학원"
                     Using prn As New frmKsNetPrintAll(mgr.lvList)
                         prn.Show() : prn.btnOK.PerformClick()
                     End Using
