@@ -21,4 +21,12 @@ Public Class frm1UserControl
     Friend intIdx As Integer = 0              ''     현재 선택된 아이템 인덱스
     Friend isInsert As Boolean = True
 
+    ''' <summary>
+    ''' When the host form autoscales, Mono scales a nested control that has its own AutoScaleMode
+    ''' by location only; its size is scaled too, as in .NET, so the scaled children stay inside it.
+    ''' </summary>
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, If(specified = BoundsSpecified.Location, BoundsSpecified.All, specified))
+    End Sub
+
 End Class

@@ -405,4 +405,8 @@ Public Class ucMemberInfoBase
     End Sub
 
 
+    ''' <summary>Scaled with its host form as frm1UserControl is (Mono would scale its location only).</summary>
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, If(specified = BoundsSpecified.Location, BoundsSpecified.All, specified))
+    End Sub
 End Class

@@ -14,4 +14,9 @@ Public Class ucRaldeLinOpening
     Private Sub btnMoveToUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveToUp.Click
         RaiseEvent StartMoveToUp()
     End Sub
+
+    ''' <summary>Scaled with its host form as frm1UserControl is (Mono would scale its location only).</summary>
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, If(specified = BoundsSpecified.Location, BoundsSpecified.All, specified))
+    End Sub
 End Class

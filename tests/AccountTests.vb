@@ -63,6 +63,11 @@ Public Class AccountTests
             frm.Show()
             frm.UcRaldeLinOpening1.btnRegisterStart.PerformClick()
             Assert.Contains("약관", frm.UcUserAgreement1.txtAgreement.Text)
+            ' the agreement box shows inside its page, and the page above the wizard's buttons
+            With frm.UcUserAgreement1
+                Assert.True(.ClientRectangle.Contains(.RectangleToClient(.chkAgreement.RectangleToScreen(.chkAgreement.ClientRectangle))))
+                Assert.True(.Bottom <= frm.btnNext.Top)
+            End With
             frm.UcUserAgreement1.chkAgreement.Checked = True
             frm.btnNext.PerformClick()
             frm.chkAgreement.Checked = True
