@@ -8,8 +8,9 @@ dotnet build tests/RaldeLin.Tests.vbproj -nologo -v q -clp:ErrorsOnly
 trap './start-db.sh stop >/dev/null 2>&1 || true' EXIT
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
 out=tests/bin/Debug/net48
-# the Korean ANSI code page as Encoding.Default, as on the users' Windows (KSNET slips count their columns in its bytes)
-export MONO_IOMAP=all LC_CTYPE=ko_KR.EUC-KR
+# the Korean ANSI code page as Encoding.Default, as on the users' Windows (KSNET slips count their columns in its bytes);
+# no X input method for that locale here, so none is asked for (Mono would print "Could not get XIM")
+export MONO_IOMAP=all LC_CTYPE=ko_KR.EUC-KR XMODIFIERS=@im=none
 # a throw-away home: the program's user settings and Mono's user registry start fresh each run
 export HOME=$(mktemp -d) XDG_CONFIG_HOME= XDG_DATA_HOME=
 wrap=(); [ -n "${DISPLAY:-}" ] || wrap=(xvfb-run -a -s "-screen 0 1280x1024x24")
