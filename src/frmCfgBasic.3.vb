@@ -369,8 +369,7 @@ Partial Public Class frmCfgBasic
         ' Item 3 (출입시간설정) stays: subjects' timetables (frmSubjectTimeTable) are chosen from it.
 
         Me.Size = New Drawing.Size(708, 430)
-        ' That size is at the designer's font (7 x 12); the client area grows as autoscaling grew the panels.
-        Me.ClientSize = Drawing.Size.Round(New SizeF(ClientSize.Width * CurrentAutoScaleDimensions.Width / 7, ClientSize.Height * CurrentAutoScaleDimensions.Height / 12))
+        fnScaleClientSize(Me)
         ' Every panel shares one position, so they overlap. lvMenu_SelectedIndexChanged keeps only
         ' the chosen one visible.
         Me.pnAttendTime.Location = New Point(160, 8)

@@ -43,8 +43,7 @@ Partial Public Class frmCfgRegInfo
 
             ' A fixed size leaves room for the menu at the left and the pages starting at x = 160.
             Me.Size = New Size(958, 544)
-            ' That size is at the designer's font (7 x 12); the client area grows as autoscaling grew the pages.
-            Me.ClientSize = Drawing.Size.Round(New SizeF(ClientSize.Width * CurrentAutoScaleDimensions.Width / 7, ClientSize.Height * CurrentAutoScaleDimensions.Height / 12))
+            fnScaleClientSize(Me)
 
             '포트목록을 설정합니다.
             DF.fnSetComboSerialPort(cboRederPort)

@@ -153,8 +153,7 @@ Public Class frmCounselAdd
             chkSendSmsTF.Checked = False
 
         End If
-        ' Those sizes are at the designer's font (7 x 12); the client area grows as autoscaling grew the controls.
-        Me.ClientSize = Drawing.Size.Round(New SizeF(ClientSize.Width * CurrentAutoScaleDimensions.Width / 7, ClientSize.Height * CurrentAutoScaleDimensions.Height / 12))
+        fnScaleClientSize(Me)
 
     End Sub
     ''' <summary>

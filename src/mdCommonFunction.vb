@@ -1399,4 +1399,10 @@ Module mdCommonFunction
     ''' </summary>
     MsgElse = 10
   End Enum
+
+  ''' <summary>A size set in code is at the designer's font (7 x 12): the client area grows as autoscaling
+  ''' grew the controls (Mono's fonts are larger), so the form's last rows and buttons stay in it.</summary>
+  Public Sub fnScaleClientSize(ByVal frm As Form)
+    frm.ClientSize = Size.Round(New SizeF(frm.ClientSize.Width * frm.CurrentAutoScaleDimensions.Width / 7, frm.ClientSize.Height * frm.CurrentAutoScaleDimensions.Height / 12))
+  End Sub
 End Module
