@@ -4,7 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/RaldeLin.Tests.vbproj -nologo -v q -clp:ErrorsOnly
-./start-db.sh
+./start-db.sh fresh
 trap './start-db.sh stop >/dev/null 2>&1 || true' EXIT
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
 out=tests/bin/Debug/net48
