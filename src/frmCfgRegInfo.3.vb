@@ -103,9 +103,8 @@ Partial Public Class frmCfgRegInfo
             If System.IO.File.Exists(SkinFilePath) = True Then
                 txtSkinFileNotFound.Visible = False
                 picSkin.Visible = True
-                ' Image.FromFile keeps the file open while the image is in use, so the skin file
-                ' stays locked while it is previewed.
-                picSkin.BackgroundImage = System.Drawing.Image.FromFile(SkinFilePath)
+                ' Read through IO, as the background preview is (Mono's GDI+ does not map \ paths).
+                picSkin.BackgroundImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(SkinFilePath)))
             Else
                 txtSkinFileNotFound.Text = "이 스킨의 파일을 찾을 수 없습니다." & vbCrLf & "(" & SkinFilePath & ")"
                 txtSkinFileNotFound.Visible = True

@@ -99,6 +99,52 @@ Public Class RegInfoTests
         Global.RaldeLin.My.MySettings.Default.SET_CFG_Background = ""
     End Sub
 
+    ''' <summary>The files that ship next to the program: each skin's preview and the desk show its placeholder, the
+    ''' basic background's preview shows its own, and the default sounds play from 출입소리설정 and at a check-in.</summary>
+    <Fact>
+    Public Sub SkinBackgroundAndSoundFilesShipAndAreShownAndPlayed()
+        LoginOwnAcademy()
+        Dim id As String = CStr(Environment.TickCount And &HFFFFFF)
+        Dim member As Integer = CInt(Query("SP_Member_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", 0, "@MemberName", "소리" & id, "@SchoolID", id).Rows(0)(0))
+        Query("SP_Member_Subject_INSERT2", "@CompanyKey", VAR_COMPANY_KEY, "@Memberidx", member, "@MemberSubjectidx", 0)
+        Dim chosen As Drawing.Size
+        Using kept As New SettingsKept(), closer As New DialogCloser()
+            Using frm As New frmCfgRegInfo()
+                frm.Show()
+                ShowPage(frm, "AttendSkin")
+                For i As Integer = 0 To frm.cboAttendSkin.Items.Count - 1
+                    frm.cboAttendSkin.SelectedIndex = i
+                    Assert.False(frm.txtSkinFileNotFound.Visible)
+                    Assert.Equal(frm.txtSkinSize.Text.Replace(" ", ""), frm.picSkin.BackgroundImage.Width & "×" & frm.picSkin.BackgroundImage.Height)
+                    chosen = frm.picSkin.BackgroundImage.Size
+                Next
+                frm.rdoBackgroundNothing.Checked = True
+                frm.rdoBackgroundBasic.Checked = True
+                Assert.False(frm.txtBackgroundFileNotFound.Visible)
+                Assert.Equal(New Drawing.Size(64, 48), frm.picBackgroundInfo.BackgroundImage.Size)
+                ShowPage(frm, "AttendSound")
+                For Each b As Control In {frm.btnSoundPlay1, frm.btnSoundPlay2, frm.btnSoundPlay3, frm.btnSoundPlay4, frm.btnSoundPlay5, frm.btnSoundPlay6}
+                    Press(b)
+                Next
+                Dim shipped As String = frm.txtSound1.Text
+                frm.txtSound1.Text = IO.Path.Combine(IO.Path.GetTempPath(), "none", "attend.wav")   ' a file that is not there
+                Press(frm.btnSoundPlay1)
+                frm.txtSound1.Text = shipped
+                frm.txtAttendMoto.Text = "원훈"
+                frm.btnOK.PerformClick()
+            End Using
+            Assert.Contains("\sound\nonattend.wav" & vbTab & "True", Global.RaldeLin.My.MySettings.Default.SET_CFG_Attend_Sound)
+            Using desk As New frmMainAttendManager(Nothing)
+                desk.Show()
+                Assert.Equal(chosen, desk.BackgroundImage.Size)    ' the skin chosen last is saved and taken
+                Assert.True(desk.fnAttendProcess("B", id, "K"))
+                desk.Close()
+            End Using
+            Threading.Thread.Sleep(1000)    ' the sounds play on other threads; a failure there would end the process
+            Assert.DoesNotContain("오류", closer.AllText)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub VoipLinePasswordIsStoredEncryptedAndReadBack()
         LoginOwnAcademy()

@@ -96,3 +96,24 @@ Public Module TestSteps
         t.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 End Module
+
+''' <summary>Puts the program's settings back as they were, on disk too, when disposed, so that a test's changes end
+''' with it even when it fails.</summary>
+Public Class SettingsKept
+    Implements IDisposable
+
+    Private ReadOnly saved As New Dictionary(Of String, Object)
+
+    Public Sub New()
+        For Each p As Configuration.SettingsProperty In RaldeLin.My.MySettings.Default.Properties
+            saved(p.Name) = RaldeLin.My.MySettings.Default(p.Name)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each kv In saved
+            RaldeLin.My.MySettings.Default(kv.Key) = kv.Value
+        Next
+        RaldeLin.My.MySettings.Default.Save()
+    End Sub
+End Class

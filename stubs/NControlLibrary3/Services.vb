@@ -7,6 +7,8 @@ Public Module DF_SOUND
     Public Function fnPlayEffect(ByVal strFile As String) As Boolean
         Try
             Dim player As New System.Media.SoundPlayer(strFile)
+            ' loaded here, so a missing or broken file lands in this Catch (Play alone loads it on another thread)
+            player.Load()
             player.Play()
             Return True
         Catch ex As Exception
