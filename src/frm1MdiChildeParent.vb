@@ -114,4 +114,12 @@ Public Class frm1MdiChildeParent
     Public Overridable Sub fnFormUpdate(ByVal intUpdateItem As frmMainMDI.UpdateFlage)
 
     End Sub
+
+    ''' <summary>A closed form lets go of the message boxes shown from it (Mono keeps them among its owned forms), so
+    ''' that a form nobody disposed and those boxes, finalized later, lay none of each other out.</summary>
+    Private Sub frm1MdiChildeParent_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        For Each f As Form In Me.OwnedForms
+            f.Owner = Nothing
+        Next
+    End Sub
 End Class

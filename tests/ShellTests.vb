@@ -116,4 +116,42 @@ Public Class ShellTests
         disk.SET_MAINFORM_IS_TOOLBAR = True : disk.SET_MAINFORM_IS_ATTENDTOOL = True : disk.Save()
         RaldeLin.My.MySettings.Default.Reload()
     End Sub
+
+    ''' <summary>Shows the login dialog as the main window does (ShowDialog, never disposed) and tries a wrong password
+    ''' in it (under Mono the message box shown from it is among its owned forms). Its text boxes' own fonts are left
+    ''' finalized, as the finalizer may take them before the dialog and the box.</summary>
+    Private Shared Sub ShowAndDrop(ByVal closer As DialogCloser)
+        Dim driven As Boolean = False
+        closer.OnDialog = Function(f As Form)
+                              Dim login As frmMainLogin = TryCast(f, frmMainLogin)
+                              If login Is Nothing Then Return False
+                              If Not driven Then
+                                  driven = True
+                                  login.BeginInvoke(New MethodInvoker(Sub()
+                                                                          login.txtUserID.Text = "guest" : login.txtUserPWD.Text = "wrong"
+                                                                          login.btnLogin.PerformClick()
+                                                                          login.DialogResult = DialogResult.Cancel
+                                                                      End Sub))
+                              End If
+                              Return True
+                          End Function
+        Dim dlg As New frmMainLogin()
+        dlg.ShowDialog()
+        dlg.txtUserID.Font.Dispose()
+        dlg.txtUserPWD.Font.Dispose()
+    End Sub
+
+    ''' <summary>A dialog left undisposed is finalized later: that ends neither the program nor its main window.</summary>
+    <Fact>
+    Public Sub UndisposedDialogIsFinalizedWithoutEndingTheProgram()
+        Using closer As New DialogCloser(DialogResult.OK), mdi As New frmMainMDI()
+            ShowAndDrop(closer)
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+            mdi.PerformLayout()
+            Application.DoEvents()
+            Assert.False(mdi.IsDisposed)
+            Assert.Single(closer.Messages)
+        End Using
+    End Sub
 End Class
