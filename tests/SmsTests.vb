@@ -255,10 +255,27 @@ Public Class SmsTests
         Return condition()
     End Function
 
+    ''' <summary>A call on the LG U+ stand-in's port: "line number" rings the line, "DIAL line number" dials out from it,
+    ''' "ANSWER" answers it, and the call is hung up the given milliseconds later (at once when 0, unanswered).</summary>
+    Private Shared Sub PhoneCall(ByVal request As String, ByVal answerFor As Integer, ByVal rung As Func(Of Boolean))
+        Using phone As New Net.Sockets.TcpClient("127.0.0.1", 7070)
+            Dim r As New IO.StreamReader(phone.GetStream()), w As New IO.StreamWriter(phone.GetStream()) With {.AutoFlush = True}
+            w.WriteLine(request)
+            Assert.True(WaitFor(rung))
+            If answerFor > 0 Then
+                r.ReadLine()
+                w.WriteLine("ANSWER")
+                Assert.Equal("ANSWERED", r.ReadLine())
+                Dim hangUp As Date = Now.AddMilliseconds(answerFor)
+                WaitFor(Function() Now > hangUp)
+            End If
+        End Using
+    End Sub
+
     <Fact>
-    Public Sub LgLineLogsInAtLoginAndCallsFromThisMachineRingIt()
+    Public Sub LgLineLogsInAtLoginAndItsCallsAreListedAnsweredMissedAndOutgoing()
         Prepare()
-        Dim name = "벨" & rnd.Next(1000, 9999), mobile = Phone(), other = "031" & rnd.Next(1000000, 9999999).ToString()
+        Dim name = "벨" & rnd.Next(1000, 9999), mobile = Phone(), other = "031" & rnd.Next(1000000, 9999999).ToString(), dialled = Phone()
         Dim line = "070" & rnd.Next(10000000, 99999999).ToString()
         NewMember(name, mobile)
         Dim lines = {Query("SP_Company_Cfg_Voip_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@ServiceProvider", "LG", "@PhoneNumber", line, "@OriginalNumber", "0212345678").Rows(0)(0),
@@ -275,23 +292,25 @@ Public Class SmsTests
                 mdi.Show()
                 Assert.True(WaitFor(Function() mdi.lblStatusCID.Text = "CID동작 중 - LG U+"))
                 For Each caller In {mobile, other}
-                    Using phone As New Net.Sockets.TcpClient("127.0.0.1", 7070)
-                        Dim w As New IO.StreamWriter(phone.GetStream()) With {.AutoFlush = True}
-                        w.WriteLine(line & " " & caller)
-                        Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of frmMainCallAlert)().Any(Function(p) p.lblPhone.Text.Replace("-", "") = caller)))
-                    End Using
+                    ' the member's call is answered and lasts a second; the other one is missed
+                    PhoneCall(line & " " & caller, If(caller = mobile, 1300, 0),
+                              Function() Application.OpenForms.OfType(Of frmMainCallAlert)().Any(Function(p) p.lblPhone.Text.Replace("-", "") = caller))
                     Assert.True(WaitFor(Function() mdi.lblStatusCID.Text.EndsWith("CID동작 중")))
                 Next
                 Assert.Equal(name, Application.OpenForms.OfType(Of frmMainCallAlert)().First(Function(p) p.lblPhone.Text.Replace("-", "") = mobile).lblName.Text)
                 For Each p In Application.OpenForms.OfType(Of frmMainCallAlert)().ToList()
                     p.Close()
                 Next
+                PhoneCall("DIAL " & line & " " & dialled, 1300, Function() mdi.lblStatusCID.Text.EndsWith("전화 발신(" & dialled & ")"))
+                Assert.True(WaitFor(Function() mdi.lblStatusCID.Text.EndsWith("CID동작 중")))
+                ' 통화목록: duration or 부재중, line and direction of each number's call
+                mdi.mnuMemberCallList.PerformClick()
+                Dim rows = Application.OpenForms.OfType(Of frmMessageCallList)().Single().lvList.Items.Cast(Of ListViewItem)().
+                           ToDictionary(Function(i) i.SubItems(1).Text.Replace("-", ""), Function(i) i.SubItems(4).Text & " " & i.SubItems(5).Text.Replace("-", "") & " " & i.SubItems(6).Text)
+                Assert.Matches("^00:00:0[12] 0212345678 수신$", rows(mobile))
+                Assert.Equal("부재중 0212345678 수신", rows(other))
+                Assert.Matches("^00:00:0[12] 0212345678 발신$", rows(dialled))
             End Using
-            For Each caller In {mobile, other}
-                Dim saved = Query("SP_Company_Call_SELECT_FOR_List", "@CompanyKey", VAR_COMPANY_KEY, "@Keyword", caller).Rows(0)
-                Assert.Equal("0212345678", saved("ReceiverLine"))
-                Assert.True(CBool(saved("AbsentTF")))
-            Next
         Finally
             For Each idx In lines
                 Query("SP_Company_Cfg_Voip_DELETE", "@CompanyKey", VAR_COMPANY_KEY, "@VoipIdx", idx)

@@ -3,11 +3,20 @@
 ' and its event-argument types: the phone service for the lines of this machine.
 ' LoginServer(id, password, option) logs the line id (its 070 number) in and then raises
 ' SendLoginResultEvent "CALLERID:<line>|EXTEN:<exten>|STATUS:1" (exten: the line's last 8 digits).
-' While a line is logged in, a call to it is made from this machine by connecting to 127.0.0.1, port
-' LGU_RING_PORT (environment variable, default 7070), and sending one text line "<070 line> <caller>":
-' SendRingEvent "CALLERID:<caller>|INEXTEN:<line>|ISDIAL:0" is raised on the UI thread, and when the
-' caller closes the connection (hangs up) SendChannelOutEvent "CALLERID:<caller>|CHANNEL:SIP/<exten>-<n>".
-' The caller gets back "RING" or "NOT LOGGED IN". DisconnectServer logs the line out.
+' While a line is logged in, calls are made from this machine by connecting to 127.0.0.1, port
+' LGU_RING_PORT (environment variable, default 7070); one connection is one call, and its events are
+' raised on the UI thread:
+' - "<070 line> <caller>" rings the line: SendRingEvent "CALLERID:<caller>|INEXTEN:<line>|ISDIAL:0";
+'   the connection gets back "RING".
+' - "DIAL <070 line> <number>" dials out from the line: SendRingEvent
+'   "CALLERID:<number>|AGENT:<exten>|ISDIAL:1"; the connection gets back "DIAL".
+' - Then, while the call is up, the line "ANSWER" says that the phone at the other end answered:
+'   SendChannelListEvent "CHANNEL:<channel>|STATE:UP|EXTEN:<exten>|CALLERID:<caller>|INEXTEN:<line>|
+'   INCHANNEL:<channel>" for a call in, "...|CALLERID:<line>|DIALNUM:<number>|INCHANNEL:null" for a
+'   call out; the connection gets back "ANSWERED".
+' - Closing the connection hangs up: SendChannelOutEvent "CALLERID:<caller>|CHANNEL:<channel>",
+'   the channel being "SIP/<exten>-<n>".
+' A line that is not logged in gets back "NOT LOGGED IN". DisconnectServer logs the line out.
 
 Public Class AxLGUBaseOpenApi
     Inherits System.Windows.Forms.Control
@@ -110,13 +119,16 @@ Public Class AxLGUBaseOpenApi
         Loop
     End Sub
 
-    ''' <summary>One connection is one call: "line caller" rings the line, closing it hangs up.</summary>
+    ''' <summary>One connection is one call: "line caller" rings the line, "DIAL line number" dials out from it,
+    ''' "ANSWER" answers it, closing the connection hangs up.</summary>
     Private Shared Sub TakeCall(ByVal client As TcpClient)
         Try
             Using client
                 Dim reader As New IO.StreamReader(client.GetStream())
                 Dim writer As New IO.StreamWriter(client.GetStream()) With {.AutoFlush = True}
                 Dim parts() As String = (If(reader.ReadLine(), "")).Split(New Char() {" "c, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
+                Dim dial As Boolean = parts.Length = 3 AndAlso parts(0).ToUpperInvariant() = "DIAL"
+                If dial Then parts = parts.Skip(1).ToArray()
                 Dim api As AxLGUBaseOpenApi = Nothing
                 If parts.Length = 2 Then
                     SyncLock s_Lines
@@ -127,16 +139,29 @@ Public Class AxLGUBaseOpenApi
                     writer.WriteLine("NOT LOGGED IN")
                     Return
                 End If
-                Dim line As String = api.m_Line, caller As String = parts(1)
+                Dim line As String = api.m_Line, other As String = parts(1)
                 Dim channel As String = "SIP/" & api.m_Exten & "-" & Interlocked.Increment(s_Calls).ToString("x8")
-                api.Post(Sub() api.RaiseRing("CALLERID:" & caller & "|INEXTEN:" & line & "|ISDIAL:0"))
+                Dim answered As String = "CHANNEL:" & channel & "|STATE:UP|EXTEN:" & api.m_Exten & "|" &
+                    If(dial, "CALLERID:" & line & "|DIALNUM:" & other & "|INCHANNEL:null", "CALLERID:" & other & "|INEXTEN:" & line & "|INCHANNEL:" & channel)
+                If dial Then
+                    api.Post(Sub() api.RaiseRing("CALLERID:" & other & "|AGENT:" & api.m_Exten & "|ISDIAL:1"))
+                Else
+                    api.Post(Sub() api.RaiseRing("CALLERID:" & other & "|INEXTEN:" & line & "|ISDIAL:0"))
+                End If
                 Try
-                    writer.WriteLine("RING")
-                    reader.ReadToEnd()
+                    writer.WriteLine(If(dial, "DIAL", "RING"))
+                    Dim said As String = reader.ReadLine()
+                    Do Until said Is Nothing
+                        If said.Trim().ToUpperInvariant() = "ANSWER" Then
+                            api.Post(Sub() api.RaiseChannelList(answered))
+                            writer.WriteLine("ANSWERED")
+                        End If
+                        said = reader.ReadLine()
+                    Loop
                 Catch ex As Exception
                     ' the caller has hung up
                 End Try
-                api.Post(Sub() api.RaiseChannelOut("CALLERID:" & caller & "|CHANNEL:" & channel))
+                api.Post(Sub() api.RaiseChannelOut("CALLERID:" & other & "|CHANNEL:" & channel))
             End Using
         Catch ex As Exception
             ' a broken connection is a call that did not come through
@@ -145,6 +170,10 @@ Public Class AxLGUBaseOpenApi
 
     Private Sub RaiseRing(ByVal text As String)
         RaiseEvent SendRingEvent(Me, New _DLGUBaseOpenApiEvents_SendRingEventEvent(text))
+    End Sub
+
+    Private Sub RaiseChannelList(ByVal text As String)
+        RaiseEvent SendChannelListEvent(Me, New _DLGUBaseOpenApiEvents_SendChannelListEventEvent(text))
     End Sub
 
     Private Sub RaiseChannelOut(ByVal text As String)
