@@ -60,8 +60,8 @@ RETURNS integer LANGUAGE sql AS $$ SELECT sms_queue($1, $2, 0, $3, $4, $5, $6, $
 
 -- the customer centre's own messages (password reset, order notices): not charged to the academy
 CREATE OR REPLACE FUNCTION "SP_SEND_SMS_For_Admin"("CompanyKey" varchar DEFAULT NULL, "SendDiv" varchar DEFAULT '',
-  "TR_PHONE" varchar DEFAULT '', "TR_MSG" varchar DEFAULT '')
-RETURNS integer LANGUAGE sql AS $$ SELECT sms_queue($1, 0, 0, $2, $3, '', $4, false, NULL, false, '', false) $$;
+  "TR_PHONE" varchar DEFAULT '', "TR_MSG" varchar DEFAULT '', "TR_CALLBACK" varchar DEFAULT '')
+RETURNS integer LANGUAGE sql AS $$ SELECT sms_queue($1, 0, 0, $2, $3, $5, $4, false, NULL, false, '', false) $$;
 
 ---------------------------------------------------------------------------------------------
 -- Saved messages

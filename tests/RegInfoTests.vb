@@ -190,6 +190,9 @@ Public Class RegInfoTests
             Assert.Equal("123-45-67890", frm.txtDacomBNum.Text)
             Assert.Equal("연동 해지 또는 연동 신청중", frm.txtDacomStatus.Text)
         End Using
+        ' the application goes to the customer centre by SMS, with the centre's callback number
+        Assert.Contains(Query("SP_Sms_Select_For_Reserve", "@CompanyKey", VAR_COMPANY_KEY).Rows.Cast(Of DataRow)(),
+                        Function(r) r("TR_MSG").ToString().StartsWith("[EH] 현금영수증 연동 신청") AndAlso r("TR_CALLBACK").ToString() = "15000000")
     End Sub
 
     <Fact>
@@ -260,6 +263,17 @@ Public Class RegInfoTests
             Assert.Contains("입금되지 않은 신청내역", closer.AllText)
             Assert.Equal("10,000", shown)
             Assert.Equal("신용카드", frm.lvList.Items(0).SubItems(4).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GuestIsToldThatSmsChargeCannotBeUsed()
+        LoginGuest()
+        Using closer As New DialogCloser(), frm As New frmCfgSmsChargeList()
+            closer.OnDialog = Drive(Of frmCfgSmsChargeReg)(Sub(d) d.btnOK.PerformClick())
+            frm.Show()
+            Press(frm.btnReg)
+            Assert.Contains("사용할 수 없는 기능입니다.", closer.Messages)
         End Using
     End Sub
 

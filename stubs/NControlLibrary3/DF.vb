@@ -11,7 +11,7 @@ Public Module DF
     ' Several names of the callers share one meaning; equal values mark them as synonyms.
     ' FUNC_MEMBER passes 7 (a warning) and 10 (an error) as numbers.
     Public Enum MessageType
-        Information = 0 : Info = 0 : InformationOK = 0 : emInformation = 0 : OKOnly = 0 : eOkOnly = 0 : Comment = 0 : Insert = 0 : Action = 0 : MsgSms = 0 : MsgNoInformation = 0 : PrevInsert = 0 : NotUsed = 0
+        Information = 0 : Info = 0 : InformationOK = 0 : emInformation = 0 : OKOnly = 0 : eOkOnly = 0 : Comment = 0 : Insert = 0 : Action = 0 : MsgSms = 0 : MsgNoInformation = 0 : PrevInsert = 0
         Question = 1 : QuestionYN = 1 : YesNo = 1 : YesNoType = 1 : Asking = 1 : Modify = 1 : Info_Confirm = 1 : VistaConfirm = 1 : SelectItem = 1 : Issue = 1 : [Exit] = 1
         Delete = 2 : DeleteConfirm = 2
         ImportantYesNo = 3
@@ -22,6 +22,7 @@ Public Module DF
         msgBoxWarning13 = 8
         Error_Information = 9
         [Error] = 10 : Err = 10 : VistaError = 10
+        NotUsed = 11
     End Enum
 
     Public Enum MessageList
@@ -80,6 +81,7 @@ Public Module DF
             Case MessageType.msgAdminOnly : Return "관리자만 사용할 수 있습니다."
             Case MessageType.msgBoxWarning13 : Return "비밀번호가 변경되었습니다."
             Case MessageType.Error : Return "오류가 발생하였습니다."
+            Case MessageType.NotUsed : Return "사용할 수 없는 기능입니다."
             Case Else : Return ""
         End Select
     End Function
@@ -520,7 +522,8 @@ Public Module DF
     End Function
 
     ''' <summary>Queues an SMS through the program's own procedure SP_SEND_SMS_For_Admin on the given
-    ''' connection (a SqlConnection or a connection string). True when the procedure ran.</summary>
+    ''' connection (a SqlConnection or a connection string), with its callback number unless that is empty (the
+    ''' procedure's own then). True when the procedure ran.</summary>
     Public Function fnSmsSend_Ngram(ByVal Conn As Object, ByVal strCompanyKey As String, ByVal strToPhone As String,
                                     ByVal strCallback As String, ByVal strMessage As String) As Boolean
         Dim strConnString As String = If(TypeOf Conn Is SqlConnection, CType(Conn, SqlConnection).ConnectionString, CStr(Conn))
@@ -532,6 +535,7 @@ Public Module DF
                 cmd.Parameters.Add("@SendDiv", SqlDbType.VarChar).Value = "N"
                 cmd.Parameters.Add("@TR_PHONE", SqlDbType.VarChar).Value = strToPhone
                 cmd.Parameters.Add("@TR_MSG", SqlDbType.VarChar).Value = strMessage
+                If strCallback <> "" Then cmd.Parameters.Add("@TR_CALLBACK", SqlDbType.VarChar).Value = strCallback
                 cn.Open()
                 cmd.ExecuteScalar()
             End Using
