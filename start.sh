@@ -7,5 +7,9 @@ dotnet build src/RaldeLin.vbproj -nologo -v q -clp:ErrorsOnly
 ./start-db.sh
 # the Korean ANSI code page as Encoding.Default, as on the users' Windows (KSNET slips count their columns in its bytes)
 export MONO_IOMAP=all LC_CTYPE=ko_KR.EUC-KR
+# Mono's machine registry, kept beside the settings so the start-up choice (환경설정 > 시작 프로그램) lasts; it gets
+# the start-up key that Windows always has
+export MONO_REGISTRY_PATH=${MONO_REGISTRY_PATH:-$HOME/.local/share/RaldeLin/registry}
+mkdir -p "$MONO_REGISTRY_PATH/LocalMachine/software/microsoft/windows/currentversion/run"
 cd src/bin/Debug/net48
 if [ -n "${DISPLAY:-}" ]; then exec mono RaldeLin.exe "$@"; else exec xvfb-run -a -s "-screen 0 1280x1024x24" mono RaldeLin.exe "$@"; fi

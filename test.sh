@@ -14,8 +14,11 @@ runner=$out/xunit.console.exe
 # the Korean ANSI code page as Encoding.Default, as on the users' Windows (KSNET slips count their columns in its bytes);
 # no X input method for that locale here, so none is asked for (Mono would print "Could not get XIM")
 export MONO_IOMAP=all LC_CTYPE=ko_KR.EUC-KR XMODIFIERS=@im=none
-# a throw-away home: the program's user settings and Mono's user registry start fresh each run
+# a throw-away home: the program's user settings and Mono's user registry start fresh each run, and so does the
+# machine registry, which gets the start-up key that Windows always has (환경설정 reads and writes it)
 export HOME=$(mktemp -d) XDG_CONFIG_HOME= XDG_DATA_HOME=
+export MONO_REGISTRY_PATH=$HOME/registry
+mkdir -p "$MONO_REGISTRY_PATH/LocalMachine/software/microsoft/windows/currentversion/run"
 wrap=(); [ -n "${DISPLAY:-}" ] || wrap=(xvfb-run -a -s "-screen 0 1280x1024x24")
 rm -f "$out/results.xml"    # a run that dies writes none, and counts as failed
 set +e

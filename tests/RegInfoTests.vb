@@ -41,8 +41,6 @@ Public Class RegInfoTests
     <Fact>
     Public Sub RegInfoSavesDetailsAndSettingsAndShowsThemAgain()
         LoginOwnAcademy()
-        ' the start-up entry lives in Mono's registry; on Windows the key always exists
-        Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
         Dim moto As String = "원훈" & Now.Ticks
         Using closer As New DialogCloser(), frm As New frmCfgRegInfo()
             frm.Show()
@@ -96,7 +94,6 @@ Public Class RegInfoTests
             Assert.EndsWith("\Background\background.jpg", Global.RaldeLin.My.MySettings.Default.SET_CFG_Background)
             Assert.Equal(New Drawing.Size(64, 48), mdi.BackgroundImage.Size)    ' the placeholder's size
         End Using
-        Global.RaldeLin.My.MySettings.Default.SET_CFG_Background = ""
     End Sub
 
     ''' <summary>The files that ship next to the program: each skin's preview and the desk show its placeholder, the
@@ -108,7 +105,7 @@ Public Class RegInfoTests
         Dim member As Integer = CInt(Query("SP_Member_INSERT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", 0, "@MemberName", "소리" & id, "@SchoolID", id).Rows(0)(0))
         Query("SP_Member_Subject_INSERT2", "@CompanyKey", VAR_COMPANY_KEY, "@Memberidx", member, "@MemberSubjectidx", 0)
         Dim chosen As Drawing.Size
-        Using kept As New SettingsKept(), closer As New DialogCloser()
+        Using closer As New DialogCloser()
             Using frm As New frmCfgRegInfo()
                 frm.Show()
                 ShowPage(frm, "AttendSkin")

@@ -113,8 +113,6 @@ Public Class ShellTests
         ' the hidden toolbar and attendance panel were saved at the exit and are read back from disk
         Dim disk As New RaldeLin.My.MySettings()
         Assert.False(disk.SET_MAINFORM_IS_TOOLBAR OrElse disk.SET_MAINFORM_IS_ATTENDTOOL)
-        disk.SET_MAINFORM_IS_TOOLBAR = True : disk.SET_MAINFORM_IS_ATTENDTOOL = True : disk.Save()
-        RaldeLin.My.MySettings.Default.Reload()
     End Sub
 
     ''' <summary>Shows the login dialog as the main window does (ShowDialog, never disposed) and tries a wrong password

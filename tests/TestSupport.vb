@@ -1,5 +1,7 @@
 Imports System.Reflection
 
+<Assembly: KeepSettings>
+
 ''' <summary>
 ''' Answers the program's modal dialogs while a test runs: message boxes get <see cref="Answer"/> and
 ''' their text is kept in <see cref="Messages"/>; other modal forms go to <see cref="OnDialog"/> (which
@@ -97,20 +99,21 @@ Public Module TestSteps
     End Sub
 End Module
 
-''' <summary>Puts the program's settings back as they were, on disk too, when disposed, so that a test's changes end
-''' with it even when it fails.</summary>
-Public Class SettingsKept
-    Implements IDisposable
+''' <summary>Around every test: the program's settings are put back as they were, on disk too, even when the test
+''' fails, so that no test leaves settings behind for the next.</summary>
+Public Class KeepSettingsAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
 
     Private ReadOnly saved As New Dictionary(Of String, Object)
 
-    Public Sub New()
+    Public Overrides Sub Before(ByVal methodUnderTest As MethodInfo)
+        saved.Clear()
         For Each p As Configuration.SettingsProperty In RaldeLin.My.MySettings.Default.Properties
             saved(p.Name) = RaldeLin.My.MySettings.Default(p.Name)
         Next
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub After(ByVal methodUnderTest As MethodInfo)
         For Each kv In saved
             RaldeLin.My.MySettings.Default(kv.Key) = kv.Value
         Next
