@@ -7,7 +7,7 @@ dotnet build src/RaldeLin.vbproj -nologo -v q -clp:ErrorsOnly
 ./start-db.sh
 # the Korean ANSI code page as Encoding.Default, as on the users' Windows (KSNET slips count their columns in its bytes)
 export MONO_IOMAP=all LC_CTYPE=ko_KR.EUC-KR
-# Mono's machine registry, kept beside the settings so the start-up choice (환경설정 > 시작 프로그램) lasts; it gets
+# Mono's machine registry, kept beside the settings so the start-up choice (환경설정 > 편리기능 > 윈도우 시작시 자동시작) lasts; it gets
 # the start-up key that Windows always has
 export MONO_REGISTRY_PATH=${MONO_REGISTRY_PATH:-$HOME/.local/share/RaldeLin/registry}
 mkdir -p "$MONO_REGISTRY_PATH/LocalMachine/software/microsoft/windows/currentversion/run"
