@@ -108,34 +108,30 @@ Public Class AccountTests
         Dim id As String = NewID()
         NewAccount(id, "first12345")
         Dim st As RaldeLin.My.MySettings = RaldeLin.My.MySettings.Default
-        Try
-            Using closer As New DialogCloser(), frm As New frmMainLogin()
-                frm.Show()
-                frm.txtUserID.Text = id
-                frm.txtUserPWD.Text = "first12345"
-                frm.chkSaveID.Checked = True
-                frm.chkSavePWD.Checked = True
-                Assert.Contains("비밀번호를 저장하시겠습니까?", closer.AllText)
-                frm.btnLogin.PerformClick()
-                Assert.Equal(DialogResult.OK, frm.DialogResult)
-            End Using
-            ' saved at the program's end and read back from disk at the next start; defaults stay
-            st.Save()
-            Dim disk As New RaldeLin.My.MySettings()
-            Assert.Equal(id, disk.SET_LOGIN_SAVE_USERID)
-            Assert.Equal("first12345", disk.SET_LOGIN_SAVE_USERPWD)
-            Assert.Equal("127.0.0.1", disk.SET_CFG_LGSC_CID_IP)
-            st.SET_LOGIN_AUTOLOGIN = True
-            VAR_USER_ID = ""
-            Using closer As New DialogCloser(), frm As New frmMainLogin()
-                frm.Show()
-                Assert.Equal("first12345", frm.txtUserPWD.Text)
-                Assert.Equal(DialogResult.OK, frm.DialogResult)
-                Assert.Equal(id, VAR_USER_ID)
-            End Using
-        Finally
-            st.SET_LOGIN_AUTOLOGIN = False : st.SET_LOGIN_SAVE_USERID = "" : st.SET_LOGIN_SAVE_USERPWD = "" : st.Save()
-        End Try
+        Using closer As New DialogCloser(), frm As New frmMainLogin()
+            frm.Show()
+            frm.txtUserID.Text = id
+            frm.txtUserPWD.Text = "first12345"
+            frm.chkSaveID.Checked = True
+            frm.chkSavePWD.Checked = True
+            Assert.Contains("비밀번호를 저장하시겠습니까?", closer.AllText)
+            frm.btnLogin.PerformClick()
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        End Using
+        ' saved at the program's end and read back from disk at the next start; defaults stay
+        st.Save()
+        Dim disk As New RaldeLin.My.MySettings()
+        Assert.Equal(id, disk.SET_LOGIN_SAVE_USERID)
+        Assert.Equal("first12345", disk.SET_LOGIN_SAVE_USERPWD)
+        Assert.Equal("127.0.0.1", disk.SET_CFG_LGSC_CID_IP)
+        st.SET_LOGIN_AUTOLOGIN = True
+        VAR_USER_ID = ""
+        Using closer As New DialogCloser(), frm As New frmMainLogin()
+            frm.Show()
+            Assert.Equal("first12345", frm.txtUserPWD.Text)
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.Equal(id, VAR_USER_ID)
+        End Using
     End Sub
 
     <Fact>

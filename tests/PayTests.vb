@@ -217,7 +217,7 @@ Public Class PayTests
                 Assert.DoesNotContain("현금영수증 발행에 실패", closer.AllText)
             End Using
         Finally
-            RaldeLin.My.MySettings.Default.VARS_KSNET_USE_TF = False : FUNC_KSNET.VARS_KSNET_CASHRECEIPT_TYPE = False
+            FUNC_KSNET.VARS_KSNET_CASHRECEIPT_TYPE = False
         End Try
         Assert.Equal(60000, CInt(Payments("수납영수증").Rows(0)("PayMoney")))
     End Sub
@@ -227,45 +227,41 @@ Public Class PayTests
         LoginGuest()
         Dim m As Integer = NewMember("수납카드", 70000)
         RaldeLin.My.MySettings.Default.VARS_KSNET_USE_TF = True : RaldeLin.My.MySettings.Default.VARS_KSNET_MODEL = True : FUNC_KSNET.VARS_KSNET_CREDITCHECK_TYPE = "A"
-        Try
-            Using closer As New DialogCloser()
-                closer.OnDialog = Function(f)
-                                      If Not TypeOf f Is frmCreditCheck Then Return False
-                                      CType(f, frmCreditCheck).btnOK.PerformClick() : Return True
-                                  End Function
-                Dim frm = Pay(m, "B", closer)
-                Pump(Sub(n, d) frm.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
-                Pump(Sub(n, d) frm.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
-                Assert.Equal(DialogResult.OK, frm.DialogResult)
-                frm.Close()
-                Using mgr As New frmKsNetManager()
-                    mgr.Show()
-                    Dim row = mgr.lvList.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "수납카드")
-                    Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "신용승인")
-                    Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "비씨카드")
-                    Dim receipt As String = IO.Path.GetTempFileName()
-                    Environment.SetEnvironmentVariable("KSNET_PRINTER", receipt)
-                    row.Checked = True
-                    Using prn As New frmKsNetPrintAll(mgr.lvList)
-                        prn.Show() : prn.btnOK.PerformClick()
-                    End Using
-                    Assert.Contains("영수증]", IO.File.ReadAllText(receipt))
-                    Assert.Contains("결제금액:", IO.File.ReadAllText(receipt))
-                    Environment.SetEnvironmentVariable("KSNET_PRINTER", Nothing)
-                    Dim cancel As New frmKsNetCancel(m, CInt(fnGetCsData(row.Tag).prIdx1))
-                    cancel.Show()
-                    cancel.btnOK.PerformClick()
-                    Pump(Sub(n, d) cancel.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
-                    Pump(Sub(n, d) cancel.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
-                    Assert.Equal(DialogResult.OK, cancel.DialogResult)
-                    cancel.Close()
-                    Press(mgr.btnRefresh)
-                    Assert.Contains(mgr.lvList.Items.Cast(Of ListViewItem), Function(i) i.SubItems(1).Text = "수납카드" AndAlso i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(s) s.Text = "신용취소"))
+        Using closer As New DialogCloser()
+            closer.OnDialog = Function(f)
+                                  If Not TypeOf f Is frmCreditCheck Then Return False
+                                  CType(f, frmCreditCheck).btnOK.PerformClick() : Return True
+                              End Function
+            Dim frm = Pay(m, "B", closer)
+            Pump(Sub(n, d) frm.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
+            Pump(Sub(n, d) frm.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            frm.Close()
+            Using mgr As New frmKsNetManager()
+                mgr.Show()
+                Dim row = mgr.lvList.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "수납카드")
+                Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "신용승인")
+                Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "비씨카드")
+                Dim receipt As String = IO.Path.GetTempFileName()
+                Environment.SetEnvironmentVariable("KSNET_PRINTER", receipt)
+                row.Checked = True
+                Using prn As New frmKsNetPrintAll(mgr.lvList)
+                    prn.Show() : prn.btnOK.PerformClick()
                 End Using
+                Assert.Contains("영수증]", IO.File.ReadAllText(receipt))
+                Assert.Contains("결제금액:", IO.File.ReadAllText(receipt))
+                Environment.SetEnvironmentVariable("KSNET_PRINTER", Nothing)
+                Dim cancel As New frmKsNetCancel(m, CInt(fnGetCsData(row.Tag).prIdx1))
+                cancel.Show()
+                cancel.btnOK.PerformClick()
+                Pump(Sub(n, d) cancel.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
+                Pump(Sub(n, d) cancel.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
+                Assert.Equal(DialogResult.OK, cancel.DialogResult)
+                cancel.Close()
+                Press(mgr.btnRefresh)
+                Assert.Contains(mgr.lvList.Items.Cast(Of ListViewItem), Function(i) i.SubItems(1).Text = "수납카드" AndAlso i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(s) s.Text = "신용취소"))
             End Using
-        Finally
-            RaldeLin.My.MySettings.Default.VARS_KSNET_USE_TF = False : RaldeLin.My.MySettings.Default.VARS_KSNET_MODEL = False
-        End Try
+        End Using
         Assert.Equal("카드", Payments("수납카드").Rows(0)("PaymentDivText"))
     End Sub
 
