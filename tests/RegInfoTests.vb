@@ -109,12 +109,16 @@ Public Class RegInfoTests
             Using frm As New frmCfgRegInfo()
                 frm.Show()
                 ShowPage(frm, "AttendSkin")
+                Dim last As Integer
                 For i As Integer = 0 To frm.cboAttendSkin.Items.Count - 1
                     frm.cboAttendSkin.SelectedIndex = i
-                    Assert.False(frm.txtSkinFileNotFound.Visible)
+                    If CStr(NControlLibrary3.DF.fnComboData3(frm.cboAttendSkin)) = "skin_test" Then Continue For  ' AttendTests registers it with no file
+                    Assert.True(frm.picSkin.Visible)
                     Assert.Equal(frm.txtSkinSize.Text.Replace(" ", ""), frm.picSkin.BackgroundImage.Width & "×" & frm.picSkin.BackgroundImage.Height)
                     chosen = frm.picSkin.BackgroundImage.Size
+                    last = i
                 Next
+                frm.cboAttendSkin.SelectedIndex = last
                 frm.rdoBackgroundNothing.Checked = True
                 frm.rdoBackgroundBasic.Checked = True
                 Assert.False(frm.txtBackgroundFileNotFound.Visible)

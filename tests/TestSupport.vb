@@ -14,23 +14,29 @@ Public Class DialogCloser
     Public Answer As DialogResult
     Public OnDialog As Func(Of Form, Boolean)
     Private WithEvents tmr As New Timer With {.Interval = 50}
+    ''' <summary>The closers in use, innermost last: only it answers, and every one of them keeps the text.</summary>
+    Private Shared ReadOnly active As New List(Of DialogCloser)
 
     Public Sub New(Optional ByVal answer As DialogResult = DialogResult.Yes)
         Me.Answer = answer
+        active.Add(Me)
         tmr.Start()
     End Sub
 
     Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+        If active(active.Count - 1) IsNot Me Then Return
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If f.IsDisposed OrElse Not f.Modal OrElse Not f.Visible Then Continue For
             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim said As String = If(text IsNot Nothing, CStr(text.GetValue(f)), "[" & f.GetType().Name & "]")
             If text IsNot Nothing Then
-                Messages.Add(CStr(text.GetValue(f)))
                 f.DialogResult = Answer
             ElseIf OnDialog Is Nothing OrElse Not OnDialog(f) Then
-                Messages.Add("[" & f.GetType().Name & "]")
                 f.DialogResult = DialogResult.Cancel
+            Else
+                Continue For
             End If
+            active.ForEach(Sub(c) c.Messages.Add(said))
         Next
     End Sub
 
@@ -41,6 +47,7 @@ Public Class DialogCloser
     End Property
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        active.Remove(Me)
         tmr.Stop()
         tmr.Dispose()
     End Sub
