@@ -138,6 +138,7 @@ Module FUNC_KSNET
                         If objCreditCheck.ShowDialog() = Windows.Forms.DialogResult.OK Then
                             intRSeq = objCreditCheck.fnGetMonthInstall()
                         End If
+                        objCreditCheck.Dispose()
 
                     End If
 
