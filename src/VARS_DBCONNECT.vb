@@ -19,8 +19,8 @@ Module VARS_DBCONNECT
     End Function
 
     Function ConnectionFingerDB() As String
-        ' The relative path resolves against the current working directory, not the program
-        ' folder.
-        Return "Provider=Microsoft.Jet.OLEDB.4.0;User ID=Admin;Data Source=" + VAR_FINGERDB_PATH
+        ' A relative path resolves against the program folder, not the current working
+        ' directory.
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;User ID=Admin;Data Source=" + System.IO.Path.GetFullPath(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, VAR_FINGERDB_PATH))
     End Function
 End Module
