@@ -72,8 +72,8 @@ Public Class frm1MdiChildeParent
             If File.Exists(XmlFileName) Then
 
                 ' The XML file is never created here, so without it nothing is saved. A window at
-                ' X=0 or Y=0 is also not saved.
-                If Location.X > 0 And Location.Y > 0 And Size.Width > 0 And Size.Height > 0 Then
+                ' X=0 or Y=0 is also not saved, unless it is maximized.
+                If WindowState = FormWindowState.Maximized Or (Location.X > 0 And Location.Y > 0 And Size.Width > 0 And Size.Height > 0) Then
                     If WindowState = FormWindowState.Maximized Then
                         dsFormSize.Tables("MaxForm").Rows(0).Item(0) = 1
                     Else
