@@ -314,8 +314,7 @@ Public Class frmAttendDaliy
                                         .SubItems(9).Text = DF.fnFormatDate(dRow("RegDate"), DF.DateFormat.YYYYMMddHHmmss)
                                         .SubItems(10).Text = dRow("StatusText").ToString
                                         .SubItems(10).ForeColor = Color.FromArgb(dRow("ColorNumber").ToString)
-                                        .ImageIndex = 2
-                                        .ImageIndex = 3
+                                        .ImageIndex = IIf(dRow("AttendDiv") = "C", 2, 3)
                                     Case "E"        'AttendDivNo
                                         .SubItems(7).Text = dRow("StatusText").ToString
                                         .ImageIndex = 4
@@ -389,8 +388,7 @@ Public Class frmAttendDaliy
                                         .SubItems(9).Text = DF.fnFormatDate(dRow("RegDate"), DF.DateFormat.YYYYMMddHHmmss)
                                         .SubItems(10).Text = dRow("StatusText").ToString
                                         .SubItems(10).ForeColor = Color.FromArgb(dRow("ColorNumber").ToString)
-                                        .ImageIndex = 2
-                                        .ImageIndex = 3
+                                        .ImageIndex = IIf(dRow("AttendDiv") = "C", 2, 3)
                                     Case "E"        'AttendDivNo
                                         .SubItems(7).Text = dRow("StatusText").ToString
                                         .ImageIndex = 4
