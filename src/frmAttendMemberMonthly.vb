@@ -238,6 +238,7 @@ Public Class frmAttendMemberMonthly
                                 .SubItems(6).Text = fnFormatDate(dtrw("RegDate"), DateFormat.comFullHanFormat)
                                 .SubItems(7).Text = dtrw("StatusText").ToString
                             Case "E" '결석
+                                If .SubItems(3).Text.Length > 0 Then intAttendCount -= 1
                                 .SubItems(3).Text = "" '등원한 경우 삭제 하고
                                 .SubItems(4).Text = dtrw("StatusText").ToString
                         End Select
