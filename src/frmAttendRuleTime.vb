@@ -213,13 +213,12 @@ Public Class frmAttendRuleTime
 
             End If
 
-            lvListItem.EndUpdate()
-            ' If the previously selected member is no longer in the results, -1 is passed.
-            lvListItem.vcSelectedIndex = vlngSelectIndex
-
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
+            lvListItem.EndUpdate()
+            ' If the previously selected member is no longer in the results, -1 is passed.
+            lvListItem.vcSelectedIndex = vlngSelectIndex
             ' 커서 기본으로 변경
             Me.Cursor = Cursors.Default
         End Try
@@ -283,6 +282,7 @@ Public Class frmAttendRuleTime
             ' 리스트 업데이트
             lfnUpdateList(lvList)
         End If
+        clsMemberAttendTime.Dispose()
 
     End Sub
 
