@@ -408,10 +408,14 @@ Partial Public Class frmCfgBasic
                     ' For example, a CardRate of 2.5 and a PayCycle of 3 show as "2.5%" and "3일".
                     ListViewItem.SubItems.Add(drDataRow("CardRate") & "%")
                     ListViewItem.SubItems.Add(drDataRow("PayCycle") & "일")
+
+                    If drDataRow("Idx").ToString = lvListItem.vcCurrentListItemKey Then
+                        intSelectedIndex = ListViewItem.Index
+                    End If
                 Next
             End If
             lvListItem.EndUpdate()
-            ' No card row is compared with vcCurrentListItemKey, so this is always -1 and the card
+            ' If no card row matches vcCurrentListItemKey, this stays -1 and the card
             ' list is left with no selection.
             lvListItem.vcSelectedIndex = intSelectedIndex
 
