@@ -4,12 +4,13 @@ Partial Public Class frmCfgBasic
     ' 할인 관련
 #Region "Discount"
     Private Sub btnDiscountAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnDiscountAdd.Click
-        Dim dlg As New frmCfgDiscountAdd
+        Using dlg As New frmCfgDiscountAdd
 
         ' Cancelling the dialog leaves the list untouched.
         If dlg.ShowDialog() = dialogResult.OK Then
             Call lfnUpdateList_Discount(lvDiscount)
         End If
+        End Using
     End Sub
     Private Sub btnDiscountModify_Click(sender As System.Object, e As System.EventArgs) Handles btnDiscountModify.Click
         DiscountModify()
@@ -29,11 +30,12 @@ Partial Public Class frmCfgBasic
         End If
 
 
-        Dim dlg As New frmCfgDiscountAdd(lvDiscount.vcCurrentListItemKey)
+        Using dlg As New frmCfgDiscountAdd(lvDiscount.vcCurrentListItemKey)
 
         If dlg.ShowDialog() = dialogResult.OK Then
             Call lfnUpdateList_Discount(lvDiscount)
         End If
+        End Using
     End Sub
     Private Sub btnDiscountRemove_Click(sender As System.Object, e As System.EventArgs) Handles btnDiscountRemove.Click
         If lvDiscount.vcCurrentListItemKey = 0 Then
@@ -55,11 +57,12 @@ Partial Public Class frmCfgBasic
 
 #Region "Credit Card"
     Private Sub btnCreditCardAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnCreditCardAdd.Click
-        Dim dlg As New frmCfgCardAdd
+        Using dlg As New frmCfgCardAdd
 
         If dlg.ShowDialog() = DialogResult.OK Then
             Call lfnUpdateList_Card(lvCard)
         End If
+        End Using
     End Sub
     Private Sub btnCreditCardModify_Click(sender As System.Object, e As System.EventArgs) Handles btnCreditCardModify.Click
         CardModify()
@@ -76,11 +79,12 @@ Partial Public Class frmCfgBasic
         End If
 
 
-        Dim dlg As New frmCfgCardAdd(lvCard.vcCurrentListItemKey)
+        Using dlg As New frmCfgCardAdd(lvCard.vcCurrentListItemKey)
 
         If dlg.ShowDialog() = DialogResult.OK Then
             Call lfnUpdateList_Card(lvCard)
         End If
+        End Using
     End Sub
 
     Private Sub btnCreditCardRemove_Click(sender As System.Object, e As System.EventArgs) Handles btnCreditCardRemove.Click
