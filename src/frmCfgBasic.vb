@@ -97,6 +97,7 @@ Partial Public Class frmCfgBasic
             lvListItem.vcSelectedIndex = vcSelected
 
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
