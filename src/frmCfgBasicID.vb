@@ -92,14 +92,14 @@ Public Class frmCfgBasicID
                 End With
                 strConn.Open()
                 cmdSQL.ExecuteNonQuery()
+                fnShowMsg("계정 부여:" & strTeacherName)
+                FUNC_REPORT.fnAddWorking(Me.Text, WorkingLogDiv.Insert, "계정 부여 : " & strTeacherName)
+                Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch exSQL As Exception
                 fnErrorReport(Me.Text, exSQL)
             Finally
-                fnShowMsg("계정 부여:" & strTeacherName)
-                FUNC_REPORT.fnAddWorking(Me.Text, WorkingLogDiv.Insert, "계정 부여 : " & strTeacherName)
                 Me.Cursor = Cursors.Default
                 strConn.Close()
-                Me.DialogResult = Windows.Forms.DialogResult.OK
             End Try
         Else
             Try
@@ -118,14 +118,14 @@ Public Class frmCfgBasicID
                 End With
                 strConn.Open()
                 cmdSQL.ExecuteNonQuery()
+                fnShowMsg("계정 변경:" & strTeacherName)
+                FUNC_REPORT.fnAddWorking(Me.Text, WorkingLogDiv.Update, "계정 변경 : " & strTeacherName)
+                Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch exSQL As Exception
                 fnErrorReport(Me.Text, exSQL)
             Finally
-                fnShowMsg("계정 변경:" & strTeacherName)
-                FUNC_REPORT.fnAddWorking(Me.Text, WorkingLogDiv.Update, "계정 변경 : " & strTeacherName)
                 Me.Cursor = Cursors.Default
                 strConn.Close()
-                Me.DialogResult = Windows.Forms.DialogResult.OK
             End Try
         End If
     End Sub
@@ -183,14 +183,14 @@ Public Class frmCfgBasicID
             End With
             strConn.Open()
             cmdSQL.ExecuteNonQuery()
+            fnShowMsg("계정 변경:" & strTeacherName)
+            FUNC_REPORT.fnAddWorking(Me.Text, WorkingLogDiv.Delete, "계정 삭제 : " & strTeacherName)
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch exSQL As Exception
             fnErrorReport(Me.Text, exSQL)
         Finally
-            fnShowMsg("계정 변경:" & strTeacherName)
-            FUNC_REPORT.fnAddWorking(Me.Text, WorkingLogDiv.Delete, "계정 삭제 : " & strTeacherName)
             Me.Cursor = Cursors.Default
             strConn.Close()
-            Me.DialogResult = Windows.Forms.DialogResult.OK
         End Try
     End Sub
 End Class
