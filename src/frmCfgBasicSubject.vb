@@ -121,9 +121,9 @@ Public Class frmCfgBasicSubject
 
                     If strAttendLate.Length = 0 Then
                         If Dtr.Item("LateCheckTF") = True Then
-                            lblAttendLate.Text = "지각사용"
+                            strAttendLate = "지각사용"
                         Else
-                            lblAttendLate.Text = "지각미사용"
+                            strAttendLate = "지각미사용"
                         End If
                     End If
                     Select Case (DF.fnFormatDateWeekday(Dtr.Item("WeekNumber"), DF.FormatWeek.Simple))
