@@ -251,10 +251,10 @@ Public Class frmCfgGoodsBuyList
         fnCallProductOrder = False
 
         Try
-            Dim FRM As New frmProductOrderAdd
+            Using FRM As New frmProductOrderAdd
             If FRM.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The payment dialog is built with the delivery price taken from the order dialog.
-                Dim PFRM As New frmProductOrderPayment(FRM.fnGetDeliverPrice)
+                Using PFRM As New frmProductOrderPayment(FRM.fnGetDeliverPrice)
 
                 Dim intIdx1 As Integer = 0
                 Dim intIdx2 As Integer = 0
@@ -280,7 +280,9 @@ Public Class frmCfgGoodsBuyList
                 If PFRM.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Return True
                 End If
+                End Using
             End If
+            End Using
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport("FUNC_INTERFACE:fnCallProductOrder", ex)
         End Try
