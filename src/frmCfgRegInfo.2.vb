@@ -65,11 +65,10 @@ Partial Public Class frmCfgRegInfo
 
             End If '//
 
-            lvListItem.EndUpdate()
-
         Catch ex As Exception
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
+            lvListItem.EndUpdate()
             Me.Cursor = Cursors.Default
         End Try '예외처리 종료
     End Sub
@@ -144,7 +143,7 @@ Partial Public Class frmCfgRegInfo
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
-            dr.Close()
+            If dr IsNot Nothing Then dr.Close()
             strConn.Close()
         End Try '예외처리 종료
     End Sub
@@ -173,8 +172,8 @@ Partial Public Class frmCfgRegInfo
             Me.Cursor = Cursors.WaitCursor
 
 
+            Dim lRegKey As Microsoft.Win32.RegistryKey = Nothing
             Try
-                Dim lRegKey As Microsoft.Win32.RegistryKey
                 Dim sPath As String
 
                 sPath = "Software\\Microsoft\\Windows\\CurrentVersion\\Run"
@@ -200,8 +199,8 @@ Partial Public Class frmCfgRegInfo
                     If Not lRegKey.GetValue("StartProject") Is Nothing Then
                         Try
                             lRegKey.DeleteValue("StartProject")
-                            lRegKey.DeleteValue("VAR_DEF_ProgramCode")
-                            lRegKey.DeleteValue(VAR_DEF_ProgramCode)
+                            lRegKey.DeleteValue("VAR_DEF_ProgramCode", False)
+                            lRegKey.DeleteValue(VAR_DEF_ProgramCode, False)
                         Catch ex As Exception
                             Call fnMessageBox(DF.MessageType.Warning, "실행 권한이 부족하여 시작 프로그램으로 설정하지 못하였습니다." & vbCrLf &
                                               "사용자 권한을 확인하세요.")
@@ -226,7 +225,7 @@ Partial Public Class frmCfgRegInfo
             Catch ex As Exception
                 Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
             Finally
-
+                If lRegKey IsNot Nothing Then lRegKey.Close()
             End Try
 
             VARS_DBCONNECT.VAR_FINGERDB_PATH = txtAttendFingerDB.Text
@@ -425,7 +424,7 @@ Partial Public Class frmCfgRegInfo
 
             Case 0
             Case Else
-                Call FUNC_REPORT.fnErrorReport(Me.Text, cmdSQL.CommandText, intResult, "")
+                Call FUNC_REPORT.fnErrorReport(Me.Text, "SP_Company_Cfg_UPDATE", intResult, "")
         End Select
 
         Return blnResult
