@@ -31,9 +31,9 @@ Partial Public Class frmCfgRegInfo
         End Try
         Try
             Dim strSubKey As String = "Software\\Microsoft\\Windows\\CurrentVersion\\Run"
-            ' Opened writable under LocalMachine. If this call throws, the outer Catch skips every
+            ' Opened read-only under LocalMachine. If this call throws, the outer Catch skips every
             ' local setting below.
-            Dim regkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strSubKey, True)
+            Dim regkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(strSubKey, False)
 
             chkAutoLogin.Checked = My.Settings.SET_LOGIN_AUTOLOGIN
             Try
@@ -43,6 +43,7 @@ Partial Public Class frmCfgRegInfo
             Catch ex As Exception
                 fnMessageBox(NControlLibrary3.DF.MessageType.PowerError, "실행 권한이 부족하여 시작 프로그램으로 설정을 가져오지 못하였습니다." & vbNewLine & "사용자 권한을 확인하세요.")
             End Try
+            If regkey IsNot Nothing Then regkey.Close()
 
             txtAttendFingerDB.Text = VARS_DBCONNECT.VAR_FINGERDB_PATH
             '단말기 세팅
