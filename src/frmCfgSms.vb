@@ -77,6 +77,7 @@ Public Class frmCfgSms
             ' Stays -1 when the earlier row is gone, which leaves nothing selected.
             lvListItem.vcSelectedIndex = lngCurSelListItem
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
@@ -133,10 +134,11 @@ Public Class frmCfgSms
 
     Private Sub btnfrmAutoSmsHolidaySendConfig_Click(sender As Object, e As EventArgs) Handles btnfrmAutoSmsHolidaySendConfig.Click
         Try
-            Dim CV As New frmAutoSmsHolidaySendConfig
+            Using CV As New frmAutoSmsHolidaySendConfig
 
-            If CV.ShowDialog = Windows.Forms.DialogResult.OK Then
-            End If
+                If CV.ShowDialog = Windows.Forms.DialogResult.OK Then
+                End If
+            End Using
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         End Try
@@ -149,10 +151,11 @@ Public Class frmCfgSms
     Private Sub btnUserModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModify.Click, lvList.DoubleClick
         If lvList.vcValidListSelect(DF.ValidListItem.SelectOneItem) = False Then Exit Sub
 
-        Dim CV As New frmCfgSmsReg(lvList.SelectedItems(0).Tag)
+        Using CV As New frmCfgSmsReg(lvList.SelectedItems(0).Tag)
 
-        ' The list reloads only when the dialog returns OK.
-        If CV.ShowDialog = Windows.Forms.DialogResult.OK Then lfnUpdateList(lvList)
+            ' The list reloads only when the dialog returns OK.
+            If CV.ShowDialog = Windows.Forms.DialogResult.OK Then lfnUpdateList(lvList)
+        End Using
     End Sub
 
     Private Sub btnUseT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUseT.Click
