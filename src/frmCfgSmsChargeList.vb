@@ -97,6 +97,7 @@ Public Class frmCfgSmsChargeList
             ' nothing selected.
             lvListItem.vcSelectedIndex = intNewSelectedIndex '변수에 Default Index 전달
         Catch ex As Exception
+            lvListItem.EndUpdate()
             fnErrorReport(Me.Text, ex)
 
         Finally
