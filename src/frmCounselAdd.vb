@@ -333,7 +333,6 @@ Public Class frmCounselAdd
             ' with no message.
             If cmdSQL.ExecuteNonQuery > 0 Then
                 If intCounselIdx > 0 Then
-                    Call fnAddWorking(Me.Text, WorkingLogDiv.Run, "리스트 출력")
                     Call fnAddWorking(Me.Text, WorkingLogDiv.Update, "상담 수정", "")
                     Call fnShowMsg(MessageList.MsgModify, 2)
                 Else
