@@ -98,8 +98,10 @@ Public Class frmFileChangePWD
     Private Function lfnDataVelidate() As Boolean
         Dim returnValue As Boolean = True
 
-        returnValue = DF.fnValidTextBox(Me.txtOldPWD, "현재 비밀번호")
-        If returnValue = False Then Return False
+        If Not isAdminChange Then
+            returnValue = DF.fnValidTextBox(Me.txtOldPWD, "현재 비밀번호")
+            If returnValue = False Then Return False
+        End If
 
         returnValue = DF.fnValidTextBox(Me.txtNewPWD1, "새로운 비밀번호")
         If returnValue = False Then Return False
@@ -108,7 +110,7 @@ Public Class frmFileChangePWD
         If returnValue = False Then Return False
 
         '비밀번호 확인
-        If isAdminChange OrElse DF.fnReturnMD5(Me.txtOldPWD.Text) <> strPWD Then
+        If Not isAdminChange AndAlso DF.fnReturnMD5(Me.txtOldPWD.Text) <> strPWD Then
             fnMessageBox(DF.MessageType.msgBoxWarning3, "현재 비밀번호가 일치하지 않습니다.")
             Me.txtOldPWD.Focus()
             returnValue = False
