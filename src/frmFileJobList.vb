@@ -83,6 +83,7 @@ Public Class frmFileJobList
             lvListItem.vcSelectedIndex = iSelectedIndex
 
         Catch ex As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
