@@ -179,7 +179,7 @@ Public Class frmKsNetCancel
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' If the identity dialog is not confirmed, strCashNumber stays empty and the cancel still
         ' goes ahead.
-        If strTranDiv = "c1" Then
+        If strTranDiv = "C1" Or strTranDiv = "c1" Then
             If VARS_KSNET_CASHRECEIPT_TYPE = True Then
                 Dim frm As New frmCashReceiptAdd(intMemberIdx)
                 If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -216,6 +216,9 @@ Public Class frmKsNetCancel
     End Sub
     Public Sub Unhook()
         Dim temp As Integer
+        If (IsHooked = False) Then
+            Exit Sub
+        End If
         temp = SetWindow(Me.Handle.ToInt32(), GWL_WNDPROC, lpPrevWndProc)
         IsHooked = False
     End Sub
@@ -280,9 +283,9 @@ Public Class frmKsNetCancel
                                 Case "C1", "c1"
                                     TranDiv = "d1"
                             End Select
-                            ' CInt throws on an empty or non-numeric MonthInstall. The Catch below
-                            ' reports it, and the buttons stay disabled.
-                            Call KsNetWrite(kdData, TranDiv, intMemberIdx, intPrice, strCashNumber, strResultCode, CInt(strMonthInstall), strRegDate)
+                            ' An empty MonthInstall is sent as 0. CInt throws on a non-numeric
+                            ' MonthInstall. The Catch below reports it, and the buttons stay disabled.
+                            Call KsNetWrite(kdData, TranDiv, intMemberIdx, intPrice, strCashNumber, strResultCode, If(String.IsNullOrEmpty(strMonthInstall), 0, CInt(strMonthInstall)), strRegDate)
                             Result = True
 
                         Case &H15   'client open 했는데 IC카드가 남아있는 경우
