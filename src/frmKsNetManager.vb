@@ -167,7 +167,7 @@ Public Class frmKsNetManager
             Select Case s_TranDiv
                 ' Only these codes open the cancel dialog. The list reloads only when that dialog
                 ' returns OK.
-                Case "NA", "A1", "a1", "C1", "c1"
+                Case "NA", "A1", "a1", "bq", "C1", "c1"
                     Dim dlg As New frmKsNetCancel(iMemberIdx, intKsNetIdx)
                     If dlg.ShowDialog = DialogResult.OK Then
                         bReload = True
