@@ -40,6 +40,7 @@ Public Class frmKsNetPrintAll
                             ' call.
                             Case 0, -1247
                             Case Else
+                                fnErrorReport(Me.Text, New Exception("CATAsyncOpen: " & intReturn))
                         End Select
                 End Select
             End If
@@ -74,12 +75,12 @@ Public Class frmKsNetPrintAll
             ' Checked items are read at click time, not from the count shown on load.
             For Each Item As ListViewItem In lvData.CheckedItems
                 PrevInfo = fnGetCsData(Item.Tag)
+                DivCode = String.Empty
                 dt = fnGetExecProcSELECT("SP_Member_Pay_KSNET_SELECT", New SqlClient.SqlParameter("@Idx", PrevInfo.prIdx1), New SqlClient.SqlParameter("@CompanyKey", VAR_COMPANY_KEY))
                 If dt.Rows.Count > 0 Then
                     For Each dr As DataRow In dt.Rows
-                        ' Only the last row's TranDiv survives this loop. DivCode is declared
-                        ' outside the item loop, so an item whose query returns no rows keeps the
-                        ' previous item's code.
+                        ' Only the last row's TranDiv survives this loop. DivCode is cleared
+                        ' for each item, so an item whose query returns no rows prints nothing.
                         DivCode = dr.Item("TranDiv")
                     Next
                 End If
@@ -174,12 +175,15 @@ Public Class frmKsNetPrintAll
                     Dim Title As String
                     For Each dr As DataRow In InDt.Rows
                         Title = dr.Item("PriceTitle")
-                        ' This limit counts characters, not bytes. When the title plus the
-                        ' formatted amount is over 40 characters, the title is cut to 36 minus the
-                        ' amount's length and "..." is added. For example, with amount "150,000"
-                        ' (7 characters), the title keeps 29 characters.
-                        If (dr.Item("PriceTitle") & NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment"))).Length > 40 Then
-                            Title = Title.Substring(0, 36 - NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment")).Length) & "..."
+                        ' This limit counts bytes, not characters. When the title plus the
+                        ' formatted amount is over 40 bytes, the title is cut until title and
+                        ' amount fit in 36 bytes and "..." is added. For example, with amount
+                        ' "150,000" (7 bytes) and a plain ASCII title, the title keeps 29 characters.
+                        If bytes.GetBytes(dr.Item("PriceTitle") & NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment"))).GetLength(0) > 40 Then
+                            Do While Title.Length > 0 AndAlso bytes.GetBytes(Title & NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment"))).GetLength(0) > 36
+                                Title = Title.Substring(0, Title.Length - 1)
+                            Loop
+                            Title = Title & "..."
                         End If
                         PrintMsg = "-" & Title & NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment")) & "원"
                         Blank = LineLong - bytes.GetBytes(PrintMsg).GetLength(0)
