@@ -31,7 +31,7 @@ Public Class frmMainLoginFindPWD
                 For Each dr As DataRow In dtDataTable.Rows
                     intUserIdx = dr("UserIdx")
                     txtUserID.Text = dr("UserID").ToString
-                    txtPWHint.Text = dr("PassAnswer").ToString.Substring(0, 3) & "*****"
+                    txtPWHint.Text = dr("PassAnswer").ToString.Substring(0, Math.Min(3, dr("PassAnswer").ToString.Length)) & "*****"
                     Call DF.fnSetComboIdx(cboPwdQuestion, dr("PasswordQuestionIdx"))
                     txtPhone.fnSetNumber = dr("Mobile").ToString
                 Next
