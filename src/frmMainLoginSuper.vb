@@ -63,7 +63,6 @@ Public Class frmMainLoginSuper
                         End With
                     Next
                 End If
-                .EndUpdate()
             End With
 
         Catch ex As Exception
@@ -71,6 +70,7 @@ Public Class frmMainLoginSuper
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
 
         Finally
+            lvListItem.EndUpdate()
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -101,13 +101,13 @@ Public Class frmMainLoginSuper
             Call FUNC_REPORT.fnAddWorking(Me.Text, FUNC_REPORT.WorkingLogDiv.Run, "슈퍼관리자 로그인/" & Me.lvList.SelectedItems(0).SubItems(0).Text & "/" & Me.lvList.SelectedItems(0).SubItems(1).Text)
         End If
 
-        VAR_USER_ID = NControlLibrary3.CodeItems.fnCtypeCodeItems(Me.lvList.SelectedItems(0).Tag).CodeData
-        VAR_USER_Idx = NControlLibrary3.CodeItems.fnCtypeCodeItems(Me.lvList.SelectedItems(0).Tag).CodeData2
-        VAR_COMPANY_KEY = NControlLibrary3.CodeItems.fnCtypeCodeItems(Me.lvList.SelectedItems(0).Tag).TextData
-
         If fnMessageBox(NControlLibrary3.DF.MessageType.SelectItem, Me.lvList.SelectedItems(0).SubItems(1).Text & "을(를)선택하셨습니까?" & vbNewLine & "고객의 정보입니다. 신중하게 작업해 주세요.") = False Then
             Exit Sub
         End If
+
+        VAR_USER_ID = NControlLibrary3.CodeItems.fnCtypeCodeItems(Me.lvList.SelectedItems(0).Tag).CodeData
+        VAR_USER_Idx = NControlLibrary3.CodeItems.fnCtypeCodeItems(Me.lvList.SelectedItems(0).Tag).CodeData2
+        VAR_COMPANY_KEY = NControlLibrary3.CodeItems.fnCtypeCodeItems(Me.lvList.SelectedItems(0).Tag).TextData
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 End Class
