@@ -118,6 +118,7 @@ Public Class frmMainLoginUserRegiste
 
         Dim frm As New RaldeLin.frmMainMoveToUp
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub btnPre_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPre.Click
@@ -178,17 +179,26 @@ Public Class frmMainLoginUserRegiste
     ''' Starts at 9 points and never drops below 6.
     ''' </summary>
     Dim CurrentFontSize As Single = 9
+    Private AgreementFont As Font
+
+    Private Sub fnSetAgreementFont()
+        Dim previousFont As Font = AgreementFont
+        AgreementFont = New Font("굴림", CurrentFontSize)
+        txtAgreement.Font = AgreementFont
+        If previousFont IsNot Nothing Then previousFont.Dispose()
+    End Sub
+
     Private Sub btnFontSizeDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFontSizeDown.Click
         CurrentFontSize -= 1
         If CurrentFontSize < 6 Then CurrentFontSize = 6
 
-        txtAgreement.Font = New Font("굴림", CurrentFontSize)
+        fnSetAgreementFont()
     End Sub
 
     Private Sub btnFontSizeUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFontSizeUp.Click
         CurrentFontSize += 1
         If CurrentFontSize < 6 Then CurrentFontSize = 6
 
-        txtAgreement.Font = New Font("굴림", CurrentFontSize)
+        fnSetAgreementFont()
     End Sub
 End Class
