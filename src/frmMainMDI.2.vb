@@ -25,10 +25,11 @@ Partial Public Class frmMainMDI
         Try
             '-----------------------------------------------------
             '일반 로그인 진행
-            Dim LoginChk As New frmMainLogin
+            Using LoginChk As New frmMainLogin
             ' The login dialog must set VAR_USER_Idx and VAR_COMPANY_KEY. Zero or an empty key
             ' means the login is refused.
             If (LoginChk.ShowDialog() <> DialogResult.OK) Then Return False  'Login OK 상태가 아니면 Return False
+            End Using
             If (VAR_USER_Idx = 0) Then
                 Return False
             End If
@@ -204,11 +205,11 @@ Partial Public Class frmMainMDI
                 Next
             End If
 
-            lvListItem.EndUpdate()
         Catch ex As Exception
             fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
+            lvListItem.EndUpdate()
         End Try
 
     End Sub
