@@ -420,9 +420,10 @@ Partial Public Class frmMainMDI
             ' wrong password, and 0 is waiting or a timeout.
             intReturn = arrLogin(intArrayIndex).ToString.Split("|")(2)
 
-            Me.Cursor = Cursors.Default
         Catch ex As Exception
             fnErrorReport(Me.Text, ex)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
         Return intReturn
     End Function
