@@ -147,9 +147,9 @@ Partial Public Class frmMainMDI
                                 "</BroadsoftDocument>"
 
             'Reference - 명령어 보내기
-            SendData(strXml)
             ' The receive buffer is cleared so the reply starts from empty.
             strReceiveXML = String.Empty
+            SendData(strXml)
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         End Try
@@ -175,6 +175,7 @@ Partial Public Class frmMainMDI
             ' This undoes the "|" join from LGSC_xmlSplite. Each element is one complete document.
             ReceiveXMLs = strxml.Split(Chr(124))
             For Count = 0 To ReceiveXMLs.Length - 1
+                intConnectPhase = 0
 
                 xmlDoc.LoadXml(ReceiveXMLs(Count))
                 If xmlDoc.GetElementsByTagName("failure").Item(0) Is Nothing Then
@@ -570,7 +571,11 @@ Partial Public Class frmMainMDI
                             .SubItems(2).Text = "X"
                             .SubItems(2).ForeColor = System.Drawing.Color.Red
                         End If
-                        .SubItems.Add(strExtenID)
+                        If .SubItems.Count > 3 Then
+                            .SubItems(3).Text = strExtenID
+                        Else
+                            .SubItems.Add(strExtenID)
+                        End If
                     End With
                 End If
             Next
