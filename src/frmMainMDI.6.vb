@@ -171,8 +171,8 @@ Partial Public Class frmMainMDI
                             Loop
 
                         ElseIf mFrm.chkSplitTF.Checked = True Then
-                            ' With splitting on, a text of 100 bytes or less goes as one message.
-                            If CInt(System.Text.Encoding.Default.GetByteCount(EditMsg).ToString) <= 100 Then
+                            ' With splitting on, a text of 80 bytes or less goes as one message.
+                            If CInt(System.Text.Encoding.Default.GetByteCount(EditMsg).ToString) <= 80 Then
 
                             Else
                                 ' The split uses its own count. Characters go to the first part
