@@ -49,6 +49,7 @@ Public Class frmMainMoveToUp
                     txtAcademyName.Text = CStr(dtRow.Item("CompanyName"))
                     txtPhone.Text = NControlLibrary3.DF.fnFormatPhoneNumber(CStr(dtRow.Item("Mobile")))
                     strCompanyKey = CStr(dtRow.Item("CompanyKey"))
+                    blnMobileCheckTF = False
 
                     btnRequestAuth.Enabled = True
 
