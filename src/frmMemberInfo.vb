@@ -25,7 +25,7 @@ Public Class frmMemberInfo
                 Dim intListSelectedIndex As Integer = 0
 
                 If lvListItem.SelectedItems.Count > 0 Then
-                    intListSelectedIndex = lvListItem.SelectedItems(0).Index + 1
+                    intListSelectedIndex = (lvListItem.SelectedItems(0).Index + 1) Mod lvListItem.Items.Count
                 End If
 
                 ' With MultiSelect off, setting Selected on a match replaces the old selection
@@ -56,7 +56,7 @@ Public Class frmMemberInfo
                         ' at most once and the loop cannot cycle forever.
                         If intListSelectedIndex > 0 And i = lvList.Items.Count - 1 Then
                             intListSelectedIndex = 0
-                            i = 0
+                            i = -1
                         End If
 
                     End With
@@ -351,6 +351,7 @@ Public Class frmMemberInfo
         Else
             If UcMemberInfoBase1.fnGetMemberIdx <= 0 Then
                 fnMessageBox(11, "학생을 선택(색반전 또는 체크)하세요.")
+                Exit Sub
             End If
 
             If Not fnMessageBox(12, UcMemberInfoBase1.txtMemberName.Text & "학생을 졸업처리 하시겠습니까?" & Chr(13) + Chr(10) & "모든 수업은 종료되며 학생의 상태도 종료로 변경됩니다.") Then Exit Sub
