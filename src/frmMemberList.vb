@@ -237,6 +237,7 @@ Public Class frmMemberList
         If frmMemberReg.ShowDialog = Windows.Forms.DialogResult.OK Then
             Call fnUpdateList(lvList)
         End If
+        frmMemberReg.Dispose()
     End Sub
 
 
@@ -323,6 +324,7 @@ Public Class frmMemberList
                 mdCommonFunction.fnShowMsg("오류가 발생하였습니다.", 2)
             End If
         End If
+        frmMemberSubjectPayBach.Dispose()
 
     End Sub
 
