@@ -102,7 +102,7 @@ Public Class frmMemberPhotoTake
 
             ' A photo file held open elsewhere throws here. The catch below then asks the user to
             ' close other windows that show the photo.
-            If IO.File.Exists(PhotoFilePath) = True AndAlso IO.File.GetAttributes(PhotoFilePath) <> IO.FileAttributes.ReadOnly Then
+            If IO.File.Exists(PhotoFilePath) = True AndAlso (IO.File.GetAttributes(PhotoFilePath) And IO.FileAttributes.ReadOnly) <> IO.FileAttributes.ReadOnly Then
                 IO.File.Delete(PhotoFilePath)
             End If
 
@@ -123,7 +123,14 @@ Public Class frmMemberPhotoTake
 
             If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim img As IO.Stream = OpenFileDialog1.OpenFile
-                Dim Photo As Image = Bitmap.FromStream(img)
+                Dim Photo As Image
+                Try
+                    Using src As Image = Bitmap.FromStream(img)
+                        Photo = New Bitmap(src)
+                    End Using
+                Finally
+                    img.Close()
+                End Try
 
                 '보통크기사진: 가로320 * 세로 240
                 '여권크기사진: 320 * 471
@@ -131,9 +138,9 @@ Public Class frmMemberPhotoTake
                 If Photo.Width > 320 Or Photo.Height > 240 Then
                     If MsgBox("선택한 이미지는 너무 큰 이미지 입니다." & vbCrLf & _
                                     "이미지를 자동으로 축소하시겠습니까?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                        ' The longer side sets the scale. 640x480 becomes 320x240, and 1200x1600
-                        ' becomes 180x240.
-                        If Photo.Width > Photo.Height Then
+                        ' The side that exceeds its limit by more sets the scale. 640x480 becomes
+                        ' 320x240, and 1200x1600 becomes 180x240.
+                        If Photo.Width * 240 > Photo.Height * 320 Then
                             ImgWidth = 320
                             ImgHeight = CInt((320 * Photo.Height) / Photo.Width)
                         Else
@@ -237,7 +244,7 @@ Public Class frmMemberPhotoTake
             Try
                 Dim ms As New IO.MemoryStream
                 picPhoto.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-                Dim bytePicData() As Byte = ms.GetBuffer
+                Dim bytePicData() As Byte = ms.ToArray
                 ms.Close()
 
                 Me.Cursor = Cursors.WaitCursor
@@ -257,6 +264,9 @@ Public Class frmMemberPhotoTake
                 End With
 
                 Me.DialogResult = Windows.Forms.DialogResult.OK
+                If picNoCam.Visible = False Then
+                    DF_AVICAP.capDriverDisconnect(lwndC)
+                End If
 
             Catch ex As Exception
                 Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
