@@ -46,7 +46,7 @@ Public Class frmMemberPhotoView
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Without a format, Save keeps the image's own encoding; a .jpg name alone does not
             ' make a JPEG.
-            picMemberPhoto.Image.Save(SaveFileDialog1.FileName)
+            If picMemberPhoto.Image IsNot Nothing Then picMemberPhoto.Image.Save(SaveFileDialog1.FileName)
         End If
     End Sub
 
