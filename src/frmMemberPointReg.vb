@@ -73,7 +73,7 @@ Public Class frmMemberPointReg
                     .Add("@PointIdx", SqlDbType.Int).Value = intPointIdx
                     .Add("@RegDate", SqlDbType.DateTime).Value = dtpRegDate.Value
                     ' The radio button gives the sign: 500 with deduct checked saves -500.
-                    .Add("@MemberPoint", SqlDbType.Int).Value = txtPoint.MoneyValue * IIf(rdoPlus.Checked, 1, -1)
+                    .Add("@MemberPoint", SqlDbType.Int).Value = Math.Abs(CInt(txtPoint.MoneyValue)) * IIf(rdoPlus.Checked, 1, -1)
                     .Add("@EtcMemo", SqlDbType.VarChar).Value = txtMemo.Text
                 End With
             End With
