@@ -151,6 +151,7 @@ Public Class frmMemberRegFingerprint
 
             If count = 0 Then
                 tbxMessage.AppendText("There's no available scanner" & vbCrLf)
+                m_ScannerManager.Uninit()
                 Return False
             End If
 
@@ -163,7 +164,7 @@ Public Class frmMemberRegFingerprint
             m_Scanner.Timeout = 10000
 
             m_Database = New UFDatabase
-            Dim dbpath As String = ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & VARS_DBCONNECT.VAR_FINGERDB_PATH + ";")
+            Dim dbpath As String = VARS_DBCONNECT.ConnectionFingerDB() + ";"
             tbxMessage.AppendText("Select a database file:" + dbpath + vbCrLf)
             Dim dbstatus = m_Database.Open(dbpath, "", "")
             If (dbstatus = UFD_STATUS.OK) Then
@@ -171,6 +172,7 @@ Public Class frmMemberRegFingerprint
             Else
                 UFDatabase.GetErrorString(dbstatus, m_strError)
                 tbxMessage.AppendText("UFDatabase Open: " + m_strError + vbCrLf)
+                m_ScannerManager.Uninit()
                 Return False
             End If
 
@@ -333,8 +335,12 @@ Public Class frmMemberRegFingerprint
             End While
 
         Catch ex As Exception
-            Call fnShowMsgCall("", True)
-            Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
+            Try
+                Call fnShowMsgCall("", True)
+                Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
+            Catch
+            End Try
+            Return False
         End Try
 
         If bFirst = False Then
@@ -352,7 +358,7 @@ Public Class frmMemberRegFingerprint
 
     Private Sub fnShowMsgReal(ByVal strMessage As String, ByVal isAllTF As Boolean)
         If strMessage.Length > 0 Then
-            tbxMessage.AppendText(strMessage + m_strError + vbNewLine)
+            tbxMessage.AppendText(strMessage + vbNewLine)
             If isAllTF = True Then
                 Call fnShowMsg(strMessage, -1)
                 lblHelpMessage.Text = strMessage
