@@ -93,12 +93,12 @@ Public Class frmMemberSearch
                 lvListItem.Items(0).Selected = True
 
             End If
-            lvListItem.EndUpdate()
 
         Catch ex As Exception
             '에러 로그
             fnErrorReport(Me.Text, ex)
         Finally
+            lvListItem.EndUpdate()
             Me.Cursor = Cursors.Default
         End Try
 
