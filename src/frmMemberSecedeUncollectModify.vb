@@ -32,11 +32,12 @@ Public Class frmMemberSecedeUncollectModify
         txtPriceDiv.Text = strPriceDiv
         txtPriceTitle.Text = strPriceTitle
         txtBeforePrice.Text = fnFormatComma(intPrice) & "원"
+        txtAfterPrice.SetMoneyValue = intPrice
 
     End Sub
 
     Public Function fnGetAfterPrice() As Integer
-        ' The entry box starts at "0", not at the current amount.
+        ' The entry box starts at the current amount.
         Return txtAfterPrice.MoneyValue
     End Function
 
