@@ -210,6 +210,7 @@ Public Class frmMemberSmsDenyList
         If frmMemberReg.ShowDialog() = DialogResult.OK Then
             Call lfnUpdateList(Me.lvList)
         End If
+        frmMemberReg.Dispose()
 
     End Sub
 
