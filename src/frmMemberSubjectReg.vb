@@ -87,8 +87,8 @@ Public Class frmMemberSubjectReg
 
     '기존 수업 체크
     Private Sub rdoSubjectStatus_CheckedChanged(sender As Object, e As EventArgs) Handles rdoSubjectStatusA.CheckedChanged, rdoSubjectStatusB.CheckedChanged
-        ' Status radios set while loading the saved enrollment are ignored, so chkAutoTermTF keeps
-        ' its designer state until the user changes the status.
+        ' Status radios set while loading the saved enrollment are ignored here; lfnUpdateInfo
+        ' applies the chkAutoTermTF enabled rule to the loaded status itself.
         If isFormLoadComplete = False Then Exit Sub
 
         Try
@@ -170,6 +170,7 @@ Public Class frmMemberSubjectReg
                                 Case "B"
                                     rdoSubjectStatusB.Checked = True
                             End Select
+                            chkAutoTermTF.Enabled = rdoSubjectStatusA.Checked
 
                             '수강료
                             Me.txtPrice.SetMoneyValue = CStr(dr("Price"))
