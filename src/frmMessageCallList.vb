@@ -125,11 +125,12 @@ Public Class frmMessageCallList
 
     Private Sub btnUserModify_Click(sender As Object, e As EventArgs) Handles btnModify.Click, lvList.DoubleClick
         If lvList.vcValidListSelect Then
-            Dim frmMessageCallRegItem As New frmMessageCallReg(Nothing, CInt(lvList.SelectedItems(0).Tag))
-            ' The list is reloaded only when the edit dialog returns OK.
-            If frmMessageCallRegItem.ShowDialog = Windows.Forms.DialogResult.OK Then
-                lfnUpdateList(lvList)
-            End If
+            Using frmMessageCallRegItem As New frmMessageCallReg(Nothing, CInt(lvList.SelectedItems(0).Tag))
+                ' The list is reloaded only when the edit dialog returns OK.
+                If frmMessageCallRegItem.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    lfnUpdateList(lvList)
+                End If
+            End Using
         End If
     End Sub
 
