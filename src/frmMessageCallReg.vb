@@ -127,11 +127,11 @@ Public Class frmMessageCallReg
                 Next
             End If
 
-            lvListItem.EndUpdate()
 
         Catch ex As Exception
             fnErrorReport(Me.Text, ex)
         Finally
+            lvListItem.EndUpdate()
             Me.Cursor = Cursors.Default
         End Try
 
@@ -299,7 +299,7 @@ Public Class frmMessageCallReg
         Dim frm As New frmMemberReg(0)
         ' Only numbers starting with "01" are copied into the new record as the parent mobile
         ' number.
-        If txtSenderNumber.Tag.ToString.StartsWith("01", StringComparison.Ordinal) Then
+        If txtSenderNumber.Tag IsNot Nothing AndAlso txtSenderNumber.Tag.ToString.StartsWith("01", StringComparison.Ordinal) Then
             frm.txtMobileParent.fnSetNumber = txtSenderNumber.Tag
         End If
 
