@@ -33,6 +33,7 @@ Public Class frmOverMemberInfo
                     ' Start after the selected item so pressing Enter again finds the next match.
                     ' With nothing selected the scan starts at 0.
                     intIdx = lvListItem.SelectedItems(0).Index + 1
+                    If intIdx >= lvListItem.Items.Count Then intIdx = 0
                 Else
                 End If
                 ' With MultiSelect off, setting Selected on the match drops the old selection
@@ -144,6 +145,7 @@ Public Class frmOverMemberInfo
             lvListItem.EndUpdate()
             lvListItem.vcSelectedIndex = intSelectCurrentIndex
         Catch Ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, Ex)
             Exit Sub
         Finally
