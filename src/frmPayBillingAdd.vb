@@ -124,6 +124,7 @@ Public Class frmPayBillingAdd
             Select Case strPayWay
                 Case "A", "B", "E"
                     If MsgBox("결제 페이지로 이동합니다." & vbNewLine & "계속 하시겠습니까?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then
+                        btnOK.Enabled = True
                         Exit Sub
                     End If
 
