@@ -144,7 +144,7 @@ Public Class frmProductOrderAdd
         End If
 
         Try
-            Dim ls As New frmProductOrderSelectItem(ProductIdx)
+            Using ls As New frmProductOrderSelectItem(ProductIdx)
             If ls.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim liViewItem As ListViewItem = lvOrder.Items.Add(ls.fnGetProductName, 0)
                 ' For order rows the second slot is the line price, and CalculatePrice sums that
@@ -155,6 +155,7 @@ Public Class frmProductOrderAdd
 
                 CalculatePrice()
             End If
+            End Using
 
         Catch ex As Exception
             fnErrorReport(Me.Text, ex)
