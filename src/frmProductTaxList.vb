@@ -82,6 +82,7 @@ Public Class frmProductTaxList
             lvListItem.EndUpdate()
             lvListItem.vcSelectedIndex = indexToSelect
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
 
         Finally
