@@ -154,10 +154,11 @@ Public Class frmSmsList
                 End If
             Next
 
-            ' This is assigned only after the whole loop. If an exception occurs, the function
-            ' returns 0 even if some rows were already deleted.
+            ' This is assigned after the whole loop. If an exception occurs, the function
+            ' returns the number of rows deleted before it.
             DeleteResult = ReturnCount
         Catch ex As Exception
+            DeleteResult = ReturnCount
             fnErrorReport(Me.Text, ex)
         Finally
             strConn.Close()
