@@ -101,7 +101,7 @@ Public Class frmSmsListLMS
                     lviItem.SubItems.Add(dsRow.Item("MemberName").ToString)
                     lviItem.SubItems.Add(DF.fnFormatPhoneNumber(dsRow.Item("TR_PHONE").ToString, True))
                     ' fnDeleteReserveSms finds this result text at SubItems(4). A status outside 0
-                    ' to 3 adds no sub item, which shifts every later column one place left.
+                    ' to 3 adds an empty sub item, so every later column stays in place.
                     Select Case dsRow.Item("TR_SENDSTAT")
                         Case "0"
                             lviItem.SubItems.Add("전송대기")
@@ -111,6 +111,8 @@ Public Class frmSmsListLMS
                             lviItem.SubItems.Add("송신완료")
                         Case "3"
                             lviItem.SubItems.Add(dsRow.Item("result_name").ToString).ForeColor = Color.FromArgb(CInt(dsRow.Item("ColorNumber")))
+                        Case Else
+                            lviItem.SubItems.Add("")
                     End Select
                     lviItem.SubItems.Add(DF.fnFormatEnterReplace(dsRow.Item("TR_MSG").ToString))
                     lviItem.SubItems.Add(DF.fnFormatPhoneNumber(dsRow.Item("TR_CALLBACK").ToString, True))
@@ -129,7 +131,6 @@ Public Class frmSmsListLMS
                     If dsRow.Item("TR_NUM").ToString = lvListItem.vcCurrentListItemKey Then lviItem.Selected = True
                 Next
             End If
-            lvListItem.EndUpdate()
 
             lblStatus3.Text = "검색:" & DF.fnFormatComma(CStr(lvListItem.Items.Count)) & "건"
             If iListCount > 0 Then
@@ -143,6 +144,7 @@ Public Class frmSmsListLMS
         Catch ex As Exception
             fnErrorReport(Me.Text, ex)
         Finally
+            lvListItem.EndUpdate()
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -175,11 +177,12 @@ Public Class frmSmsListLMS
                         ' A scalar greater than 0 is taken to mean a row was deleted.
                         iResult = CType(.ExecuteScalar(), Integer)
                         If iResult > 0 Then iListOrder += 1
+                        iReturn = iListOrder
 
                     End If
                 Next
-                ' This is assigned only after the loop finishes, so an exception part-way through
-                ' returns 0 even if earlier rows were already deleted.
+                ' This is also assigned after each deletion, so an exception part-way through
+                ' still returns the rows that were already deleted.
                 iReturn = iListOrder
             End With
         Catch ex As Exception
