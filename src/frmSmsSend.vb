@@ -186,7 +186,7 @@ Public Class frmSmsSend
             End If
         Next
 
-        If lvMember.Items.Count = 0 Then   ' 전송대상이 0건인 경우 리턴
+        If lvMember.Items.Count = 0 OrElse (Not isMemberTF AndAlso lvMember.CheckedItems.Count = 0) Then   ' 전송대상이 0건인 경우 리턴
             mdCommonFunction.fnMessageBox(DF.MessageType.PrevInsert, "전송대상이 없습니다. 전송대상을 확인하세요.")
             Return False
         End If
