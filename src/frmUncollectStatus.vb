@@ -186,6 +186,7 @@ Public Class frmUncollectStatus
                         End If
                     End If
                 Next
+                UpdateList_Member()
             End If
 
         Catch ex As Exception
