@@ -41,8 +41,9 @@ Public Class frmWmPriceHelp
 
     Private Sub btnRecharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecharge.Click
         Try
-            Dim dlg As New frmCfgSmsChargeReg(0)
-            dlg.ShowDialog()
+            Using dlg As New frmCfgSmsChargeReg(0)
+                dlg.ShowDialog()
+            End Using
         Catch ex As Exception
             fnErrorReport(Me.Text, ex)
         End Try
