@@ -52,6 +52,7 @@ Public Class frmWmTestModify
             End With
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
+            Exit Sub
         Finally
             ' Closing in Finally also releases the connection when the procedure throws.
             strConn.Close()
