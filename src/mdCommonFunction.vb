@@ -184,8 +184,8 @@ Module mdCommonFunction
         .Items.Add(New NControlLibrary3.CodeItems("학번", "D"))
         .Items.Add(New NControlLibrary3.CodeItems("전화번호", "E"))
         .EndUpdate()
-        ' Index 1 is "이름" when the "통합검색" item is added, and "별칭" when it is not.
-        .SelectedIndex = 1
+        ' Index 1 is "이름" when the "통합검색" item is added, and index 0 is "이름" when it is not.
+        .SelectedIndex = IIf(AllTF, 1, 0)
       End With
     Catch ex As Exception
       fnErrorReport("fnSetComboSearchDiv", ex)
@@ -538,7 +538,7 @@ Module mdCommonFunction
     End Try
 
     TargetCombo.Enabled = True
-    TargetCombo.SelectedIndex = 0
+    If TargetCombo.Items.Count > 0 Then TargetCombo.SelectedIndex = 0
   End Sub
 
   ''' <summary>암호 질문 콤보박스 채우기</summary>
@@ -586,7 +586,7 @@ Module mdCommonFunction
     End Try
 
     TargetCombo.Enabled = True
-    TargetCombo.SelectedIndex = 0
+    If TargetCombo.Items.Count > 0 Then TargetCombo.SelectedIndex = 0
   End Sub
 
   ''' <summary>출석 찍기 앱 - 키패드 사용 유무 콤보박스 설정</summary>
@@ -832,7 +832,7 @@ Module mdCommonFunction
     Dim DBConn As New SqlConnection(VARS_DBCONNECT.ConnectionString())
     Dim DBComm As SqlCommand = DBConn.CreateCommand
     Dim dtimeSendDate As Date
-    Dim FrmSmsSend As frmSmsSend
+    Dim FrmSmsSend As frmSmsSend = Nothing
 
     Dim MacroContent As String
     Dim intResult As Integer = 0
@@ -841,8 +841,6 @@ Module mdCommonFunction
     Dim intDeny As Integer = 0
     Dim blnNOSMSTF As Boolean = False
     Dim blnSuccessful As Boolean = False
-
-    FrmSmsSend = New frmSmsSend(True)
 
     ' When nothing is checked and exactly one row is selected, that row is checked, so a single
     ' selection can be sent without ticking a box.
@@ -883,6 +881,7 @@ Module mdCommonFunction
       Dim strTemp As String
       Dim intSmsLength As Integer
 
+      FrmSmsSend = New frmSmsSend(True)
       meForm.Cursor = Cursors.WaitCursor
 
       '선택시 수신거부, 부모,학생번호가없는 대상을 제하여 준다.
@@ -974,7 +973,7 @@ Module mdCommonFunction
             End While
           ElseIf FrmSmsSend.chkSplitTF.Checked Then
             intSmsLength = System.Text.Encoding.Default.GetByteCount(MacroContent)
-            If CInt(intSmsLength.ToString) <= 100 Then
+            If CInt(intSmsLength.ToString) <= 80 Then
               're. 문구 짜름 처리
             Else
               strTextTemp = ""
@@ -1137,6 +1136,7 @@ Module mdCommonFunction
       ' Runs on every exit from the try block, including cancel and error, so open forms always
       ' refresh their SMS data.
       Call My.Forms.frmMainMDI.fnUpdateAllForm(frmMainMDI.UpdateFlage.Sms)
+      If FrmSmsSend IsNot Nothing Then FrmSmsSend.Dispose()
     End Try
 
     Return blnSuccessful
@@ -1182,8 +1182,8 @@ Module mdCommonFunction
 
       DBConn.Open()
       intResult = CInt(DBComm.ExecuteScalar())
-      ' True means the procedure ran without an exception. intResult is read but not examined.
-      blnSuccessful = True
+      ' True only for a positive procedure result.
+      blnSuccessful = (intResult > 0)
 
     Catch ex As Exception
       meForm.Cursor = Cursors.Default
