@@ -200,11 +200,15 @@ Public Class ucCompanyInfo
             strConn.Close()
         End Try
 
-        ' A numeric result is a status from the update path, not a key, so it is only reported and
-        ' this function returns False even for success.
+        ' A numeric result is a status from the update path, not a key; success returns True and
+        ' any other status is reported.
         If IsNumeric(strCreatedCompanyKey) Then
             'SP에서 수정성공(1) 수정실패(-1)을 리턴함
-            FUNC_REPORT.fnErrorReport(Me.Text, cmdSQL.CommandText, strCreatedCompanyKey, "")
+            If CInt(strCreatedCompanyKey) = 1 Then
+                lfnSave = True
+            Else
+                FUNC_REPORT.fnErrorReport(Me.Text, cmdSQL.CommandText, strCreatedCompanyKey, "")
+            End If
         Else
             If strCreatedCompanyKey.Length > 0 Then
                 'SP에서 키를 리턴함 => 등록성공
@@ -269,6 +273,7 @@ Public Class ucCompanyInfo
             txtZip.Text = AADDress.fnGetZip
             txtAddress2.Focus()
         End If
+        AADDress.Dispose()
 
     End Sub
 
