@@ -122,7 +122,7 @@ Public Class ucKsNet_Sign
                 End Select
             Next
             Dim byteArray() As Byte
-            ReDim byteArray(2170)
+            ReDim byteArray(1085)
             byteArray(0) = &H42
             byteArray(1) = &H4D
             byteArray(2) = &H3E
