@@ -37,6 +37,9 @@ Public Class ucMemberInfoBase
             txtAge.Text = ""
             txtAddress.Text = ""
             lvMemberTel.Items.Clear()
+            txtStatus.Text = ""
+            txtStatus.ResetForeColor()
+            UcMemberPhoto1.SetMemberCode = intMemberIdx
             Exit Sub
         End If
         Try
@@ -157,7 +160,7 @@ Public Class ucMemberInfoBase
 
                     ' Numbers of 5 characters or fewer are not listed.
                     If acRow("PhoneNumber").ToString.Length > 5 Then
-                        With lvListItem.Items.Add(acRow("EtcMemo"), 0)
+                        With lvListItem.Items.Add(acRow("EtcMemo").ToString, 0)
                             .UseItemStyleForSubItems = False
                             .ImageIndex = 0
                             ' PhoneIdx is kept here; btnDelete_Click passes it as the phone to
@@ -241,6 +244,7 @@ Public Class ucMemberInfoBase
             intReturnValue = cmdSQL.ExecuteScalar
         Catch ex As Exception
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
+            Return False
         Finally
             strConn.Close()
         End Try
@@ -279,6 +283,7 @@ Public Class ucMemberInfoBase
         If intResult = DialogResult.OK Then
             lfnUpdateInfo(frmTmp.fnGetMemberIdx)
         End If
+        frmTmp.Dispose()
 
     End Sub
 
@@ -288,6 +293,7 @@ Public Class ucMemberInfoBase
         If intResult = DialogResult.OK Then
             lfnUpdateInfo(frmTmp.fnGetMemberIdx)
         End If
+        frmTmp.Dispose()
 
     End Sub
 
@@ -297,13 +303,14 @@ Public Class ucMemberInfoBase
         If intResult = DialogResult.OK Then
             lfnUpdateInfo(frmTmp.fnGetMemberIdx)
         End If
+        frmTmp.Dispose()
 
     End Sub
 
     Private Sub lvMemberTel_KeyPress(sender As Object, e As KeyPressEventArgs) Handles lvMemberTel.KeyPress
         If Asc(e.KeyChar) = 3 Then 'control+c
             If lvMemberTel.SelectedItems.Count > 0 Then
-                Clipboard.SetText(lvMemberTel.SelectedItems(0).SubItems(2).Text)
+                Clipboard.SetText(lvMemberTel.SelectedItems(0).SubItems(1).Text)
             End If
         End If
 
@@ -315,6 +322,7 @@ Public Class ucMemberInfoBase
         If intResult = DialogResult.OK Then
             lfnUpdateInfo(frmTmp.fnGetMemberIdx)
         End If
+        frmTmp.Dispose()
 
     End Sub
 
@@ -324,6 +332,7 @@ Public Class ucMemberInfoBase
         If intResult = DialogResult.OK Then
             lfnUpdateInfo(frmTmp.fnGetMemberIdx)
         End If
+        frmTmp.Dispose()
 
     End Sub
 
@@ -333,6 +342,7 @@ Public Class ucMemberInfoBase
         If intResult = DialogResult.OK Then
             lfnUpdateInfo(frmTmp.fnGetMemberIdx)
         End If
+        frmTmp.Dispose()
 
     End Sub
 
