@@ -116,6 +116,19 @@ Partial Public Class ucMemberInfoDetail
             ' The error is reported, not rethrown, so the block below still runs on whatever
             ' dtDataTable holds.
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
+            dtDataTable.Clear()
+            txtParent.Text = ""
+            txtSchoolDiv.Text = ""
+            txtSchoolName.Text = ""
+            txtSchoolGrade.Text = ""
+            txtEmail.Text = ""
+            txtEtcMemo.Text = ""
+            txtCardNumber.Text = ""
+            txtFingerPrint.Text = ""
+            txtBarcodeNumber.Text = ""
+            Me.txtPoint.SetMoneyValue = 0
+            Me.txtPayDate.Text = ""
+            Me.txtPayCount.Text = ""
 
         Finally
             Cursor = Cursors.Default
