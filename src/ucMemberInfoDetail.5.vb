@@ -423,15 +423,18 @@ Partial Public Class ucMemberInfoDetail
     '==================================================================================
     Public Function fnMemoUpdateQuestion() As Boolean
         Dim blnReturnValue As Boolean = True
-        ' The status label is the unsaved-changes flag. Typing sets it and a successful Ctrl+S
+        ' The status label is the unsaved-changes flag. Typing sets it and a successful save
         ' clears it. With no member or an empty label there is no prompt, and the result is True.
         If intMemberIdx > 0 And lblMemoEditStatus.Text.Length > 0 Then
 
             If fnMessageBox(DF.MessageType.Question, "수정된 메모를 저장하시겠습니까?") = True Then
-                fnUpdateMemo(txtEtcMemo.Text)
+                If fnUpdateMemo(txtEtcMemo.Text) Then
+                    lblMemoEditStatus.Text = ""
+                Else
+                    blnReturnValue = False
+                End If
             Else
-                ' Only declining returns False. Accepting returns True once the save has been
-                ' tried.
+                ' Declining returns False. Accepting returns True only when the save succeeds.
                 blnReturnValue = False
             End If
         End If
@@ -519,7 +522,7 @@ Partial Public Class ucMemberInfoDetail
                 Case 0
                     '실패.
                 Case Else
-                    fnErrorReport(Text, cmdSQL.CommandText, intReturn, "")
+                    fnErrorReport(Text, If(strMsgDiv = "SMS", "SP_SMS_DELETE", "SP_MMS_DELETE"), intReturn, "")
             End Select
 
         Catch ex As Exception
