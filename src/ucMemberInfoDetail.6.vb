@@ -56,6 +56,7 @@ Partial Public Class ucMemberInfoDetail
                                         dtpSms.fnGetStartDate(), _
                                         NLib.CodeItems.fnCtype(lvSMS).CodeData)
         frmX.ShowDialog()
+        frmX.Dispose()
     End Sub
 #End Region
 
@@ -108,6 +109,7 @@ Partial Public Class ucMemberInfoDetail
         If frmX.ShowDialog = Windows.Forms.DialogResult.OK Then
 
         End If
+        frmX.Dispose()
 
     End Sub
 
@@ -135,6 +137,7 @@ Partial Public Class ucMemberInfoDetail
             Call fnAddWorking(strMeText, WorkingLogDiv.Delete, "출석삭제")
 
             fnUpdateList_Attend(lvAttendList)
+            If rdoAttendViewDivCalendar.Checked = True Then fnUpdateList_Attend_OneDay(lvAttend)
         End If
 
     End Sub
@@ -173,6 +176,7 @@ Partial Public Class ucMemberInfoDetail
             ' The info area is reloaded only when the registration form returns OK.
             fnUpdateInfo(intMemberIdx)
         End If
+        frmX.Dispose()
     End Sub
 
     Private Sub btnChangeFingerPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeFinger.Click
@@ -181,6 +185,7 @@ Partial Public Class ucMemberInfoDetail
         If frmX.ShowDialog = Windows.Forms.DialogResult.OK Then
             fnUpdateInfo(intMemberIdx)
         End If
+        frmX.Dispose()
     End Sub
 
     Private Sub btnChangeBarcode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeBarcode.Click
@@ -189,6 +194,7 @@ Partial Public Class ucMemberInfoDetail
         If frmX.ShowDialog = Windows.Forms.DialogResult.OK Then
             fnUpdateInfo(intMemberIdx)
         End If
+        frmX.Dispose()
     End Sub
 #End Region
 
@@ -201,6 +207,7 @@ Partial Public Class ucMemberInfoDetail
         If frmX.ShowDialog = Windows.Forms.DialogResult.OK Then
             fnUpdateList_CallList(lvCall)
         End If
+        frmX.Dispose()
 
     End Sub
 
@@ -217,6 +224,7 @@ Partial Public Class ucMemberInfoDetail
         If frmX.ShowDialog = Windows.Forms.DialogResult.OK Then
             fnUpdateList_Pay(lvPayment)
         End If
+        frmX.Dispose()
     End Sub
 
     Private Sub btnPayDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPayDelete.Click
@@ -262,6 +270,7 @@ Partial Public Class ucMemberInfoDetail
         If frmX.ShowDialog = Windows.Forms.DialogResult.OK Then
             fnUpdateList_MemberPoint(lvPoint)
         End If
+        frmX.Dispose()
 
     End Sub
 
