@@ -101,9 +101,10 @@ Partial Public Class ucMemberNamePanel
                     End If
                 End While
             Else
-                ' Only txtName changes here. txtClassNum and the Tag keep whatever they held
-                ' before.
+                ' The class number is cleared, and the Tag holds the same text as txtName.
+                txtClassNum.Text = ""
                 txtName.Text = "삭제된 원생입니다."
+                txtName.Tag = txtName.Text
             End If
             dr.Close()
         Catch ex As Exception
