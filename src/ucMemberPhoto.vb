@@ -62,9 +62,10 @@ Public Class ucMemberPhoto
             picMemberPhoto.Image = Nothing
 
             Try
-                Dim P As New frmMemberPhotoTake(MemberCode)
-                ' The photo is reloaded only when the capture dialog returns OK.
-                If P.ShowDialog = System.Windows.Forms.DialogResult.OK Then PhotoUpdate()
+                Using P As New frmMemberPhotoTake(MemberCode)
+                    ' The photo is reloaded only when the capture dialog returns OK.
+                    If P.ShowDialog = System.Windows.Forms.DialogResult.OK Then PhotoUpdate()
+                End Using
             Catch ex As Exception
                 FUNC_REPORT.fnErrorReport(Me.Text, ex)
             End Try
@@ -83,5 +84,6 @@ Public Class ucMemberPhoto
         ' the camera dialog even when a photo is already shown.
         picMemberPhoto.Image = Nothing
         picMemberPhoto_Click(Nothing, Nothing)
+        PhotoUpdate()
     End Sub
 End Class
