@@ -307,6 +307,7 @@ Public Class ucUserInfo
         If frmPhoneAuth.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtPhone.fnSetNumber = frmPhoneAuth.fnGetMobile()
         End If
+        frmPhoneAuth.Dispose()
 
     End Sub
 
