@@ -200,6 +200,29 @@ Public Class AttendTests
             Assert.Equal("○", frm.lvList.Items(0).SubItems(4 + Today.Day).Text)
             Assert.Equal("1", frm.lvList.Items(0).SubItems(36).Text)
         End Using
+        ' marked absent later that day from member info: the day no longer counts as attended
+        Using closer As New DialogCloser(), mdi As New frmMainMDI(), info As New frmMemberInfo(mdi)
+            closer.OnDialog = Function(f)
+                                  Dim chk = TryCast(f, frmMemberAttendCheck)
+                                  If chk Is Nothing Then Return False
+                                  NControlLibrary3.DF.fnSetComboIdx(chk.cboAttendDiv, "E")
+                                  chk.btnOK.PerformClick()
+                                  Return True
+                              End Function
+            info.Show()
+            info.txtSearchKeyword.Text = "월간생"
+            info.btnSearch.PerformClick()
+            info.lvList.Items(0).Selected = True
+            Press(info.btnAttend.btnMyButtons)
+        End Using
+        Assert.Equal("A,E", AttendOf(m(0)))
+        Using mdi As New frmMainMDI(), frm As New frmAttendMemberMonthly(mdi)
+            frm.Show()
+            frm.txtSearchKeyword.Text = "월간생"
+            frm.btnSearch.PerformClick()
+            frm.lvList.Items(0).Selected = True
+            Assert.Equal("출석일수:0/" & due & "일", frm.lblStatus3.Text)
+        End Using
     End Sub
 
     <Fact>
