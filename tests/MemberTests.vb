@@ -210,10 +210,12 @@ Public Class MemberTests
         End Using
         Assert.Equal("RF" & Tag, Member(a)("RfCardNumber"))
         Assert.Equal("BC" & Tag, Member(a)("BarcodeNumber"))
+        Dim shown As String = ""
         Using closer As New DialogCloser(), frm As New frmMemberSecede(CStr(a))
             closer.OnDialog = Function(f As Form)
                                   Dim m = TryCast(f, frmMemberSecedeUncollectModify)
                                   If m Is Nothing Then Return False
+                                  shown = m.txtAfterPrice.MoneyValue
                                   m.txtAfterPrice.Text = "10000"
                                   m.btnOK.PerformClick()
                                   Return True
@@ -225,6 +227,8 @@ Public Class MemberTests
             frm.btnOK.PerformClick()
             Assert.Equal(DialogResult.OK, frm.DialogResult)
         End Using
+        ' the amount box starts at the amount owed, so an untouched box keeps it
+        Assert.Equal("50000", shown)
         Assert.Equal("C", Member(a)("MemberStatus"))
         Dim subj As DataRow = Query("SP_Member_Subject_SELECT", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", a).Rows(0)
         Assert.Equal("B", subj("SubjectStatus"))
