@@ -49,18 +49,22 @@ Public Class SmsTests
     <Fact>
     Public Sub MessageMenuQueuesSmsAndLmsToTypedNumbersAndListsThem()
         Prepare()
-        Dim a = Phone(), b = Phone(), before = Remain()
+        Dim a = Phone(), b = Phone(), c = Phone(), before = Remain()
         Using closer As New DialogCloser(), mdi As New frmMainMDI()
             closer.OnDialog = SendDialog(a & vbCrLf & b, "hello sms")
             Press(mdi.mnuMessageSend)
             closer.OnDialog = SendDialog(a, New String("L"c, 100))
             Press(mdi.mnuMessageSend)
+            ' split sending: 90 bytes go as two SMS of at most 80
+            closer.OnDialog = SendDialog(c, New String("S"c, 90), Sub(s) s.chkSplitTF.Checked = True)
+            Press(mdi.mnuMessageSend)
         End Using
-        Assert.Equal(before - 20 - 20 - 50, Remain())
+        Assert.Equal(before - 20 - 20 - 50 - 20 - 20, Remain())
         Using closer As New DialogCloser(), sms As New frmSmsList(), lms As New frmSmsListLMS()
             sms.Show() : lms.Show()
             Assert.Equal(1, Rows(sms.lvList, a.Substring(7)).Count)
             Assert.Equal(1, Rows(sms.lvList, b.Substring(7)).Count)
+            Assert.Equal(2, Rows(sms.lvList, c.Substring(7)).Count)
             Assert.Equal("LMS", Rows(lms.lvList, a.Substring(7)).Single().Text)
             Assert.Equal("전송대기", Rows(lms.lvList, a.Substring(7)).Single().SubItems(4).Text)
         End Using
