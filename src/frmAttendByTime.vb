@@ -129,6 +129,7 @@ Public Class frmAttendByTime
             lvListItem.vcSelectedIndex = intSelectIndex
 
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

@@ -95,6 +95,7 @@ Public Class frmAttendMemberMonthly
             '//이전 선택 세팅
             lvListItem.vcSelectedIndex = intSelectIndex
         Catch ex As Exception
+            lvListItem.EndUpdate()
             fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
@@ -178,6 +179,7 @@ Public Class frmAttendMemberMonthly
 
             lvListItem.EndUpdate()
         Catch ex As Exception
+            lvListItem.EndUpdate()
             fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
@@ -253,6 +255,7 @@ Public Class frmAttendMemberMonthly
             ' Shows attended days over scheduled days, e.g. "출석일수:12/20일".
             lblStatus3.Text = "출석일수:" & intAttendCount & "/" & intDay & "일"
         Catch ex As Exception
+            lvListItem.EndUpdate()
             fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

@@ -138,6 +138,7 @@ Partial Public Class frmCfgBasic
 
 
         Catch exp As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, exp)
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -201,6 +202,7 @@ Partial Public Class frmCfgBasic
             lvListItem.vcSelectedIndex = intSelectedIndex
 
         Catch exp As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, exp)
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -264,6 +266,7 @@ Partial Public Class frmCfgBasic
 
 
         Catch exp As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, exp)
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -354,6 +357,7 @@ Partial Public Class frmCfgBasic
 
 
         Catch exp As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, exp)
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -420,6 +424,7 @@ Partial Public Class frmCfgBasic
             lvListItem.vcSelectedIndex = intSelectedIndex
 
         Catch exp As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, exp)
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default

@@ -163,6 +163,7 @@ Partial Public Class frmCfgBasic
             lvListItem.vcSelectedIndex = vcSelected
 
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
@@ -227,6 +228,7 @@ Partial Public Class frmCfgBasic
             lvListItem.vcSelectedIndex = vcSelected
 
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

@@ -98,6 +98,7 @@ Public Class frmCfgGoodsBuyList
             ' The selection is set after EndUpdate so it applies to the finished list.
             lvListItem.vcSelectedIndex = intSelectedIndex
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

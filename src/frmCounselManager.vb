@@ -32,6 +32,7 @@ Public Class frmCounselManager
             lvListItem.EndUpdate()
             lblStatus1.Text = "전체: " & fnFormatComma(lvListItem.Items.Count) & "건"
         Catch ex As Exception
+            lvListItem.EndUpdate()
             fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

@@ -110,6 +110,7 @@ Public Class frmMemberAttendCardList
             End With
 
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

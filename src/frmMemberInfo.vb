@@ -172,6 +172,7 @@ Public Class frmMemberInfo
             lvListItem.vcSelectedIndex = intSelectIndex
 
         Catch ex As Exception
+            lvListItem.EndUpdate()
             fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

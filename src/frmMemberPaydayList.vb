@@ -112,6 +112,7 @@ Public Class frmMemberPaydayList
 
             End With
         Catch ex As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

@@ -84,6 +84,7 @@ Public Class frmMemberSmsDenyList
             lvListItem.EndUpdate()
             lvListItem.vcSelectedIndex = nSelectedIndex
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

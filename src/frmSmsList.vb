@@ -114,6 +114,7 @@ Public Class frmSmsList
 
             lblStatus5.Text = "성공:" & NControlLibrary3.DF.fnFormatComma(SuccessSmsCount) & "건 / " & NControlLibrary3.DF.fnFormatComma(ErrorSmsCount) & "건"
         Catch ex As Exception
+            lvListItem.EndUpdate()
             fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default

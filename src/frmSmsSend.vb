@@ -74,6 +74,7 @@ Public Class frmSmsSend
                 .vcSelectedIndex = LastIdx
             End With
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default

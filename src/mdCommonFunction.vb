@@ -260,6 +260,7 @@ Module mdCommonFunction
         DRead.Close()
       End With
     Catch ex As Exception
+      TargetCombo.EndUpdate()
       fnErrorReport("MdCommonFunction::fnsetcomboMemberSubject", ex)
     Finally
       DBConn.Close()
@@ -427,6 +428,7 @@ Module mdCommonFunction
         DRead.Close()
       End With
     Catch ex As Exception
+      TargetCombo.EndUpdate()
       fnErrorReport("MdCommonFunction::fnSetAutoCombo", ex)
     Finally
       DBConn.Close()
@@ -532,6 +534,7 @@ Module mdCommonFunction
         DRead.Close()
       End With
     Catch ex As Exception
+      TargetCombo.EndUpdate()
       fnErrorReport("MdCommonFunction::fnSetComboTalnemexBackAccout", ex)
     Finally
       DBConn.Close()
@@ -580,6 +583,7 @@ Module mdCommonFunction
         DRead.Close()
       End With
     Catch ex As Exception
+      TargetCombo.EndUpdate()
       fnErrorReport("MdCommonFunction::fnSetComboAttendSkin", ex)
     Finally
       DBConn.Close()

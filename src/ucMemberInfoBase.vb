@@ -176,6 +176,7 @@ Public Class ucMemberInfoBase
 
             lvListItem.EndUpdate()
         Catch ex As Exception
+            lvListItem.EndUpdate()
             FUNC_REPORT.fnErrorReport(Me.Text, ex)
         Finally
             Me.Cursor = Cursors.Default
