@@ -1,4 +1,4 @@
--- 25_attend.sql: the attendance procedures (issue 13): removal, the attendance desk
+-- 25_attend.sql: the attendance procedures: removal, the attendance desk
 -- (frmMainAttendManager) and its skins, the lists by time / daily / monthly / attendance book,
 -- the members' weekly attend times (frmAttendRuleTime, frmMemberAttendTime).
 -- Week days: "Member_WeekAttendTime"."WeekNumber" is 1 = Sunday .. 7 = Saturday; the _Modify

@@ -1,7 +1,7 @@
 Imports RaldeLin
 Imports System.Reflection
 
-''' <summary>SMS/LMS/MMS sending and lists, calls (caller ID) and aptitude tests (issues 14, 15).</summary>
+''' <summary>SMS/LMS/MMS sending and lists, calls (caller ID) and aptitude tests.</summary>
 Public Class SmsTests
     Private Shared rnd As New Random()
 
