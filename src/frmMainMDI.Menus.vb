@@ -165,14 +165,14 @@ Partial Public Class frmMainMDI
                         ' 1000.
                         If mFrm.chkMmsTF.Checked = True Then
                             Do While True
-                                If CInt(System.Text.Encoding.Default.GetByteCount(EditMsg).ToString) <= 2000 Then Exit Do
+                                If System.Text.Encoding.Default.GetByteCount(EditMsg) <= 2000 Then Exit Do
 
                                 EditMsg = EditMsg.Substring(0, EditMsg.Length - 1)
                             Loop
 
                         ElseIf mFrm.chkSplitTF.Checked = True Then
                             ' With splitting on, a text of 80 bytes or less goes as one message.
-                            If CInt(System.Text.Encoding.Default.GetByteCount(EditMsg).ToString) <= 80 Then
+                            If System.Text.Encoding.Default.GetByteCount(EditMsg) <= 80 Then
 
                             Else
                                 ' The split uses its own count. Characters go to the first part
@@ -202,7 +202,7 @@ Partial Public Class frmMainMDI
                         Else
                             ' Plain SMS without splitting is cut to 80 bytes the same way as MMS.
                             Do While True
-                                If CInt(System.Text.Encoding.Default.GetByteCount(EditMsg).ToString) <= 80 Then Exit Do
+                                If System.Text.Encoding.Default.GetByteCount(EditMsg) <= 80 Then Exit Do
                                 EditMsg = EditMsg.Substring(0, EditMsg.Length - 1)
                             Loop
                         End If

@@ -251,8 +251,8 @@ Module mdCommonFunction
             .Items.Add(New NControlLibrary3.CodeItems(DRead("Subject"), DRead("MemberSubjectIdx"), DRead("SubjectIdx")))
             ' Width estimate is 7 pixels per byte of the second column's text. For example, a
             ' two-character Korean name of 4 bytes gives 28.
-            If intTemp < (System.Text.Encoding.Default.GetByteCount(DRead(1).ToString).ToString * 7) Then
-              intTemp = (System.Text.Encoding.Default.GetByteCount(DRead(1).ToString).ToString * 7)
+            If intTemp < (System.Text.Encoding.Default.GetByteCount(DRead(1).ToString) * 7) Then
+              intTemp = (System.Text.Encoding.Default.GetByteCount(DRead(1).ToString) * 7)
             End If
           Loop
         End If
@@ -972,12 +972,12 @@ Module mdCommonFunction
             ' MMS text is cut one character at a time until its byte count in Encoding.Default
             ' (the system ANSI code page) is at most 2000. A double-byte character therefore
             ' counts as 2 bytes, not 1.
-            While CInt(System.Text.Encoding.Default.GetByteCount(MacroContent).ToString) > 2000
+            While System.Text.Encoding.Default.GetByteCount(MacroContent) > 2000
               MacroContent = MacroContent.Substring(0, MacroContent.Length - 1)
             End While
           ElseIf FrmSmsSend.chkSplitTF.Checked Then
             intSmsLength = System.Text.Encoding.Default.GetByteCount(MacroContent)
-            If CInt(intSmsLength.ToString) <= 80 Then
+            If intSmsLength <= 80 Then
               're. 문구 짜름 처리
             Else
               strTextTemp = ""
@@ -1004,7 +1004,7 @@ Module mdCommonFunction
             End If
           Else
             ' Plain SMS is cut to at most 80 bytes under the same Encoding.Default counting.
-            While CInt(System.Text.Encoding.Default.GetByteCount(MacroContent).ToString) > 80
+            While System.Text.Encoding.Default.GetByteCount(MacroContent) > 80
               MacroContent = MacroContent.Substring(0, MacroContent.Length - 1)
             End While
           End If
