@@ -44,11 +44,9 @@ Public Class frmAttendAttendBook
         Dim nDayTag As Integer = 0
         Dim nAttendCnt As Integer = 0
         Dim mColor As Color = Color.White '전체 달 비교 Tag
-        Dim blnListUpdating As Boolean = False
         'Get 학생리스트
         Try
             lvListItem.BeginUpdate()
-            blnListUpdating = True
             lvListItem.Items.Clear()
             Me.Cursor = Cursors.WaitCursor
             ' Duplicate suppression only compares against the previous row, so rows must come
@@ -103,14 +101,13 @@ Public Class frmAttendAttendBook
                 Next
             End If
             lvListItem.EndUpdate()
-            blnListUpdating = False
             ' The selection is restored only after EndUpdate, once all items exist.
             lvListItem.vcSelectedIndex = mvarIndex
             '-----------------------------------------------------------------------------------------
         Catch ex As Exception
+            lvListItem.EndUpdate()
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex, VAR_COMPANY_KEY & "/" & dtpDate.fnGetStartDate & "/" & dtpDate.fnGetEndDate)
         Finally
-            If blnListUpdating Then lvListItem.EndUpdate()
             Cursor = Cursors.Default
         End Try
 
