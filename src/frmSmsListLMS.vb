@@ -177,15 +177,15 @@ Public Class frmSmsListLMS
                         ' A scalar greater than 0 is taken to mean a row was deleted.
                         iResult = CType(.ExecuteScalar(), Integer)
                         If iResult > 0 Then iListOrder += 1
-                        iReturn = iListOrder
 
                     End If
                 Next
-                ' This is also assigned after each deletion, so an exception part-way through
-                ' still returns the rows that were already deleted.
+                ' This is assigned after the loop, and in the Catch too, so an exception part-way
+                ' through still returns the rows that were already deleted.
                 iReturn = iListOrder
             End With
         Catch ex As Exception
+            iReturn = iListOrder
             fnErrorReport(Me.Text, ex)
         Finally
             strConn.Close()
