@@ -84,15 +84,7 @@ Partial Public Class ucMemberInfoDetail
 
         ' A member index of 0 means no member. The text boxes are cleared and no query runs.
         If intMemberIdx = 0 Then
-            txtParent.Text = ""
-            txtSchoolDiv.Text = ""
-            txtSchoolName.Text = ""
-            txtSchoolGrade.Text = ""
-            txtEmail.Text = ""
-            txtEtcMemo.Text = ""
-            txtCardNumber.Text = ""
-            txtFingerPrint.Text = ""
-            txtBarcodeNumber.Text = ""
+            fnClearInfo()
             Exit Sub
         End If
 
@@ -117,15 +109,7 @@ Partial Public Class ucMemberInfoDetail
             ' dtDataTable holds.
             Call FUNC_REPORT.fnErrorReport(Me.Text, ex)
             dtDataTable.Clear()
-            txtParent.Text = ""
-            txtSchoolDiv.Text = ""
-            txtSchoolName.Text = ""
-            txtSchoolGrade.Text = ""
-            txtEmail.Text = ""
-            txtEtcMemo.Text = ""
-            txtCardNumber.Text = ""
-            txtFingerPrint.Text = ""
-            txtBarcodeNumber.Text = ""
+            fnClearInfo()
             Me.txtPoint.SetMoneyValue = 0
             Me.txtPayDate.Text = ""
             Me.txtPayCount.Text = ""
@@ -191,6 +175,19 @@ Partial Public Class ucMemberInfoDetail
         Finally
             Cursor = Cursors.Default
         End Try
+    End Sub
+
+    ''' <summary>Empties the text boxes of the basic-info tab.</summary>
+    Private Sub fnClearInfo()
+        txtParent.Text = ""
+        txtSchoolDiv.Text = ""
+        txtSchoolName.Text = ""
+        txtSchoolGrade.Text = ""
+        txtEmail.Text = ""
+        txtEtcMemo.Text = ""
+        txtCardNumber.Text = ""
+        txtFingerPrint.Text = ""
+        txtBarcodeNumber.Text = ""
     End Sub
 #End Region
 End Class
