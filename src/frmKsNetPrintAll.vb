@@ -175,12 +175,13 @@ Public Class frmKsNetPrintAll
                     Dim Title As String
                     For Each dr As DataRow In InDt.Rows
                         Title = dr.Item("PriceTitle")
+                        Dim Amount As String = NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment"))
                         ' This limit counts bytes, not characters. When the title plus the
                         ' formatted amount is over 40 bytes, the title is cut until title and
                         ' amount fit in 36 bytes and "..." is added. For example, with amount
                         ' "150,000" (7 bytes) and a plain ASCII title, the title keeps 29 characters.
-                        If bytes.GetBytes(dr.Item("PriceTitle") & NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment"))).GetLength(0) > 40 Then
-                            Do While Title.Length > 0 AndAlso bytes.GetBytes(Title & NControlLibrary3.DF.fnFormatComma(dr.Item("PricePayment"))).GetLength(0) > 36
+                        If bytes.GetBytes(Title & Amount).GetLength(0) > 40 Then
+                            Do While Title.Length > 0 AndAlso bytes.GetBytes(Title & Amount).GetLength(0) > 36
                                 Title = Title.Substring(0, Title.Length - 1)
                             Loop
                             Title = Title & "..."
