@@ -49,7 +49,7 @@ INSERT INTO "Sms_AutoDiv" VALUES
   ('E', '결석 알림', '[학생이름] 학생이 오늘 결석하였습니다.', true, '', '0', 5),
   ('F', '생일 축하', '[학생이름] 학생의 생일을 축하합니다.', false, '09:00', '2', 6),
   ('G', '납부일 안내', '[학생이름] 학생의 수강료 납부일입니다.', false, '10:00', '0', 7);
-INSERT INTO "Buy_PayMethodDiv" VALUES ('A', '무통장입금'), ('B', '신용카드');
+INSERT INTO "Buy_PayMethodDiv" VALUES ('A', '신용카드'), ('B', '실시간계좌');
 INSERT INTO "Buy_Status" VALUES ('A', '입금대기', -65536), ('B', '입금확인', -16776961), ('C', '배송중', -23296), ('D', '배송완료', -16744448), ('E', '주문취소', -8355712);
 INSERT INTO "Ngram_Agreement" VALUES (1, '이용약관' || E'\r\n\r\n' || '본 프로그램의 이용에 관한 약관입니다. 회원은 학원 운영을 위하여 원생 정보를 등록하며, 등록한 정보의 관리 책임은 회원에게 있습니다.');
 -- bank accounts shown for deposits (example values, no real account)

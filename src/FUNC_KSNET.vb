@@ -455,8 +455,8 @@ Module FUNC_KSNET
             Dim strTranName As String = String.Empty, strPrintAddr As String = String.Empty
             Dim strPrintTel As String = String.Empty
             Dim enc As System.Text.Encoding = System.Text.Encoding.Default
-            '결제구분
-            Select Case strTranName
+            '결제구분: 응답전문의 거래구분(STX와 길이 4자리 다음 2자리)
+            Select Case Mid(kdData.TranData, 6, 2)
                 Case "A1", "a1"
                     '신용거래
                     strTranName = "신용거래"

@@ -79,9 +79,11 @@ Public Class frmKsNetPrintAll
                 dt = fnGetExecProcSELECT("SP_Member_Pay_KSNET_SELECT", New SqlClient.SqlParameter("@Idx", PrevInfo.prIdx1), New SqlClient.SqlParameter("@CompanyKey", VAR_COMPANY_KEY))
                 If dt.Rows.Count > 0 Then
                     For Each dr As DataRow In dt.Rows
-                        ' Only the last row's TranDiv survives this loop. DivCode is cleared
-                        ' for each item, so an item whose query returns no rows prints nothing.
+                        ' Only the last row's TranDiv and approval data survive this loop. DivCode
+                        ' is cleared for each item, so an item whose query returns no rows prints nothing.
                         DivCode = dr.Item("TranDiv")
+                        kdData.TranIdx = dr.Item("TranIdx") : kdData.ResultCode = dr.Item("ResultCode") : kdData.RegDate = dr.Item("RegDate")
+                        kdData.CardCompanyName = dr.Item("CardCompanyName") : kdData.BuyCompanyName = dr.Item("BuyCompanyName")
                     Next
                 End If
                 ' The codes are matched in both letter cases. Any other code prints nothing for

@@ -325,7 +325,7 @@ Public Class frmMemberPay
                         With Me.lvPayment.Items.Add(frmAdd.fnGetPriceTitle, 2)
                             .UseItemStyleForSubItems = False
                             .Group = Me.lvPayment.Groups("C")
-                            .Tag = New NControlLibrary3.CodeItems(CType(0, Integer), CType(0, Integer), CType(frmAdd.fnGetPrice, String), "", New Object() {"", True})
+                            .Tag = New NControlLibrary3.CodeItems(CType(0, Integer), frmAdd.fnGetPriceTitle, CType(frmAdd.fnGetPrice, String), "", New Object() {"", True})
                             .SubItems.Add("")
                             .SubItems.Add("")
                             .SubItems.Add("")
@@ -612,6 +612,7 @@ Public Class frmMemberPay
     Public Sub Unhook()
         'Module for unhooking a window
         Dim lReturnValue As Integer
+        If Not IsHooked Then Exit Sub
         ' Puts back the procedure saved by Hook. It must run before the window is destroyed, which
         ' is why FormClosing calls it.
         lReturnValue = SetWindow(Me.Handle.ToInt32, GWL_WNDPROC, lpPrevWndProc)
@@ -767,13 +768,14 @@ Public Class frmMemberPay
                         bReturn = KsNet_Payment_Result(System.Text.Encoding.GetEncoding(949).GetString(readData), kdData)
 
 
-                        ' A failed card payment saves nothing. A failed cash-receipt approval
-                        ' clears the receipt data and then saves the payment without a receipt
-                        ' number.
+                        ' A failed card payment saves nothing and unlocks the screen. A failed
+                        ' cash-receipt approval clears the receipt data and then saves the payment
+                        ' without a receipt number.
                         If bReturn = False Then
                             'IC카드 및 RF카드 승인실패 이후 수기결제로 진행
                             Select Case DF.fnComboData(cboPaymentDiv)
                                 Case "B"
+                                    bReturnValue = False
                                 Case Else
                                     '승인 실패
                                     fnInitCashReceiptData()

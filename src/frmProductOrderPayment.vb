@@ -160,7 +160,7 @@ Public Class frmProductOrderPayment
                 'INPUT
                 .Clear()
                 .Add("@CompanyKey", SqlDbType.VarChar).Value = VAR_COMPANY_KEY
-                .Add("@PayMethodDiv", SqlDbType.VarChar).Value = "C"
+                .Add("@PayMethodDiv", SqlDbType.VarChar).Value = IIf(rdoPayDivCredit.Checked, "A", IIf(rdoPayDivSelBank.Checked, "B", IIf(rdoPayDivSelMobile.Checked, "E", "C")))
                 .Add("@Jumin", SqlDbType.VarChar).Value = NControlJumin1.fnGetJuminValue14
                 .Add("@Address1", SqlDbType.VarChar).Value = txtAddress.Text
                 .Add("@Address2", SqlDbType.VarChar).Value = ""
@@ -178,7 +178,7 @@ Public Class frmProductOrderPayment
             cmdSQL.CommandType = CommandType.StoredProcedure
             cmdSQL.CommandText = "SP_Company_Buy_Detail_INSERT"
             ' The parameters are added once with 0 as a placeholder. The loop only replaces their
-            ' values and runs the same command once per list row.
+            ' values and runs the same command once per list row, when the order got an index.
             With cmdSQL.Parameters
                 'INPUT
                 .Clear()
@@ -196,7 +196,7 @@ Public Class frmProductOrderPayment
                 cmdSQL.Parameters("@GoodsIdx").Value = CLAS_MEMBER.fnTypeCast(lvDataModule.Tag).prIdx1
                 cmdSQL.Parameters("@BuyCount").Value = CLAS_MEMBER.fnTypeCast(lvDataModule.Tag).prIdx3
                 cmdSQL.Parameters("@GoodsPrice").Value = CLAS_MEMBER.fnTypeCast(lvDataModule.Tag).prIdx4
-                cmdSQL.ExecuteNonQuery()
+                If intBuyIdx > 0 Then cmdSQL.ExecuteNonQuery()
             Next
             If intBuyIdx > 0 Then
 
@@ -257,8 +257,8 @@ Public Class frmProductOrderPayment
             lvItem.SubItems.Add(DF.fnFormatComma(Price) & "원")
             lvItem = Nothing
 
-            '총금액..
-            ProductPriceSum = ProductPriceSum + (Price * 1.1 + intDeliverPrice)
+            '총금액.. 배송료는 첫 상품에만 더한다.
+            ProductPriceSum = ProductPriceSum + (Price * 1.1 + IIf(lvOrder.Items.Count = 1, intDeliverPrice, 0))
 
             '저장될 최종 금액 입력
             txtPriceSum.SetMoneyValue = CStr(ProductPriceSum)

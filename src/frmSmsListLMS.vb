@@ -118,7 +118,7 @@ Public Class frmSmsListLMS
                     lviItem.SubItems.Add(DF.fnFormatPhoneNumber(dsRow.Item("TR_CALLBACK").ToString, True))
                     ' Only "1000" or "100 " (with the trailing space) count as success. Everything
                     ' else counts as a failure, including queued and in-progress messages.
-                    If dsRow.Item("TR_RSLTSTAT").ToString() = "1000" Or dsRow.Item("TR_RSLTSTAT") = "100 " Then
+                    If dsRow.Item("TR_RSLTSTAT").ToString() = "1000" Or dsRow.Item("TR_RSLTSTAT").ToString() = "100 " Then
                         iListCount += 1
                         lviItem.ImageIndex = 0
                     Else

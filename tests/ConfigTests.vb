@@ -228,7 +228,6 @@ Public Class ConfigTests
                                       d.btnProductAdd.PerformClick()
                                       d.btnOK.PerformClick()
                                   ElseIf TypeOf f Is frmProductOrderPayment Then
-                                      DirectCast(f, frmProductOrderPayment).rdoPayDivOnline.Checked = True
                                       DirectCast(f, frmProductOrderPayment).btnOK.PerformClick()
                                   ElseIf TypeOf f Is frmProductOrderSelectItem Then
                                       DirectCast(f, frmProductOrderSelectItem).btnOK.PerformClick()
@@ -239,6 +238,7 @@ Public Class ConfigTests
                 Press(frm.btnReg)
                 Assert.Equal(before + 1, frm.lvList.Items.Count)
                 Assert.Equal("미입금", frm.lvList.Items(0).SubItems(4).Text)
+                Assert.Equal("신용카드", frm.lvList.Items(0).SubItems(5).Text)
                 Press(frm.btnPrint)
             End Using
         Finally

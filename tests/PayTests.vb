@@ -64,6 +64,10 @@ Public Class PayTests
                               End Function
             Dim frm As frmMemberPay = Pay(m, "A", closer, Sub(p)
                                                               p.btnEtcAdd.PerformClick()
+                                                              ' modifying the item keeps its title; it comes back unchecked
+                                                              p.lvPayment.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "교재비").Selected = True
+                                                              p.btnItemModify.PerformClick()
+                                                              p.lvPayment.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "교재비").Checked = True
                                                               p.btnAllDiscount.PerformClick()
                                                               ' 10% of 125,000 before earlier discounts
                                                               Assert.Equal("125,000", p.txtTotal.Text)
@@ -76,6 +80,7 @@ Public Class PayTests
         Assert.Equal(3, rows.Rows.Count)
         Assert.Equal(112500, rows.Rows.Cast(Of DataRow)().Sum(Function(r) CInt(r("PayMoney"))))
         Assert.All(rows.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal("현금", r("PaymentDivText")))
+        Assert.Contains(rows.Rows.Cast(Of DataRow)(), Function(r) r("PayTitle").ToString() = "교재비")
         Assert.Equal(Today.AddMonths(1), CDate(Subject(m)("EndDate")))
     End Sub
 
@@ -232,24 +237,33 @@ Public Class PayTests
                                   If Not TypeOf f Is frmCreditCheck Then Return False
                                   CType(f, frmCreditCheck).btnOK.PerformClick() : Return True
                               End Function
+            ' a refused approval (over the terminal's limit) gives the screen back, cancel included
+            Dim refused = Pay(NewMember("수납한도", 2000000), "B", closer)
+            Pump(Sub(n, d) refused.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
+            Assert.Contains("승인이 거절되었습니다", closer.AllText)
+            Assert.True(refused.btnCancel.Enabled AndAlso refused.btnOK.Enabled)
+            refused.Close()
+            Dim receipt As String = IO.Path.GetTempFileName()
+            Environment.SetEnvironmentVariable("KSNET_PRINTER", receipt)
             Dim frm = Pay(m, "B", closer)
             Pump(Sub(n, d) frm.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
             Pump(Sub(n, d) frm.KsNetProcess(WM_KSNET_CAT_ATTACH, n, d))
             Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.Contains("거 래 유 형: 신용거래승인", IO.File.ReadAllText(receipt))
+            IO.File.WriteAllText(receipt, "")
             frm.Close()
             Using mgr As New frmKsNetManager()
                 mgr.Show()
                 Dim row = mgr.lvList.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "수납카드")
                 Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "신용승인")
                 Assert.Contains(row.SubItems.Cast(Of ListViewItem.ListViewSubItem), Function(s) s.Text = "비씨카드")
-                Dim receipt As String = IO.Path.GetTempFileName()
-                Environment.SetEnvironmentVariable("KSNET_PRINTER", receipt)
                 row.Checked = True
                 Using prn As New frmKsNetPrintAll(mgr.lvList)
                     prn.Show() : prn.btnOK.PerformClick()
                 End Using
                 Assert.Contains("영수증]", IO.File.ReadAllText(receipt))
                 Assert.Contains("결제금액:", IO.File.ReadAllText(receipt))
+                Assert.Contains("카드 발급사: 비씨카드", IO.File.ReadAllText(receipt))
                 Environment.SetEnvironmentVariable("KSNET_PRINTER", Nothing)
                 Dim cancel As New frmKsNetCancel(m, CInt(fnGetCsData(row.Tag).prIdx1))
                 cancel.Show()
