@@ -83,7 +83,7 @@ Public Class frmSmsList
 
                     ' The codes are compared exactly as written, including the trailing space in
                     ' "100 ". Any other status counts as an error.
-                    If dr("TR_RSLTSTAT") = "06" Or dr("TR_RSLTSTAT") = "100 " Then
+                    If dr("TR_RSLTSTAT").ToString = "06" Or dr("TR_RSLTSTAT").ToString = "100 " Then
                         SuccessSmsCount += 1
                         lvDt.ImageIndex = 0
                     Else

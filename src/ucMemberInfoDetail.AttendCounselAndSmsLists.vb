@@ -450,7 +450,7 @@ Partial Public Class ucMemberInfoDetail
                         ' success. "100 " keeps its trailing space, so it matches only that exact
                         ' text. Sources A to D replace it below with their own single success
                         ' code. Sources E to H keep this result.
-                        If dataRow("TR_RSLTSTAT") = "06" Or dataRow("TR_RSLTSTAT") = "1000" Or dataRow("TR_RSLTSTAT") = "100 " Then
+                        If dataRow("TR_RSLTSTAT").ToString = "06" Or dataRow("TR_RSLTSTAT").ToString = "1000" Or dataRow("TR_RSLTSTAT").ToString = "100 " Then
                             .ImageIndex = 0
                         Else
                             .ImageIndex = 1
@@ -459,7 +459,7 @@ Partial Public Class ucMemberInfoDetail
                             Case "A", "B"
                                 .Subitems.Add("SMS")
                                 ' SMS log and send sources count only "06" as success.
-                                If dataRow("TR_RSLTSTAT") = "06" Then
+                                If dataRow("TR_RSLTSTAT").ToString = "06" Then
                                     .ImageIndex = 0
                                 Else
                                     .ImageIndex = 1
@@ -473,7 +473,7 @@ Partial Public Class ucMemberInfoDetail
                                     .Subitems.Add("LMS")
                                 End If
                                 ' The MMS sources count only "1000" as success.
-                                If dataRow("TR_RSLTSTAT") = "1000" Then
+                                If dataRow("TR_RSLTSTAT").ToString = "1000" Then
                                     .ImageIndex = 0
                                 Else
                                     .ImageIndex = 1
