@@ -14,18 +14,20 @@ Public Class AttendTests
     End Function
 
     ' today's week time through frmMemberAttendTime: enter minutes from now, leave at 23:59
-    Private Shared Sub SetToday(ByVal member As Integer, ByVal enterMinutes As Integer, ByVal late As Boolean)
+    Private Shared Function SetToday(ByVal member As Integer, ByVal enterMinutes As Integer, ByVal late As Boolean) As Date
+        Dim enter As Date = Now.AddMinutes(enterMinutes)
         Using frm As New frmMemberAttendTime(member)
             frm.Show()
             Dim d As Integer = Now.DayOfWeek
             frm.chkDay(d).Checked = True
-            frm.dtpEnter(d).Value = Now.AddMinutes(enterMinutes)
+            frm.dtpEnter(d).Value = enter
             frm.dtpOut(d).Value = Today.AddMinutes(23 * 60 + 59)
             frm.chkLateCheck.Checked = late
             frm.btnOK.PerformClick()
             Assert.Equal(DialogResult.OK, frm.DialogResult)
         End Using
-    End Sub
+        Return enter
+    End Function
 
     Private Shared Function AttendOf(ByVal member As Integer) As String
         Return String.Join(",", Query("SP_UP_Member_Attend_SELECT_FOR_MonthlyAttend", "@CompanyKey", VAR_COMPANY_KEY, "@MemberIdx", member).
@@ -71,7 +73,7 @@ Public Class AttendTests
     Public Sub LateAgainstTheRuleTimeAndTheRuleTimeList()
         LoginGuest()
         Dim late = NewMember("지각생"), onTime = NewMember("정시생"), noCheck = NewMember("무체크")
-        SetToday(late(0), -30, True)
+        Dim lateEnter As Date = SetToday(late(0), -30, True)
         SetToday(onTime(0), 30, True)
         SetToday(noCheck(0), -30, False)
         Using desk As New frmMainAttendManager(Nothing)
@@ -90,7 +92,7 @@ Public Class AttendTests
             frm.btnSearch.PerformClick()
             Dim row = frm.lvList.Items(0)
             Assert.Equal("사용", row.SubItems(4).Text)
-            Assert.Equal(Now.AddMinutes(-30).ToString("HH:mm") & "~23:59", row.SubItems(5 + Now.DayOfWeek).Text)
+            Assert.Equal(lateEnter.ToString("HH:mm") & "~23:59", row.SubItems(5 + Now.DayOfWeek).Text)
         End Using
     End Sub
 
